@@ -1,0 +1,60 @@
+Partial Class FEditLDB
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents colGSAB_VERMESSUNG As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tbKatnr As System.Windows.Forms.TextBox
+    Friend WithEvents tbKatname As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents tbgbnr As System.Windows.Forms.TextBox
+    Friend WithEvents tbGbbez As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents cmdSaveKG As System.Windows.Forms.Button
+    Friend WithEvents cmdCloseKG As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents cmdSaveGB As System.Windows.Forms.Button
+    Friend WithEvents cmdCloseGB As System.Windows.Forms.Button
+    Friend WithEvents colBundesDelete2 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colBundNr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colBundesland As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    Friend WithEvents colKGDelete As DataGridViewImageColumn
+    Friend WithEvents colKG_BLD As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_BEZ As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_GEM As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_KGNR As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_KGBEZ As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_KGANM As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_GB As DataGridViewTextBoxColumn
+    Friend WithEvents colKG_FILL As DataGridViewTextBoxColumn
+    Friend WithEvents colGemDelete As DataGridViewImageColumn
+    Friend WithEvents colgemnr As DataGridViewTextBoxColumn
+    Friend WithEvents colGEM_Name As DataGridViewTextBoxColumn
+    Friend WithEvents colAnmerkungGem As DataGridViewTextBoxColumn
+    Friend WithEvents colGBDelete As DataGridViewImageColumn
+    Friend WithEvents colGB_GBNR As DataGridViewTextBoxColumn
+    Friend WithEvents colGB_BEZ As DataGridViewTextBoxColumn
+    Friend WithEvents colAnmerkung As DataGridViewTextBoxColumn
+    Friend WithEvents Label13 As Label
+    Friend WithEvents cmbStaatsKz As ComboBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents cmbStaatBez As ComboBox
+    Friend WithEvents Label15 As Label
+    Friend WithEvents cmbStaatGem As ComboBox
+    Friend WithEvents cmdCloseWindow As Button
+    Friend WithEvents tbStaatsbez As TextBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents cmdStaatAdd As Button
+    Friend WithEvents cmbKgnr As ComboBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
+    Friend WithEvents DataGridFilterBox1 As TORTERIO.DataGridFilterBox
+    Friend WithEvents lbAnzahl As Label
+    Friend WithEvents lblFilterCount As Label
+End Class

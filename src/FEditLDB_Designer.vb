@@ -1,0 +1,4 @@
+Partial Class FEditLDB
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class LIGMan
+    Inherits TORTERIO.PlugInLib.AbstractPlugInUC
+
+    Friend WithEvents toolTipMain As System.Windows.Forms.ToolTip
+    Friend WithEvents errPro As System.Windows.Forms.ErrorProvider
+    Friend WithEvents DataGridViewImageColumn1 As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents cmnuLiegAnVerkauf As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuNewSale As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panMain As System.Windows.Forms.Panel
+    Friend WithEvents tabMain As System.Windows.Forms.TabControl
+    Friend WithEvents tpLiegList As System.Windows.Forms.TabPage
+    Friend WithEvents dgLIG As TORTERIO.ADGV.AdvancedDataGridView
+    Friend WithEvents tpDesign As System.Windows.Forms.TabPage
+    Friend WithEvents panNoDataSource As System.Windows.Forms.Panel
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents panLiegAnVerAusw As System.Windows.Forms.Panel
+    Friend WithEvents lnkAbortLiegAnVer As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents lnklblNewLiegAnVerkauf As System.Windows.Forms.LinkLabel
+    Friend WithEvents dgLiegAnVerAusw As TORTERIO.TORTERIO_DataGridView
+    Friend WithEvents panLiegList As System.Windows.Forms.Panel
+    Friend WithEvents cmdReports As System.Windows.Forms.Button
+    Friend WithEvents cmnuLieg As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuAddLieg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDelLieg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents colEditAnVerkauf As TORTERIO.TORTERIO_LinkColumn
+    Friend WithEvents colDel As TORTERIO.TORTERIO_LinkColumn
+    Friend WithEvents colLiegID As DataGridViewTextBoxColumn
+    Friend WithEvents colMappen_Nr As DataGridViewTextBoxColumn
+    Friend WithEvents colVertrags_Nr As DataGridViewTextBoxColumn
+    Friend WithEvents colVertrags_Art As DataGridViewTextBoxColumn
+    Friend WithEvents colAVID As DataGridViewTextBoxColumn
+    Friend WithEvents colLID As DataGridViewTextBoxColumn
+    Friend WithEvents cmnuConfig As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuConfig As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmbAdresse As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cmbWEinheit As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbLiegID As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmdRefreshFilter As System.Windows.Forms.Button
+    Friend WithEvents cmbObjTyp As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents panHTrim_Filter As System.Windows.Forms.Panel
+    Friend WithEvents chkFilter As System.Windows.Forms.CheckBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents cmbGRSTNr As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lblFilterCount As System.Windows.Forms.Label
+    Friend WithEvents cmnuAreaSel As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeselectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtAreaSum As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblAreaSumCount As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class LIGMan
+    Inherits TORTERIO.PlugInLib.AbstractPlugInUC
+
+    Friend WithEvents cmdLiegInfoRep As System.Windows.Forms.Button
+    Friend WithEvents chkFilWIEin As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFilObjtyp As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFilGrstNr As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFilLiegID As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbEig As System.Windows.Forms.ComboBox
+    Friend WithEvents chkFilEig As System.Windows.Forms.CheckBox
+    Friend WithEvents chkFilAdr As System.Windows.Forms.CheckBox
+    Friend WithEvents panTop As System.Windows.Forms.Panel
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridFilterBox1 As TORTERIO.DataGridFilterBox
+    Friend WithEvents cmdVerwaltung As System.Windows.Forms.Button
+    Friend WithEvents cmsVerwaltung As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmnLiegLorvatoImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cmnLiegimportIMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmnuLiegenschaftsgruppeIMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LiegenschaftszuweisungUserliegToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GKOOEAnlegenGrundstückeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents cmnuDokumenteSortieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlowLayoutPanel3 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel2 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel4 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmnuZoomToLiegenschaft As ToolStripMenuItem
+    Friend WithEvents mnuAlleAuswaehlen As ToolStripMenuItem
+    Friend WithEvents mnuKeinewaehlen As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents cmdSaveLIGAnsicht As Button
+    Friend WithEvents hlp As TORTERIO.BLL.TORTERIOHelpProvider
+    Friend WithEvents LGAnsichtZurücksetzen As Button
+    Friend WithEvents colAreaSum As DataGridViewCheckBoxColumn
+    Friend WithEvents colLigID As TORTERIO.TORTERIO_LinkColumn
+    Friend WithEvents colWIEinheit As TORTERIO.TORTERIO_LinkColumn
+    Friend WithEvents colObjekttyp As DataGridViewTextBoxColumn
+    Friend WithEvents colBezirk As DataGridViewTextBoxColumn
+End Class

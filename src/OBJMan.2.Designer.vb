@@ -1,0 +1,63 @@
+Partial Public Class OBJMan
+    Inherits ISH.PlugInLib.AbstractPlugInUC
+
+    Friend WithEvents cmbWEinheit As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbLiegID As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdRefreshFilter As System.Windows.Forms.Button
+    Friend WithEvents cmbObjTyp As System.Windows.Forms.ComboBox
+    Friend WithEvents cmnuLiegList As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuPrintGDB As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLiegSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLiegDeselectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents panTop As System.Windows.Forms.Panel
+    Friend WithEvents cmsAddObj As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ObjektHinzufügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAddObjekt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridFilterBox1 As ISH.DataGridFilterBox
+    Friend WithEvents cmnuDelSelObjekte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdVerwaltung As System.Windows.Forms.Button
+    Friend WithEvents cmsVerwaltung As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmnuObjektSortieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents bObjHistorie As System.Windows.Forms.Button
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ObjekthistorieImportierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents colRepObj As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colHistorieObjekt As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colEdit As ISH.ISH_LinkColumn
+    Friend WithEvents colEditEnBer As ISH.ISH_LinkColumn
+    Friend WithEvents colObjLiegId As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colObjID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colOBJBEZ As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colNUTZ As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSTRASSE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colHAUSNR As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colDelete As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colObjSpan As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel3 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel2 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents FlowLayoutPanel4 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents hlp As ISH.BLL.ISHHelpProvider
+    Friend WithEvents colDatW As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colHistorie As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colDorisLnk As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents colLigID As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colWIEinheit As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colAdr As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colGRST As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colAnVerkauf As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colArea As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colRepLiegObj As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents colDatWieder As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colObjektnutzung As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colObjektadresse As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colSelObj As System.Windows.Forms.DataGridViewTextBoxColumn
+
+End Class

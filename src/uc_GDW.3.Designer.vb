@@ -1,0 +1,4 @@
+Partial Class uc_GDW
+    Inherits uc_GDBBase
+
+End Class

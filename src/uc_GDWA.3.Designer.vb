@@ -1,0 +1,4 @@
+Partial Class uc_GDWA
+    Inherits uc_GDBBase
+
+End Class

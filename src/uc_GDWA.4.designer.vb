@@ -1,0 +1,4 @@
+Partial Class uc_GDWA
+    Inherits GarlaRen.uc_GDBBase
+
+End Class
