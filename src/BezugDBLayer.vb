@@ -1,5 +1,5 @@
-Imports ISH.BLL
-Imports ISH.XMLStructure
+Imports TORTERIO.BLL
+Imports TORTERIO.XMLStructure
 
 Public Class BezugDBLayer
 
@@ -9,7 +9,7 @@ Public Class BezugDBLayer
     ''' <summary>
     ''' Sorted by area name for display.
     ''' </summary>
-    Public Shared Function GetAllBezugsgroessenBereiche(ds As ISHDataSource) As DataTable
+    Public Shared Function GetAllBezugsgroessenBereiche(ds As TORTERIODataSource) As DataTable
         Dim sql As String = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_Bereich order by Bereich"
 
         Dim dt As DataTable = ds.RunQuery(sql)
@@ -17,7 +17,7 @@ Public Class BezugDBLayer
         Return dt
     End Function
 
-    Public Shared Sub InsertUpdateBezuggroessenBereich(ds As ISHDataSource, bereichid As Integer, Bereich As String)
+    Public Shared Sub InsertUpdateBezuggroessenBereich(ds As TORTERIODataSource, bereichid As Integer, Bereich As String)
         Dim iManager As New InsertUpateManager(ds, "T_LIEGENSCHAFT_BEZUGSGROESSEN_Bereich")
         iManager.AddDataParameter("Bereich", Bereich)
 
@@ -34,7 +34,7 @@ Public Class BezugDBLayer
 
     End Sub
 
-    Public Shared Function CheckIfBereichExists(ds As ISHDataSource, bereich As String) As Boolean
+    Public Shared Function CheckIfBereichExists(ds As TORTERIODataSource, bereich As String) As Boolean
         Dim sql = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH where Bereich = @bereich"
         Dim dt As DataTable = ds.RunQuery(sql, {ds.GetNewParameter("@bereich", bereich)})
 
@@ -53,7 +53,7 @@ Public Class BezugDBLayer
 
 #Region "Bezugsgroessen"
 
-    Public Shared Function GetAllBezugsgroessenByBereich(ds As ISHDataSource, bereichid As Integer) As DataTable
+    Public Shared Function GetAllBezugsgroessenByBereich(ds As TORTERIODataSource, bereichid As Integer) As DataTable
         Dim sql As String = "select Autoid, Bezugsgroesse, isnull(TypID,0) TypID, Typ, Funktion from T_LIEGENSCHAFT_BEZUGSGROESSEN bzg" & vbNewLine
         ' The inner join drops quantities whose TypID has no matching type row.
         sql &= "inner join T_LIEGENSCHAFT_BEZUGSGROESSEN_typ typ on bzg.TypID =  typ.id" & vbNewLine
@@ -71,7 +71,7 @@ Public Class BezugDBLayer
     End Function
 
 
-    Public Shared Function GetAlleLiegenschaften(ds As ISHDataSource, ZuweisungsDaten As DataTable, FilterActive As Boolean, BezugRefIDs As String) As DataTable
+    Public Shared Function GetAlleLiegenschaften(ds As TORTERIODataSource, ZuweisungsDaten As DataTable, FilterActive As Boolean, BezugRefIDs As String) As DataTable
         Dim ObjektIDs As List(Of String) = New List(Of String)
         Dim filtertext As String = "'"
         Dim sql As String
@@ -106,7 +106,7 @@ Public Class BezugDBLayer
 
     End Function
 
-    Public Shared Sub InsertUpdateBezugsgroesse(ds As ISHDataSource, Bezugsgroesse As String, bereichid As Integer, BezugsgroesseID As Integer, Typ As Integer)
+    Public Shared Sub InsertUpdateBezugsgroesse(ds As TORTERIODataSource, Bezugsgroesse As String, bereichid As Integer, BezugsgroesseID As Integer, Typ As Integer)
 
         Dim iManager As New InsertUpateManager(ds, "T_LIEGENSCHAFT_BEZUGSGROESSEN")
 
@@ -126,21 +126,21 @@ Public Class BezugDBLayer
         ' quantity to another area.
         If BezugsgroesseID <> -1 Then
             'update
-            iManager.AddDataParameter("CHUID", DRARALIOSecurityProvider.CurrentUser.PNR)
+            iManager.AddDataParameter("CHUID", LROOESecurityProvider.CurrentUser.PNR)
             iManager.AddDataParameter("CHDAT", Now)
             iManager.AddWhereParameter("Autoid", BezugsgroesseID)
             iManager.PerformUpdate()
         Else
             'insert
             iManager.AddDataParameter("BerID", bereichid)
-            iManager.AddDataParameter("CRUID", DRARALIOSecurityProvider.CurrentUser.PNR)
+            iManager.AddDataParameter("CRUID", LROOESecurityProvider.CurrentUser.PNR)
             iManager.AddDataParameter("CRDAT", Now)
             iManager.PerformInsert()
         End If
 
     End Sub
 
-    Public Shared Function CheckIfBezugsgroesseAlreadyExistsÍnBereich(ds As ISHDataSource, Bezugsgroesse As String, bereichid As Integer) As Boolean
+    Public Shared Function CheckIfBezugsgroesseAlreadyExistsÍnBereich(ds As TORTERIODataSource, Bezugsgroesse As String, bereichid As Integer) As Boolean
 
 
         Dim sql = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN where Bezugsgroesse = @bezugsgroesse and BerID = " & bereichid
@@ -154,7 +154,7 @@ Public Class BezugDBLayer
 
     End Function
 
-    Public Shared Function GetBezugsgroessenTypen(ds As ISHDataSource)
+    Public Shared Function GetBezugsgroessenTypen(ds As TORTERIODataSource)
         Dim sql As String = "Select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP"
 
         Dim dt As DataTable = ds.RunQuery(sql)
@@ -170,7 +170,7 @@ Public Class BezugDBLayer
     ''' <summary>
     ''' No DateTo is written here, and CRUID/CRDAT record the creating user and time.
     ''' </summary>
-    Public Shared Function InsertBezungsgroessenZuweisungen(ds As ISHDataSource, liegid As String, objid As String, Bezugsgroesseid As String, value As String, anmerkung As String, gueltigvon As Date) As DataTable
+    Public Shared Function InsertBezungsgroessenZuweisungen(ds As TORTERIODataSource, liegid As String, objid As String, Bezugsgroesseid As String, value As String, anmerkung As String, gueltigvon As Date) As DataTable
 
 
         Dim iManager As New InsertUpateManager(ds, "T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE")
@@ -180,18 +180,18 @@ Public Class BezugDBLayer
         iManager.AddDataParameter("BezugsRefID", Bezugsgroesseid)
         iManager.AddDataParameter("LIEGID", liegid)
         iManager.AddDataParameter("OBJID", objid)
-        iManager.AddDataParameter("CRUID", DRARALIOSecurityProvider.CurrentUser.PNR)
+        iManager.AddDataParameter("CRUID", LROOESecurityProvider.CurrentUser.PNR)
         iManager.AddDataParameter("CRDAT", Now)
         iManager.PerformInsert()
     End Function
 
-    Public Shared Sub UpdateBezugsgroessenZuweisungen(ds As ISHDataSource, dr As DataRow)
+    Public Shared Sub UpdateBezugsgroessenZuweisungen(ds As TORTERIODataSource, dr As DataRow)
         Dim iManager As New InsertUpateManager(ds, "T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE")
         iManager.AddDataParameter("Eingabewert", dr("Eingabewert"))
         iManager.AddDataParameter("Anmerkung", dr("Anmerkung"))
         iManager.AddDataParameter("DateFrom", dr("DateFrom"))
         iManager.AddDataParameter("DateTo", dr("DateTo"))
-        iManager.AddDataParameter("CHUID", DRARALIOSecurityProvider.CurrentUser.PNR)
+        iManager.AddDataParameter("CHUID", LROOESecurityProvider.CurrentUser.PNR)
         iManager.AddDataParameter("CHDAT", Now)
         ' The row must carry Eingabewert, Anmerkung, DateFrom, DateTo and Autoid columns. Autoid
         ' alone selects the record.
@@ -200,7 +200,7 @@ Public Class BezugDBLayer
     End Sub
 
 
-    Public Shared Function CheckBezugZuweisungExistiert(ds As ISHDataSource, Liegid As String, objid As String, bezugsgroesseid As String) As String
+    Public Shared Function CheckBezugZuweisungExistiert(ds As TORTERIODataSource, Liegid As String, objid As String, bezugsgroesseid As String) As String
         Dim sql = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE where LIEGID  = @liegid and OBJID = @objid and BezugsRefID = @bezugsgroesseid"
         Dim dt As DataTable = ds.RunQuery(sql, {ds.GetNewParameter("@liegid", Liegid), ds.GetNewParameter("@objid", objid), ds.GetNewParameter("@bezugsgroesseid", bezugsgroesseid)})
 
@@ -215,7 +215,7 @@ Public Class BezugDBLayer
     End Function
 
 
-    Public Shared Function GetBezugsgroessenZuweisungenbyBereichAndGueltigkeit(ds As ISHDataSource, bereichid As Integer, MatrixVon As Date, MatrixBis As Date, filteraktiv As Boolean, cbCheckboxFilter As String) As DataTable
+    Public Shared Function GetBezugsgroessenZuweisungenbyBereichAndGueltigkeit(ds As TORTERIODataSource, bereichid As Integer, MatrixVon As Date, MatrixBis As Date, filteraktiv As Boolean, cbCheckboxFilter As String) As DataTable
 
         ' Boolean-typed quantities with a null or empty value are shown as 'False', so the grid
         ' never gets a blank checkbox value. Other types show Eingabewert unchanged.
@@ -243,7 +243,7 @@ Public Class BezugDBLayer
         Return dt
     End Function
 
-    Public Shared Function GetBezugsgroessenZuweisungenByBezugID(ds As ISHDataSource, bezugid As String, liegid As String, objid As String) As DataTable
+    Public Shared Function GetBezugsgroessenZuweisungenByBezugID(ds As TORTERIODataSource, bezugid As String, liegid As String, objid As String) As DataTable
         Dim sql As String = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE" & vbNewLine
         sql &= "where BezugsRefID = @bezugid and LIEGID = @liegid and OBJID = @objid" & vbNewLine
         ' Newest first: latest start date, then latest end date for equal starts.
@@ -253,7 +253,7 @@ Public Class BezugDBLayer
         Return dt
     End Function
 
-    Public Shared Function CheckIfBezugsgroesseHasZuweisungen(ds As ISHDataSource, bezugid As Integer) As Boolean
+    Public Shared Function CheckIfBezugsgroesseHasZuweisungen(ds As TORTERIODataSource, bezugid As Integer) As Boolean
         If bezugid.ToString = "" Then Exit Function
 
         Dim sql = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE where BezugsRefID = " & bezugid
@@ -267,7 +267,7 @@ Public Class BezugDBLayer
 
     End Function
 
-    Public Shared Function CheckIfBezugsgroesseTypeChangedAndHasZuweisungen(ds As ISHDataSource, bezugid As Integer, currentvalue As String)
+    Public Shared Function CheckIfBezugsgroesseTypeChangedAndHasZuweisungen(ds As TORTERIODataSource, bezugid As Integer, currentvalue As String)
         If bezugid.ToString = "" Then Exit Function
 
         Dim sql = "select * from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE eingabe" & vbNewLine
@@ -295,7 +295,7 @@ Public Class BezugDBLayer
     ''' Removes only the quantity row. Its assignments in T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE are
     ''' not deleted here.
     ''' </summary>
-    Public Shared Sub DeleteBezugsgroesse(ds As ISHDataSource, bezugid As Integer)
+    Public Shared Sub DeleteBezugsgroesse(ds As TORTERIODataSource, bezugid As Integer)
         If bezugid.ToString = "" Then Exit Sub
 
         Dim sql = "delete from T_LIEGENSCHAFT_BEZUGSGROESSEN where Autoid = " & bezugid
@@ -304,7 +304,7 @@ Public Class BezugDBLayer
 
     End Sub
 
-    Public Shared Function CheckIfBereichHasBezugsgroessen(ds As ISHDataSource, berid As Integer) As Boolean
+    Public Shared Function CheckIfBereichHasBezugsgroessen(ds As TORTERIODataSource, berid As Integer) As Boolean
         If berid.ToString = "" Then Exit Function
 
         Dim sql = "SELECT * FROM T_LIEGENSCHAFT_BEZUGSGROESSEN where BerID = " & berid
@@ -321,7 +321,7 @@ Public Class BezugDBLayer
     ''' <summary>
     ''' Removes only the area row. Quantities pointing to it through BerID are not deleted here.
     ''' </summary>
-    Public Shared Sub DeleteBereich(ds As ISHDataSource, berid As Integer)
+    Public Shared Sub DeleteBereich(ds As TORTERIODataSource, berid As Integer)
         If berid.ToString = "" Then Exit Sub
 
         Dim sql = "delete from T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH where ID =  " & berid
@@ -330,13 +330,13 @@ Public Class BezugDBLayer
 
     End Sub
 
-    Public Shared Sub DelteBezugsgroesseZuweisung(ds As ISHDataSource, BezugZuweiID As Integer)
+    Public Shared Sub DelteBezugsgroesseZuweisung(ds As TORTERIODataSource, BezugZuweiID As Integer)
         Dim sql = "delete from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE where Autoid = " & BezugZuweiID
         ds.ExcecuteNonQuery(sql)
 
     End Sub
 
-    Public Shared Function GetLastActiveBezugEingabe(ds As ISHDataSource, liegid As String, objid As String, bezugid As Integer) As DataTable
+    Public Shared Function GetLastActiveBezugEingabe(ds As TORTERIODataSource, liegid As String, objid As String, bezugid As Integer) As DataTable
         ' Picks the open assignment (DateTo null) with the latest DateFrom. The table is empty if
         ' every assignment has an end date.
         Dim sql = "select top 1 * from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE where BezugsRefID = " & bezugid & " and DateTo is null and LIEGID = @liegid and OBJID = @objid order by DateFrom desc"
@@ -350,7 +350,7 @@ Public Class BezugDBLayer
     ''' <summary>
     ''' Changes only Funktion and writes no CHUID/CHDAT change stamp.
     ''' </summary>
-    Public Shared Sub UpdateFunktionZuBezugsgroesse(ds As ISHDataSource, bezugid As Integer, funktion As String)
+    Public Shared Sub UpdateFunktionZuBezugsgroesse(ds As TORTERIODataSource, bezugid As Integer, funktion As String)
         Dim iManager As New InsertUpateManager(ds, "T_LIEGENSCHAFT_BEZUGSGROESSEN")
         iManager.AddDataParameter("Funktion", funktion)
         iManager.AddWhereParameter("Autoid", bezugid)
@@ -358,7 +358,7 @@ Public Class BezugDBLayer
 
     End Sub
 
-    Public Shared Function GetAllBooleanColumnsByBereich(ds As ISHDataSource, berid As Integer) As DataTable
+    Public Shared Function GetAllBooleanColumnsByBereich(ds As TORTERIODataSource, berid As Integer) As DataTable
         Dim sql As String = "select Autoid, Bezugsgroesse from T_LIEGENSCHAFT_BEZUGSGROESSEN bzg"
         sql &= vbNewLine & "left join T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP typ on bzg.TypID = typ.ID" & vbNewLine
         ' Only Boolean-typed quantities are returned. The type condition also drops quantities

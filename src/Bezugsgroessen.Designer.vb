@@ -34,15 +34,15 @@ Partial Class Bezugsgroessen
         Me.cmnuEditBereich = New System.Windows.Forms.ToolStripMenuItem()
         Me.cmnuBezugsgroessenBearbeiten = New System.Windows.Forms.ToolStripMenuItem()
         Me.cmnuSchlagwoerterDefinieren = New System.Windows.Forms.ToolStripMenuItem()
-        Me.dgMatrix = New ISH.ADGV.AdvancedDataGridView()
+        Me.dgMatrix = New TORTERIO.ADGV.AdvancedDataGridView()
         Me.FlowLayoutPanel2 = New System.Windows.Forms.FlowLayoutPanel()
         Me.cmdSave = New System.Windows.Forms.Button()
         Me.cmdAbbrechen = New System.Windows.Forms.Button()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
-        Me.DataGridFilterBox1 = New ISH.DataGridFilterBox()
+        Me.DataGridFilterBox1 = New TORTERIO.DataGridFilterBox()
         Me.lblFilterCount = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
-        Me.dgBezugDaten = New ISH.ADGV.AdvancedDataGridView()
+        Me.dgBezugDaten = New TORTERIO.ADGV.AdvancedDataGridView()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.tbEingabewert = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
@@ -94,7 +94,7 @@ Partial Class Bezugsgroessen
         '
         Me.panHTrim_Filter.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.panHTrim_Filter.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.panHTrim_Filter.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.panHTrim_Filter.Location = New System.Drawing.Point(-35, 87)
         Me.panHTrim_Filter.Name = "panHTrim_Filter"
         Me.panHTrim_Filter.Size = New System.Drawing.Size(1459, 3)
@@ -158,8 +158,8 @@ Partial Class Bezugsgroessen
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgMatrix.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgMatrix.DefaultCellBehavior = ISH.ADGV.ADGVColumnHeaderCellBehavior.[Default]
-        Me.dgMatrix.DefaultDateTimeGrouping = ISH.ADGV.ADGVFilterMenuDateTimeGrouping.GroupingEnabledByDefault
+        Me.dgMatrix.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.[Default]
+        Me.dgMatrix.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.GroupingEnabledByDefault
         Me.dgMatrix.EnableHeadersVisualStyles = False
         Me.dgMatrix.Location = New System.Drawing.Point(12, 131)
         Me.dgMatrix.MultiSelect = False
@@ -249,7 +249,7 @@ Partial Class Bezugsgroessen
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel1.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.Panel1.Location = New System.Drawing.Point(-35, 488)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(1459, 3)
@@ -265,8 +265,8 @@ Partial Class Bezugsgroessen
         Me.dgBezugDaten.BackgroundColor = System.Drawing.Color.White
         Me.dgBezugDaten.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgBezugDaten.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgBezugDaten.DefaultCellBehavior = ISH.ADGV.ADGVColumnHeaderCellBehavior.[Default]
-        Me.dgBezugDaten.DefaultDateTimeGrouping = ISH.ADGV.ADGVFilterMenuDateTimeGrouping.GroupingEnabledByDefault
+        Me.dgBezugDaten.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.[Default]
+        Me.dgBezugDaten.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.GroupingEnabledByDefault
         Me.dgBezugDaten.EnableHeadersVisualStyles = False
         Me.dgBezugDaten.Location = New System.Drawing.Point(12, 532)
         Me.dgBezugDaten.Name = "dgBezugDaten"
@@ -536,12 +536,12 @@ Partial Class Bezugsgroessen
     Friend WithEvents FlowLayoutPanel2 As FlowLayoutPanel
     Friend WithEvents cmdSave As Button
     Friend WithEvents cmdAbbrechen As Button
-    Friend WithEvents dgMatrix As ISH.ADGV.AdvancedDataGridView
+    Friend WithEvents dgMatrix As TORTERIO.ADGV.AdvancedDataGridView
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
-    Friend WithEvents DataGridFilterBox1 As ISH.DataGridFilterBox
+    Friend WithEvents DataGridFilterBox1 As TORTERIO.DataGridFilterBox
     Friend WithEvents lblFilterCount As Label
     Friend WithEvents Panel1 As Panel
-    Friend WithEvents dgBezugDaten As ISH.ADGV.AdvancedDataGridView
+    Friend WithEvents dgBezugDaten As TORTERIO.ADGV.AdvancedDataGridView
     Friend WithEvents Label2 As Label
     Friend WithEvents tbEingabewert As TextBox
     Friend WithEvents Label3 As Label

@@ -1,9 +1,9 @@
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-Imports ISH
-Imports ISH.BLL
-Imports ISH.BLL.LROOE
-Imports ISH.RKVView.CommonUIControls
-Imports ISH.RKVView.CommonUIControls.Tools
+Imports TORTERIO
+Imports TORTERIO.BLL
+Imports TORTERIO.BLL.LROOE
+Imports TORTERIO.RKVView.CommonUIControls
+Imports TORTERIO.RKVView.CommonUIControls.Tools
 
 ''' <summary>
 ''' The window shows one matrix row per Liegenschaft or object and one column per Bezugsgröße of the
@@ -12,7 +12,7 @@ Imports ISH.RKVView.CommonUIControls.Tools
 ''' </summary>
 Public Class Bezugsgroessen
 
-    Private m_ds As ISH.XMLStructure.ISHDataSource
+    Private m_ds As TORTERIO.XMLStructure.TORTERIODataSource
     Private m_dtMatrixTable As DataTable
     Private m_dtBezugEingabe As DataTable
     Private m_SelectedBereichID As Integer
@@ -29,7 +29,7 @@ Public Class Bezugsgroessen
     Private m_BlockCellFormatting As Boolean = False
     Private m_BlockComboChangeEvent As Boolean = False
 
-    Public Sub New(ByVal ds As ISH.XMLStructure.ISHDataSource)
+    Public Sub New(ByVal ds As TORTERIO.XMLStructure.TORTERIODataSource)
         InitializeComponent()
         m_ds = ds
 
@@ -774,8 +774,8 @@ Public Class Bezugsgroessen
             Dim SprachCode As String = ""
 
             Dim reportpath = PlugInLib.PlugInManager.ReportsPath
-            Dim report = New FReports(reportpath, "BEZUG", liegenschaftenID, m_ds.Connection, sConnection, LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.Browser)
-            report.Filter = LROOE.FReports.FilterScope.Bezug
+            Dim report = New TORTERIO.BLL.LROOE.FReports(reportpath, "BEZUG", liegenschaftenID, m_ds.Connection, sConnection, LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.Browser)
+            report.Filter = TORTERIO.BLL.LROOE.FReports.FilterScope.Bezug
             Dim BezugselectedReportCount As Boolean = False
 
             ' The ticks live only in the current matrix table. Any reload builds a new table and

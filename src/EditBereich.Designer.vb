@@ -28,7 +28,7 @@ Partial Class EditBereich
         Me.tbBereich = New System.Windows.Forms.TextBox()
         Me.cmdAddBereich = New System.Windows.Forms.Button()
         Me.panHTrim_Filter = New System.Windows.Forms.Panel()
-        Me.dgBereiche = New ISH.ADGV.AdvancedDataGridView()
+        Me.dgBereiche = New TORTERIO.ADGV.AdvancedDataGridView()
         Me.cmdSave = New System.Windows.Forms.Button()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.cmdAbbrechen = New System.Windows.Forms.Button()
@@ -59,7 +59,7 @@ Partial Class EditBereich
         '
         Me.panHTrim_Filter.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.panHTrim_Filter.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.panHTrim_Filter.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.panHTrim_Filter.Location = New System.Drawing.Point(-85, 69)
         Me.panHTrim_Filter.Name = "panHTrim_Filter"
         Me.panHTrim_Filter.Size = New System.Drawing.Size(970, 3)
@@ -84,8 +84,8 @@ Partial Class EditBereich
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgBereiche.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgBereiche.DefaultCellBehavior = ISH.ADGV.ADGVColumnHeaderCellBehavior.LeftAlignText
-        Me.dgBereiche.DefaultDateTimeGrouping = ISH.ADGV.ADGVFilterMenuDateTimeGrouping.Minutes
+        Me.dgBereiche.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.LeftAlignText
+        Me.dgBereiche.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.Minutes
         Me.dgBereiche.EnableHeadersVisualStyles = False
         Me.dgBereiche.Location = New System.Drawing.Point(12, 99)
         Me.dgBereiche.MultiSelect = False
@@ -152,7 +152,7 @@ Partial Class EditBereich
     Friend WithEvents tbBereich As System.Windows.Forms.TextBox
     Friend WithEvents cmdAddBereich As System.Windows.Forms.Button
     Friend WithEvents panHTrim_Filter As Panel
-    Friend WithEvents dgBereiche As ISH.ADGV.AdvancedDataGridView
+    Friend WithEvents dgBereiche As TORTERIO.ADGV.AdvancedDataGridView
     Friend WithEvents cmdSave As Button
     Friend WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Friend WithEvents cmdAbbrechen As Button

@@ -198,7 +198,7 @@ Public Class EditBezugsgroessen
                     End If
                 ElseIf dgBezugsgroessen.Columns(e.ColumnIndex).Name.ToLower = "coleditfunktion" Then
                     ' The picker opens with the row's current function text.
-                    Dim frmAddFunktion As New FDocAddSchlagwort(m_ds, DRARALIO.enumSchlagwort.Funktion, m_dt(e.RowIndex)("Funktion").ToString, "")
+                    Dim frmAddFunktion As New FDocAddSchlagwort(m_ds, TORTERIO.BLL.LROOE.enumSchlagwort.Funktion, m_dt(e.RowIndex)("Funktion").ToString, "")
 
                     If frmAddFunktion.ShowDialog <> DialogResult.None Then
                         Dim EinheitSchlagwort As String = frmAddFunktion.Schlagwort

@@ -1,7 +1,7 @@
 Imports TORTERIO.XMLStructure.Interfaces
 Imports TORTERIO.Interfaces
 Imports TORTERIO.Plugin
-Imports ISHCCBase
+Imports TORTERIOCCBase
 Imports TORTERIO.Forms
 Imports TORTERIO.XMLStructure
 

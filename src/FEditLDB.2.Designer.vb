@@ -14,7 +14,7 @@ Partial Class FEditLDB
     Friend WithEvents Button1 As Button
     Friend WithEvents cmdSaveBez As Button
     Friend WithEvents cmdCloseBez As Button
-    Friend WithEvents dgBezirk As ISH.ISH_DataGridView
+    Friend WithEvents dgBezirk As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents tpGemeinde As TabPage
     Friend WithEvents cmdAddGem As Button
     Friend WithEvents tbGemNr As TextBox
@@ -24,7 +24,7 @@ Partial Class FEditLDB
     Friend WithEvents Button2 As Button
     Friend WithEvents cmdSaveGem As Button
     Friend WithEvents cmdCloseGem As Button
-    Friend WithEvents dgGem As ISH.ISH_DataGridView
+    Friend WithEvents dgGem As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents Label8 As Label
     Friend WithEvents lbGemName As Label
     Friend WithEvents Label6 As Label

@@ -1,6 +1,6 @@
 Option Explicit On
-Imports ISH
-Imports ISH.XMLStructure
+Imports TORTERIO
+Imports TORTERIO.XMLStructure
 
 Partial Public Class FEditLDB
     Inherits System.Windows.Forms.Form

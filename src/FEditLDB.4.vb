@@ -103,11 +103,11 @@ Partial Public Class FEditLDB
         dlg.Edit(ucSelectLDB_GS.SelectedKGNR, "", "", "", "", True, "")
 
         'globaler Bereich
-        VELDEZAMan.Staat = ucSelectLDB_GS.SelectedSTAATNR
-        VELDEZAMan.BDLNR = ucSelectLDB_GS.SelectedBDLNR
-        VELDEZAMan.Bezirk = ucSelectLDB_GS.SelectedBEZNR
-        VELDEZAMan.Gemeinde = ucSelectLDB_GS.SelectedGEMNR
-        VELDEZAMan.Katastralgemeinde = ucSelectLDB_GS.SelectedKGNR
+        LIGMan.Staat = ucSelectLDB_GS.SelectedSTAATNR
+        LIGMan.BDLNR = ucSelectLDB_GS.SelectedBDLNR
+        LIGMan.Bezirk = ucSelectLDB_GS.SelectedBEZNR
+        LIGMan.Gemeinde = ucSelectLDB_GS.SelectedGEMNR
+        LIGMan.Katastralgemeinde = ucSelectLDB_GS.SelectedKGNR
 
         ' CInt needs numeric state and province numbers; an empty selection raises an
         ' InvalidCastException.
@@ -231,32 +231,32 @@ Partial Public Class FEditLDB
 
                 ' On the parcel tab a non-empty VELDEZAMan value wins over the location remembered
                 ' in this form. The cadastral community is only restored from VELDEZAMan.
-                If VELDEZAMan.Staat <> String.Empty Then
-                    ucSelectLDB_GS.SelectedSTAATNR = VELDEZAMan.Staat
+                If LIGMan.Staat <> String.Empty Then
+                    ucSelectLDB_GS.SelectedSTAATNR = LIGMan.Staat
                 Else
                     ucSelectLDB_GS.SelectedSTAATNR = m_tStaat
                 End If
 
-                If VELDEZAMan.BDLNR <> String.Empty Then
-                    ucSelectLDB_GS.SelectedBDLNR = VELDEZAMan.BDLNR
+                If LIGMan.BDLNR <> String.Empty Then
+                    ucSelectLDB_GS.SelectedBDLNR = LIGMan.BDLNR
                 Else
                     ucSelectLDB_GS.SelectedBDLNR = m_tBdl
                 End If
 
-                If VELDEZAMan.Bezirk <> String.Empty Then
-                    ucSelectLDB_GS.SelectedBEZNR = VELDEZAMan.Bezirk
+                If LIGMan.Bezirk <> String.Empty Then
+                    ucSelectLDB_GS.SelectedBEZNR = LIGMan.Bezirk
                 Else
                     ucSelectLDB_GS.SelectedBEZNR = m_tBezirk
                 End If
 
-                If VELDEZAMan.Gemeinde <> String.Empty Then
-                    ucSelectLDB_GS.SelectedGEMNR = VELDEZAMan.Gemeinde
+                If LIGMan.Gemeinde <> String.Empty Then
+                    ucSelectLDB_GS.SelectedGEMNR = LIGMan.Gemeinde
                 Else
                     ucSelectLDB_GS.SelectedGEMNR = m_tGem
                 End If
 
-                If VELDEZAMan.Katastralgemeinde <> String.Empty Then
-                    ucSelectLDB_GS.SelectedKGNR = VELDEZAMan.Katastralgemeinde
+                If LIGMan.Katastralgemeinde <> String.Empty Then
+                    ucSelectLDB_GS.SelectedKGNR = LIGMan.Katastralgemeinde
                 End If
 
             End If

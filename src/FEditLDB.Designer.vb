@@ -48,7 +48,7 @@ Partial Class FEditLDB
         Me.cmdAbschliessen = New System.Windows.Forms.Button
         Me.cmdSave = New System.Windows.Forms.Button
         Me.cmdClose = New System.Windows.Forms.Button
-        Me.dgBundesland = New ISH.ISH_DataGridView
+        Me.dgBundesland = New TORTERIO.TORTERIO_DataGridView
         Me.colBundesDelete2 = New System.Windows.Forms.DataGridViewImageColumn
         Me.cmdAdd = New System.Windows.Forms.Button
         Me.tbBundesland = New System.Windows.Forms.TextBox
@@ -61,7 +61,7 @@ Partial Class FEditLDB
         Me.Button1 = New System.Windows.Forms.Button
         Me.cmdSaveBez = New System.Windows.Forms.Button
         Me.cmdCloseBez = New System.Windows.Forms.Button
-        Me.dgBezirk = New ISH.ISH_DataGridView
+        Me.dgBezirk = New TORTERIO.TORTERIO_DataGridView
         Me.colBezDelete = New System.Windows.Forms.DataGridViewImageColumn
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
@@ -81,7 +81,7 @@ Partial Class FEditLDB
         Me.Button2 = New System.Windows.Forms.Button
         Me.cmdSaveGem = New System.Windows.Forms.Button
         Me.cmdCloseGem = New System.Windows.Forms.Button
-        Me.dgGem = New ISH.ISH_DataGridView
+        Me.dgGem = New TORTERIO.TORTERIO_DataGridView
         Me.colGemDelete = New System.Windows.Forms.DataGridViewImageColumn
         Me.Label8 = New System.Windows.Forms.Label
         Me.lbGemName = New System.Windows.Forms.Label
@@ -99,7 +99,7 @@ Partial Class FEditLDB
         Me.Label10 = New System.Windows.Forms.Label
         Me.cmdRefresh = New System.Windows.Forms.Button
         Me.cmdAddKG = New System.Windows.Forms.Button
-        Me.dgKG = New ISH.ISH_DataGridView
+        Me.dgKG = New TORTERIO.TORTERIO_DataGridView
         Me.colKGDelete = New System.Windows.Forms.DataGridViewImageColumn
         Me.cmsEditKG = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.cmsBearbeitenKG = New System.Windows.Forms.ToolStripMenuItem
@@ -115,14 +115,14 @@ Partial Class FEditLDB
         Me.Label11 = New System.Windows.Forms.Label
         Me.Label12 = New System.Windows.Forms.Label
         Me.cmdAddGB = New System.Windows.Forms.Button
-        Me.dgGB = New ISH.ISH_DataGridView
+        Me.dgGB = New TORTERIO.TORTERIO_DataGridView
         Me.colGBDelete = New System.Windows.Forms.DataGridViewImageColumn
         Me.cmsEditGB = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuEditGB = New System.Windows.Forms.ToolStripMenuItem
         Me.tbGRST = New System.Windows.Forms.TabPage
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel
-        Me.DataGridFilterBox1 = New ISH.DataGridFilterBox
-        Me.dgGRST = New ISH.ISH_DataGridView
+        Me.DataGridFilterBox1 = New TORTERIO.DataGridFilterBox
+        Me.dgGRST = New TORTERIO.TORTERIO_DataGridView
         Me.colGS_Delete = New System.Windows.Forms.DataGridViewImageColumn
         Me.cmsEditGST = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.mnuEditGST = New System.Windows.Forms.ToolStripMenuItem
@@ -130,7 +130,7 @@ Partial Class FEditLDB
         Me.lblFilterCount = New System.Windows.Forms.Label
         Me.cmdRefreshGS = New System.Windows.Forms.Button
         Me.splGRST = New System.Windows.Forms.SplitContainer
-        Me.dgGRSTBen = New ISH.ISH_DataGridView
+        Me.dgGRSTBen = New TORTERIO.TORTERIO_DataGridView
         Me.cmdGRSTAdd = New System.Windows.Forms.Button
         Me.colBundesDelete = New System.Windows.Forms.DataGridViewImageColumn
         Me.DataGridViewImageColumn1 = New System.Windows.Forms.DataGridViewImageColumn

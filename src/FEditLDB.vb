@@ -1,8 +1,8 @@
-Imports ISH.XMLStructure
-Imports ISH.WebServiceConnector
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.WebServiceConnector
 Imports LROOESecure.Secure
-Imports ISH.Connector
-Imports ISH.XMLStructure.XMLStructHelper
+Imports TORTERIO.Connector
+Imports TORTERIO.XMLStructure.XMLStructHelper
 Imports System.Xml.Serialization
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -25,7 +25,7 @@ Partial Public Class FEditLDB
     ''' The grids are typed as ISH.ISH_DataGridView rather than the plain DataGridView, so members
     ''' used on them may exist only on that type; changing the declared type can break those calls.
     ''' </summary>
-    Friend WithEvents dgKG As ISH.ISH_DataGridView
+    Friend WithEvents dgKG As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents cmdAddKG As Button
     Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
@@ -36,12 +36,12 @@ Partial Public Class FEditLDB
     Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
     Friend WithEvents cmdAddGB As Button
-    Friend WithEvents dgGB As ISH.ISH_DataGridView
+    Friend WithEvents dgGB As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents DataGridViewImageColumn1 As DataGridViewImageColumn
     Friend WithEvents DataGridViewTextBoxColumn16 As DataGridViewTextBoxColumn
     Friend WithEvents splGRST As SplitContainer
-    Friend WithEvents dgGRST As ISH.ISH_DataGridView
-    Friend WithEvents dgGRSTBen As ISH.ISH_DataGridView
+    Friend WithEvents dgGRST As TORTERIO.TORTERIO_DataGridView
+    Friend WithEvents dgGRSTBen As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents cmdGRSTAdd As Button
     Friend WithEvents cmsEditKG As ContextMenuStrip
     Friend WithEvents cmsBearbeitenKG As ToolStripMenuItem
@@ -68,7 +68,7 @@ Partial Public Class FEditLDB
     Friend WithEvents tbBundesland As TextBox
     Friend WithEvents Label1 As Label
     Friend WithEvents cmdAdd As Button
-    Friend WithEvents dgBundesland As ISH.ISH_DataGridView
+    Friend WithEvents dgBundesland As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
     Friend WithEvents cmdAbschliessen As Button
     Friend WithEvents cmdSave As Button
@@ -79,7 +79,7 @@ Partial Public Class FEditLDB
     ''' These Private fields are visible in every partial part of FEditLDB, not only in this file,
     ''' so a rename must cover all parts of the class.
     ''' </summary>
-    Private m_ds As ISH.XMLStructure.ISHDataSource
+    Private m_ds As TORTERIO.XMLStructure.TORTERIODataSource
     ''' <summary>
     ''' There is one DataTable field per reference level, declared in hierarchy order: state,
     ''' district, municipality, cadastral community, land registry court, parcel.

@@ -1,19 +1,19 @@
-Imports ISH.BLL
-Imports ISH.Oracle
-Imports ISH.Localization.Localization
-Imports ISH.Localization
+Imports TORTERIO.BLL
+Imports TORTERIO.Oracle
+Imports TORTERIO.Localization.Localization
+Imports TORTERIO.Localization
 
 Public Class FEditObjHistorie
 
 #Region "Declarations"
 
-    Private m_datasource As ISH.XMLStructure.ISHDataSource
+    Private m_datasource As TORTERIO.XMLStructure.TORTERIODataSource
 
     Private m_Id As Integer = -1
 
 #End Region
 
-    Public Sub New(ByVal liegId As String, ByVal objId As String, ByVal vom As String, ByVal bis As String, ByVal ereignis As String, ByVal prnr As String, ByVal datasource As ISH.XMLStructure.ISHDataSource, Optional ByVal id As Integer = -1, Optional ByVal enableLigId As Boolean = True, Optional ByVal enableObjId As Boolean = True)
+    Public Sub New(ByVal liegId As String, ByVal objId As String, ByVal vom As String, ByVal bis As String, ByVal ereignis As String, ByVal prnr As String, ByVal datasource As TORTERIO.XMLStructure.TORTERIODataSource, Optional ByVal id As Integer = -1, Optional ByVal enableLigId As Boolean = True, Optional ByVal enableObjId As Boolean = True)
         MyBase.New()
         Me.InitializeComponent()
         m_datasource = datasource

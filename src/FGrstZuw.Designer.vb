@@ -20,17 +20,17 @@ Partial Class FGrstZuw
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim ISH_AlternatingRowsDefaultCellStyleDG1 As ISH.ISH_AlternatingRowsDefaultCellStyleDG = New ISH.ISH_AlternatingRowsDefaultCellStyleDG()
-        Dim DefaultTheme1 As ISH.ISH_Theming.Themes.DefaultTheme = New ISH.ISH_Theming.Themes.DefaultTheme()
-        Dim ISH_ColumnHeadersDefaultCellStyleDG1 As ISH.ISH_ColumnHeadersDefaultCellStyleDG = New ISH.ISH_ColumnHeadersDefaultCellStyleDG()
+        Dim TORTERIO_AlternatingRowsDefaultCellStyleDG1 As TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG = New TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG()
+        Dim DefaultTheme1 As TORTERIO.TORTERIO_Theming.Themes.DefaultTheme = New TORTERIO.TORTERIO_Theming.Themes.DefaultTheme()
+        Dim TORTERIO_ColumnHeadersDefaultCellStyleDG1 As TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG()
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Dim ISH_RowHeadersDefaultCellStyleDG1 As ISH.ISH_RowHeadersDefaultCellStyleDG = New ISH.ISH_RowHeadersDefaultCellStyleDG()
+        Dim TORTERIO_RowHeadersDefaultCellStyleDG1 As TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FGrstZuw))
         Me.panGRST = New System.Windows.Forms.Panel()
         Me.btnSave = New System.Windows.Forms.Button()
         Me.lnklblZuwGRST = New System.Windows.Forms.LinkLabel()
         Me.cmdClose = New System.Windows.Forms.Button()
-        Me.dgGrst = New ISH.ISH_DataGridView()
+        Me.dgGrst = New TORTERIO.TORTERIO_DataGridView()
         Me.BEZNAME = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.AutoId = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GEMNAME = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -152,11 +152,11 @@ Partial Class FGrstZuw
         '
         Me.dgGrst.AllowUserToDeleteRows = False
         Me.dgGrst.AllowUserToResizeRows = False
-        ISH_AlternatingRowsDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(CType(CType(245, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer))
-        ISH_AlternatingRowsDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(121, Byte), Integer), CType(CType(255, Byte), Integer))
-        ISH_AlternatingRowsDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
-        ISH_AlternatingRowsDefaultCellStyleDG1.Theme = DefaultTheme1
-        Me.dgGrst.AlternatingRowsDefaultCellStyle = ISH_AlternatingRowsDefaultCellStyleDG1
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(CType(CType(245, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(246, Byte), Integer))
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(121, Byte), Integer), CType(CType(255, Byte), Integer))
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.Theme = DefaultTheme1
+        Me.dgGrst.AlternatingRowsDefaultCellStyle = TORTERIO_AlternatingRowsDefaultCellStyleDG1
         Me.dgGrst.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -165,16 +165,16 @@ Partial Class FGrstZuw
         Me.dgGrst.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgGrst.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.dgGrst.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        ISH_ColumnHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_ColumnHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(242, Byte), Integer))
-        ISH_ColumnHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        ISH_ColumnHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(31, Byte), Integer), CType(CType(32, Byte), Integer))
-        ISH_ColumnHeadersDefaultCellStyleDG1.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
-        ISH_ColumnHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(242, Byte), Integer))
-        ISH_ColumnHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(31, Byte), Integer), CType(CType(32, Byte), Integer))
-        ISH_ColumnHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
-        ISH_ColumnHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dgGrst.ColumnHeadersDefaultCellStyle = ISH_ColumnHeadersDefaultCellStyleDG1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(242, Byte), Integer))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(31, Byte), Integer), CType(CType(32, Byte), Integer))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(241, Byte), Integer), CType(CType(242, Byte), Integer))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(31, Byte), Integer), CType(CType(32, Byte), Integer))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGrst.ColumnHeadersDefaultCellStyle = TORTERIO_ColumnHeadersDefaultCellStyleDG1
         Me.dgGrst.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGrst.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.BEZNAME, Me.AutoId, Me.GEMNAME, Me.KGBEZ, Me.KGNR, Me.colBEZGEM, Me.colKGKG, Me.eznr, Me.gstnr, Me.AbschnittAnz, Me.sumflaeche, Me.Eigentuemer, Me.colBemerkung, Me.colInVerkauf, Me.colInVerkaufData, Me.manuell, Me.LiegID_man, Me.Widmung1, Me.Fläche1, Me.Widmung2, Me.Fläche2, Me.Widmung3, Me.Bebaut, Me.BebauteFläche, Me.REK, Me.BPlan, Me.maxGFZ, Me.Bemerkung1, Me.Bemerkung2})
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -192,15 +192,15 @@ Partial Class FGrstZuw
         Me.dgGrst.MultiSelect = False
         Me.dgGrst.Name = "dgGrst"
         Me.dgGrst.ReadOnly = True
-        ISH_RowHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_RowHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_RowHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(31, Byte), Integer), CType(CType(32, Byte), Integer))
-        ISH_RowHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(121, Byte), Integer), CType(CType(255, Byte), Integer))
-        ISH_RowHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
-        ISH_RowHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.dgGrst.RowHeadersDefaultCellStyle = ISH_RowHeadersDefaultCellStyleDG1
+        TORTERIO_RowHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_RowHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_RowHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(31, Byte), Integer), CType(CType(32, Byte), Integer))
+        TORTERIO_RowHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(121, Byte), Integer), CType(CType(255, Byte), Integer))
+        TORTERIO_RowHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
+        TORTERIO_RowHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGrst.RowHeadersDefaultCellStyle = TORTERIO_RowHeadersDefaultCellStyleDG1
         Me.dgGrst.RowHeadersVisible = False
         Me.dgGrst.RowHeadersWidth = 25
         Me.dgGrst.RowTemplate.Height = 24
@@ -804,7 +804,7 @@ Partial Class FGrstZuw
 
     End Sub
     Friend WithEvents panGRST As System.Windows.Forms.Panel
-    Friend WithEvents dgGrst As ISH.ISH_DataGridView
+    Friend WithEvents dgGrst As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents lblGrstZugewCap As System.Windows.Forms.Label
     Friend WithEvents cmdClose As System.Windows.Forms.Button
     Friend WithEvents lnklblZuwGRST As System.Windows.Forms.LinkLabel

@@ -1,21 +1,21 @@
 Imports System.Data.Common
-Imports ISH.XMLStructure
-Imports ISH.BLL
-Imports ISH
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.BLL
+Imports TORTERIO
 Imports GarlaRen.ZuweisungsGRST
 Imports AltaroSecurity.LROOESecurity
 Imports AltaroSecurity.LROOESecurityExtension
 Imports AltaroSecurity.ws_Security
 Public Class FGrstZuw
     
-    Private m_Datasource As ISH.XMLStructure.ISHDataSource
+    Private m_Datasource As TORTERIO.XMLStructure.TORTERIODataSource
     Private m_LiegId As String
     Private m_ZuwGRST As ZuwGRST
     Private m_GRSTNr As String
     Private m_KGNr As String
     Private m_EZNr As String
     Private m_RowIndex As Integer
-    Private m_SecPolicy As AltaroSecurity.LROOESecurity.LROOESecurityPolicy
+    Private m_SecPolicy As LROOESecurityPolicy
     Private dt As DataTable
     Private dt_manuell As DataTable
 
@@ -40,7 +40,7 @@ Public Class FGrstZuw
             Me.Close()
         End If
     End Sub
-    Public Sub New(ByVal datasource As ISH.XMLStructure.ISHDataSource)
+    Public Sub New(ByVal datasource As TORTERIO.XMLStructure.TORTERIODataSource)
 
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -237,7 +237,7 @@ Public Class FGrstZuw
     End Sub
 
     Private Sub lnklblZuwGRST_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblZuwGRST.LinkClicked
-        Dim SecPolicy As AltaroSecurity.LROOESecurity.LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicy("Liegenschaftsmanagement")
+        Dim SecPolicy As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicy("Liegenschaftsmanagement")
         ' Assigning parcels requires a project-dependent group level of 200 or lower, or a global
         ' level of 100 or lower combined with write access.
         If LROOESecurityProvider.GetInheritedSecPolicyProjectDependend("Liegenschaftsmanagement", Me.m_LiegId).GroupLevel <= 200 Or (SecPolicy.GroupLevel <= 100 And SecPolicy.AllowWrite = True) Then

@@ -11,10 +11,10 @@ Public Class FVerantwortlicher
     Dim m_ObjID As String
     Dim m_listOBJIDs As New List(Of String)
     Dim m_dt As DataTable
-    Dim m_sec As DRARALIOSecurityPolicy
+    Dim m_sec As LROOESecurityPolicy
     Dim m_DialogResult As DialogResult = DialogResult.Cancel
 
-    Public Sub New(ByVal ds As TORTERIO.XMLStructure.TORTERIODataSource, ByVal LiegID As String, ByVal ObjID As String, ByVal secpolicy As DRARALIOSecurityPolicy)
+    Public Sub New(ByVal ds As TORTERIO.XMLStructure.TORTERIODataSource, ByVal LiegID As String, ByVal ObjID As String, ByVal secpolicy As LROOESecurityPolicy)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()

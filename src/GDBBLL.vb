@@ -1,4 +1,4 @@
-Imports ISH_Localization.Localization
+Imports TORTERIO_Localization.Localization
 Imports System.Collections.Generic
 Imports System.Linq
 Imports System.Text.RegularExpressions

@@ -1,5 +1,5 @@
 Imports System.Data.Common
-Imports ISH.XMLStructure
+Imports TORTERIO.XMLStructure
 Imports LROOESecure
 
 ''' <summary>
@@ -13,7 +13,7 @@ Imports LROOESecure
 
 Public Class GDBView
 
-    Private m_dslrooe As ISHDataSource
+    Private m_dslrooe As TORTERIODataSource
     Private m_objektId As String
     Private m_EnBereichId As Integer
     Private m_UEnBereichId As String
@@ -44,7 +44,7 @@ Public Class GDBView
     ''' <param name="UEnBereichId"></param>
     ''' <param name="dslrooe"></param>
     ''' <remarks></remarks>
-    Public Sub New(ByVal objektId As String, ByVal EnBereichId As Integer, ByVal UEnBereichId As String, ByVal dslrooe As ISHDataSource)
+    Public Sub New(ByVal objektId As String, ByVal EnBereichId As Integer, ByVal UEnBereichId As String, ByVal dslrooe As TORTERIODataSource)
 
         ' This call is required by the Windows Form Designer.
         Call InitializeComponent()

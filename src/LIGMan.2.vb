@@ -1,10 +1,10 @@
 Imports TORTERIO.BLL
-Imports TORTERIO.RKVView.BLL.DRARALIO.DataAccess
-Imports TORTERIO.RKVView.BLL.DRARALIO.Fesseln
+Imports TORTERIO.RKVView.BLL.LROOE.DataAccess
+Imports TORTERIO.RKVView.BLL.LROOE.Fesseln
 Imports TORTERIO.Tools
 Imports TORTERIO.XMLStructure
 Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
-Imports TORTERIOClientDRARALIO
+Imports TORTERIOClientLROOE
 Imports GarlaRen.Liegenschaftsmanagement
 Imports PMRuntime.PMSecurity
 Imports System.ComponentModel
@@ -15,19 +15,19 @@ Imports TORTERIO.LogHandler
 Imports TORTERIO.PropertyService
 Imports TORTERIO_Localization.My.Resources
 Imports TORTERIO.PlugInLib
-Imports TORTERIO.RKVView.BLL.DRARALIO.Views.FMWPF
+Imports TORTERIO.RKVView.BLL.LROOE.Views.FMWPF
 
 Partial Public Class LIGMan
     Inherits TORTERIO.PlugInLib.AbstractPlugInUC
     Private m_EventsEnabled As Boolean = True
     Private m_ReportFormSize As New Size(0, 0)
     Private m_ListSelLiegIDs As New List(Of String)
-    Private m_ReportWindows As New Dictionary(Of Guid, TORTERIO.BLL.DRARALIO.FReports)
+    Private m_ReportWindows As New Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports)
 
     Public Sub New()
         InitializeComponent()
         ' Sicherheitseinstellungen laden
-        m_SecPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicy(ProvidedName)
+        m_SecPolicy = LROOESecurityProvider.GetInheritedSecPolicy(ProvidedName)
         hlp.InitializeHelpNamespaceFromType(GetType(LIGMan))
         m_PManager = PlugInManager
         TORTERIO.RKVView.CommonUIControls.Tools.DataGridViewServiceProvider.Register(dgLIG)
@@ -202,14 +202,14 @@ Partial Public Class LIGMan
 
     Public Overrides Sub SelectedGraphElementsChanged(Elements As TORTERIO.TORTERIOCollections.TORTERIOHashArrayList)
         If Elements IsNot Nothing AndAlso Elements.Count = 1 Then
-            Dim selObj As ISHGBase = DirectCast(Elements(0), ISHGBase)
+            Dim selObj As TORTERIOGBase = DirectCast(Elements(0), TORTERIOGBase)
             ' Only six-digit IDs or a "P" followed by five digits open a property; any other
             ' selected element leaves the current view unchanged.
             If selObj.RKVId <> String.Empty AndAlso (selObj.RKVId Like "######" OrElse selObj.RKVId Like "P#####") Then
                 ' The editor is replaced only while the list is shown, nothing is shown yet, or
                 ' the open editor has no unsaved changes, so a new selection never discards edits.
                 If m_LastActivePanel = "dglig" OrElse m_LastActivePanel = String.Empty OrElse (m_LastActivePanel = "liegbearbeitung" AndAlso Not m_LiegBearbeitung.Dirty) Then
-                    Dim secpolicy As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, selObj.RKVId)
+                    Dim secpolicy As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, selObj.RKVId)
                     ' Group levels up to 100 skip the per-property read check; the same threshold
                     ' is used for the list and the sort menu.
                     If m_SecPolicy.GroupLevel <= 100 OrElse secpolicy.AllowRead Then
@@ -265,7 +265,7 @@ Partial Public Class LIGMan
             For Each dRow As DataRow In dt.Rows
                 Try
                     'Prüfen, ob Rechte auf Grundstück bestehen
-                    Dim secpolicy As DRARALIOSecurityPolicy = CType(DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, dRow("LIEGID")), DRARALIOSecurityPolicy)
+                    Dim secpolicy As LROOESecurityPolicy = CType(LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, dRow("LIEGID")), LROOESecurityPolicy)
 
                     If Not secpolicy.AllowRead Then
                         todeleteItems.Add(dRow)

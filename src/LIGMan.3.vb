@@ -26,7 +26,7 @@ Partial Public Class LIGMan
                     ' project policy for this property with group level 200 or lower.
                     If (m_SecPolicy.GroupLevel <= 100 And m_SecPolicy.AllowWrite) Then
                         UpdateGRSTRow(e.RowIndex)
-                    ElseIf DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(Me.GetType().FullName, LIEGID).GroupLevel <= 200 Then
+                    ElseIf LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(Me.GetType().FullName, LIEGID).GroupLevel <= 200 Then
                         UpdateGRSTRow(e.RowIndex)
                     End If
                 Case colDorisLnk.Name
@@ -59,7 +59,7 @@ Partial Public Class LIGMan
 
                     If (m_SecPolicy.GroupLevel <= 100 And m_SecPolicy.AllowWrite) Then
                         ShowLigAnVerkaufAusw(e.RowIndex)
-                    ElseIf DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(Me.ProvidedName, LIEGID).GroupLevel <= 200 Then
+                    ElseIf LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(Me.ProvidedName, LIEGID).GroupLevel <= 200 Then
                         ShowLigAnVerkaufAusw(e.RowIndex)
                     Else
                         MsgBox(My.Resources.msgRights2Low, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
@@ -195,7 +195,7 @@ Partial Public Class LIGMan
             Dim liegid As String = dgLIG.Rows(e.RowIndex).Cells(colLigID.Name).Value
             ' The menu only opens with write access from the inherited project policy for this
             ' property, or with group level 100 or lower plus AllowWrite.
-            If DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(Me.ProvidedName, liegid).AllowWrite OrElse (m_SecPolicy.GroupLevel <= 100 AndAlso m_SecPolicy.AllowWrite) Then
+            If LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(Me.ProvidedName, liegid).AllowWrite OrElse (m_SecPolicy.GroupLevel <= 100 AndAlso m_SecPolicy.AllowWrite) Then
                 cmnuLieg.Tag = e.RowIndex
                 ' e.Y is relative to the clicked header cell, so the row's top edge is added to
                 ' place the menu in grid coordinates.

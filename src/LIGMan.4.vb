@@ -1,12 +1,12 @@
-Imports ISH.Plugin.LIGMGMT.SecurityExtension
-Imports ISH.PlugInLib
+Imports TORTERIO.Plugin.LIGMGMT.SecurityExtension
+Imports TORTERIO.PlugInLib
 Imports GarlaRen.LiegtMgmt
-Imports ISH.BLL.Common
-Imports ISH.BLL.Common.Logging
-Imports ISH.BLL.Reporting
-Imports ISH.BLL.LROOE
-Imports ISH.Plugin.LigMgmt
-Imports ISH.WINBLL
+Imports TORTERIO.BLL.Common
+Imports TORTERIO.BLL.Common.Logging
+Imports TORTERIO.BLL.Reporting
+Imports TORTERIO.BLL.LROOE
+Imports TORTERIO.Plugin.LigMgmt
+Imports TORTERIO.WINBLL
 
 Partial Public Class LIGMan
 	Inherits AbstractPlugInUC
@@ -29,7 +29,7 @@ Partial Public Class LIGMan
 
 #End Region
 
-	Public Overrides Sub GraphDocChanged(GraphDoc As ISH.ISH2DEngine.ISHDocuments.ISHGDocument)
+	Public Overrides Sub GraphDocChanged(GraphDoc As TORTERIO.TORTERIO2DEngine.TORTERIODocuments.TORTERIOGDocument)
 
 	End Sub
 
@@ -37,7 +37,7 @@ Partial Public Class LIGMan
 
 	End Sub
 
-	Public Overrides Function InitializePlugIn(GraphDoc As ISH.ISH2DEngine.ISHDocuments.ISHGDocument, CurrXMLDoc As ISH.XMLStructure.XMLDocument.XMLDoc) As Boolean
+	Public Overrides Function InitializePlugIn(GraphDoc As TORTERIO.TORTERIO2DEngine.TORTERIODocuments.TORTERIOGDocument, CurrXMLDoc As TORTERIO.XMLStructure.XMLDocument.XMLDoc) As Boolean
 
 	End Function
 
@@ -45,7 +45,7 @@ Partial Public Class LIGMan
 		Return True
 	End Function
 
-	Public Overrides Sub XMLDocChanged(CurrXMLDoc As ISH.XMLStructure.XMLDocument.XMLDoc)
+	Public Overrides Sub XMLDocChanged(CurrXMLDoc As TORTERIO.XMLStructure.XMLDocument.XMLDoc)
 		'Schickt IDs der in der DataGridView angezeigten IDs an die Console (--> UserSelection)
 		If Not dgLIG.DataSource Is Nothing Then
 			Me.PublishInfo(CType(dgLIG.DataSource, System.Data.DataTable))
@@ -433,8 +433,8 @@ Partial Public Class LIGMan
 
 			If LigIDs <> String.Empty Then
 				Dim TempPfad As String = PlugInManager.ReportsPath
-				Dim nrptform2 As New FReports(TempPfad, "LIEG", selRKVIDs, m_datasource.Connection, sAreaName, LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.SINGLEWINDOW, EnumReportAusgabe.REPVIEW)
-				nrptform2.Filter = FReports.FilterScope.LIEGENSCHAFTID
+				Dim nrptform2 As New TORTERIO.BLL.LROOE.FReports(TempPfad, "LIEG", selRKVIDs, m_datasource.Connection, sAreaName, LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.SINGLEWINDOW, EnumReportAusgabe.REPVIEW)
+				nrptform2.Filter = TORTERIO.BLL.LROOE.FReports.FilterScope.LIEGENSCHAFTID
 
 				AddHandler nrptform2.FormClosing, AddressOf ReportFormClosing
 				AddHandler nrptform2.ArrangeReportWindows, AddressOf ArrangeReportWindows
@@ -469,7 +469,7 @@ Partial Public Class LIGMan
 	'Wird eine Reportform geschlossen
 	Private Sub ReportFormClosing(sender As Object, e As FormClosingEventArgs)
 		Try
-			Dim nrptform2 As FReports = sender
+			Dim nrptform2 As TORTERIO.BLL.LROOE.FReports = sender
 			Dim fiden As Guid = nrptform2.ID
 			If m_ReportWindows.ContainsKey(fiden) AndAlso nrptform2.Tag <> "IGNORE" Then
 
@@ -484,7 +484,7 @@ Partial Public Class LIGMan
 	Private Sub CloseAllReportWindows()
 		Try
 			'Alle Reportfenster schließen
-			For Each f2 As FReports In m_ReportWindows.Values
+			For Each f2 As TORTERIO.BLL.LROOE.FReports In m_ReportWindows.Values
 
 				f2.Tag = "IGNORE"
 				f2.Close()
@@ -503,7 +503,7 @@ Partial Public Class LIGMan
 		Dim FloorIds As String() = ObjectKeyProvider.GetFloorIds_FromROOMs_SQLIn().Split(CChar(","))
 		Dim RKVIds As String = ObjectKeyProvider.GetRKVIds_FromCurrentSel_SQLIn("NETTOFLAECHE")
 
-		For Each k As FReports In Me.m_ReportWindows.Values
+		For Each k As TORTERIO.BLL.LROOE.FReports In Me.m_ReportWindows.Values
 			k.SelectedObjects = RKVIds
 			k.ObjectList = FloorIds
 		Next
@@ -512,7 +512,7 @@ Partial Public Class LIGMan
 
 	'Ordnet alle Reportfenster nebeneinander auf dem Bildschirm an
 	Private Sub ArrangeReportWindows(sender As Object, e As EventArgs)
-		Dim scr As Screen = Screen.FromHandle(CType(sender, FReports).Handle)
+		Dim scr As Screen = Screen.FromHandle(CType(sender, TORTERIO.BLL.LROOE.FReports).Handle)
 		Dim repWidth As Integer
 		Dim pos As Integer
 		repWidth = CInt(scr.WorkingArea.Width / m_ReportWindows.Count)

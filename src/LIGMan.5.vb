@@ -1,17 +1,17 @@
 Imports TORTERIOClaims.TORTERIO.Common
 Imports TORTERIO.Localization.My.Resources
-Imports ISHDMSInterface.TORTERIO.DMS
+Imports TORTERIODMSInterface.TORTERIO.DMS
 Imports TORTERIO.PlugInLib
 Imports TORTERIO.XMLStructure.Reporting
 Imports TORTERIO.BLL.OOEGKK
 Imports TORTERIO.BLL.SVSBeratung
-Imports TORTERIO.BLL.DRARALIO
+Imports TORTERIO.BLL.LROOE
 Imports TORTERIO.BLL.Reporting
 Imports TORTERIO.CommonControls
 Imports TORTERIO.XMLStructure
 Imports Secure.Common
 Imports TORTERIO.BLL.RKVMappings
-Imports ISHRKV.TORTERIO.RKV
+Imports TORTERIORKV.TORTERIO.RKV
 Imports LIGBLLNS = TORTERIO.BLL.LIG
 Imports LIGMODELNS = TORTERIO.Model.LIG
 

@@ -1,34 +1,34 @@
-Imports ISH.Win.Controls
-Imports FM = ISH.BLL.FMCommon
-Imports FMLIG = ISH.BLL.FMLiegenschaftsLayer
-Imports WebNum = ISH.BLL.RunningInWebservice
+Imports TORTERIO.Win.Controls
+Imports FM = TORTERIO.BLL.FMCommon
+Imports FMLIG = TORTERIO.BLL.FMLiegenschaftsLayer
+Imports WebNum = TORTERIO.BLL.RunningInWebservice
 Imports System.Security.AccessControl
 Imports System.Security.Principal
-Imports ISH.ISHGeometrics
-Imports ISH.DAL
-Imports ISH.Win.TreeView
-Imports ISH.Win.Docking
-Imports ISH.BLL.UniversHelper
-Imports ISH.Win.MessageBox
-Imports ISH.BLL.LROOE
-Imports ISH.BLL.Report
-Imports ISH.BLL.Base
-Imports ISH.BLL
-Imports MDI = ISH.Win.MDI
-Imports ISH.BLL.FMLocalization
-Imports FMDate = ISH.Utilites.DateAndTimeFunctions
-Imports FMVertrag = ISH.BLL.FMVertragLayer
-Imports ISH.BLL.Plugin
+Imports TORTERIO.TORTERIOGeometrics
+Imports TORTERIO.DAL
+Imports TORTERIO.Win.TreeView
+Imports TORTERIO.Win.Docking
+Imports TORTERIO.BLL.UniversHelper
+Imports TORTERIO.Win.MessageBox
+Imports TORTERIO.BLL.LROOE
+Imports TORTERIO.BLL.Report
+Imports TORTERIO.BLL.Base
+Imports TORTERIO.BLL
+Imports MDI = TORTERIO.Win.MDI
+Imports TORTERIO.BLL.FMLocalization
+Imports FMDate = TORTERIO.Utilites.DateAndTimeFunctions
+Imports FMVertrag = TORTERIO.BLL.FMVertragLayer
+Imports TORTERIO.BLL.Plugin
 Imports System.Security.Cryptography
 Imports System.IO
-Imports ISH.Win.Forms
-Imports ISH.Win
-Imports ISH.Utilites.Extension
+Imports TORTERIO.Win.Forms
+Imports TORTERIO.Win
+Imports TORTERIO.Utilites.Extension
 Imports System.IO.Compression
-Imports ISH.BLL.FMWebPlan
+Imports TORTERIO.BLL.FMWebPlan
 
 Partial Public Class LIGMan
-    Inherits ISH.PlugInLib.AbstractPlugInUC
+    Inherits TORTERIO.PlugInLib.AbstractPlugInUC
 
 
 #Region "Universe"
@@ -41,7 +41,7 @@ Partial Public Class LIGMan
     ''' Adjusts report data before printing or export, choosing the work by report type, report name
     ''' and dataset name. Word and Excel exports write files and never set e.UpdatedData.
     ''' </summary>
-    Private Sub UpdateReportDataset(ByVal sender As Object, ByVal e As ISH.BLL.LROOE.UpdateReportDataSetEventArgs)
+    Private Sub UpdateReportDataset(ByVal sender As Object, ByVal e As TORTERIO.BLL.LROOE.UpdateReportDataSetEventArgs)
         Try
             If e.ReportType = UpdateReportDataSetEventArgs.ReportTypes.Word Then
                 Using ds As DataSet = FMLIG.GetLigUniverse(m_datasource, GetLigIDsForReport())
@@ -366,13 +366,13 @@ Partial Public Class LIGMan
                         If objDtLogos.Rows.Count > 0 Then
 
                             'logo ausgeben 
-                            Dim _doc As ISH.BLL.Documents.Document = ISH.BLL.Documents.DocumentHelper.LoadDocument(objDtLogos.Rows(0)("id"), m_datasource)
+                            Dim _doc As TORTERIO.BLL.Documents.Document = TORTERIO.BLL.Documents.DocumentHelper.LoadDocument(objDtLogos.Rows(0)("id"), m_datasource)
                             ' A document with stored data is written to a temporary file whose
                             ' GUID name keeps rows apart. Otherwise the stored file path is
                             ' referenced directly. This branch does not add logo0, so the dataset
                             ' must already contain that column.
                             If Not _doc.Data Is Nothing Then
-                                Dim filepath As String = ISH.Utilites.Info.TempFolder
+                                Dim filepath As String = TORTERIO.Utilites.Info.TempFolder
                                 filepath = IO.Path.Combine(filepath, System.Guid.NewGuid.ToString & IO.Path.GetExtension(_doc.DestFile))
                                 _doc.Save(filepath)
                                 Dim docpath As String = "file:///" & filepath
@@ -409,8 +409,8 @@ Partial Public Class LIGMan
                             dr("aktuelleMiete") = 0
                             dr("MieteProM2") = 0
                         Else
-                            dr("aktuelleMiete") = CDbl(ISH.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")))
-                            dr("MieteProM2") = CDbl(ISH.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")) / dr("MietflaecheMV"))
+                            dr("aktuelleMiete") = CDbl(TORTERIO.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")))
+                            dr("MieteProM2") = CDbl(TORTERIO.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")) / dr("MietflaecheMV"))
                         End If
 
                     Next
@@ -461,7 +461,7 @@ Partial Public Class LIGMan
                     _deleterows = New ArrayList
                     For Each dr As DataRow In dtOrg.Rows
                         Try
-                            If Not ISH.BLL.LROOE.LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, dr("LIEGID")).AllowRead Then
+                            If Not TORTERIO.BLL.LROOE.LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, dr("LIEGID")).AllowRead Then
                                 _deleterows.Add(dr)
                             End If
                         Catch ex As Exception
@@ -490,7 +490,7 @@ Partial Public Class LIGMan
                         ' X and Y as the point.
                         If Not IsDBNull(dr("PLAN_ID")) Then
                             Dim planid As Guid = dr("PLAN_ID")
-                            Dim iPoint As New ISHPoint(dr("X"), dr("Y"))
+                            Dim iPoint As New TORTERIOPoint(dr("X"), dr("Y"))
                             ' Worked numbers: 330 / 670 ≈ 0.4925, so the overview scale is 8 *
                             ' 0.4925 ≈ 3.94. The overview width is 1400 * 3.94 / 8 ≈ 689.6 pixels,
                             ' which is the target ratio applied to the 1400 pixel height.
@@ -553,7 +553,7 @@ Partial Public Class LIGMan
         Catch ex As Exception
             ' Any exception from any branch ends here. e.UpdatedData keeps whatever was assigned
             ' before the failure, e.g. the plain copy in the PC inventory branch.
-            ISH.LogHandler.ShowError(GetType(LIGMan), "Fehler beim Report!" & ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LIGMan), "Fehler beim Report!" & ex.Message, ex)
         End Try
     End Sub
 #End Region

@@ -1,14 +1,14 @@
-Imports ISH
-Imports ISH.BLL
+Imports TORTERIO
+Imports TORTERIO.BLL
 Imports CommonUIControls
-Imports ISH.XMLStructure
-Imports ISH.PlugInLib
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.PlugInLib
 Imports RKVView.BLL
-Imports ISH.BLL.FMWPFLayer
+Imports TORTERIO.BLL.FMWPFLayer
 Imports CommonUIControls.WPF_Content
-Imports ISH.ISHGlobal
-Imports ISH.ISH2DEngine
-Imports ISH.ISH2DEngine.ISHGraphObjects
+Imports TORTERIO.TORTERIOGlobal
+Imports TORTERIO.TORTERIO2DEngine
+Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
 
 Partial Public Class LIGMan
     Inherits AbstractPlugInUC
@@ -21,7 +21,7 @@ Partial Public Class LIGMan
             ' every project link a second time.
             If (MsgBox("Wollen Sie die Liegenschaftsgruppen anlegen?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes) Then
 
-                Dim V_datasource As XMLStructure.ISHDataSource = Me.m_datasource
+                Dim V_datasource As XMLStructure.TORTERIODataSource = Me.m_datasource
 
                 Dim insupmgrgroups As InsertUpateManager
                 Dim sql As String = "select * from t_liegenschaft"
@@ -166,7 +166,7 @@ Partial Public Class LIGMan
 
     End Sub
 
-    Private Sub ZALMETROAnlegenGrundstückeToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles ZALMETROAnlegenGrundstückeToolStripMenuItem.Click
+    Private Sub GKOOEAnlegenGrundstückeToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles GKOOEAnlegenGrundstückeToolStripMenuItem.Click
         Try
             ' Opened non-modal, so the list stays usable while parcels are created.
             Dim YOYO As New FGrundstueckeAnlegen(m_datasource)
@@ -214,10 +214,10 @@ Partial Public Class LIGMan
                 Dim kgnr As String = dt.Rows(0)("kgnr")
                 Dim gstnr As String = dt.Rows(0)("gstnr")
 
-                Dim gd As ISHDocuments.ISHGDocument = XMLStructure.XMLDocument.XMLDoc.CurrentXMLDoc.GraphDoc
+                Dim gd As TORTERIODocuments.TORTERIOGDocument = XMLStructure.XMLDocument.XMLDoc.CurrentXMLDoc.GraphDoc
 
-                For Each ul As ISHGraphObjects.ISHGBase In gd.GraphObjects
-                    Dim curNode As ISHGraphNode = CType(ul.AttachedObjects(), ISHGraphNode)
+                For Each ul As TORTERIOGraphObjects.TORTERIOGBase In gd.GraphObjects
+                    Dim curNode As TORTERIOGraphNode = CType(ul.AttachedObjects(), TORTERIOGraphNode)
                     ' Both keys are checked first, so graph objects without KG or GNR are skipped
                     ' rather than raising on lookup.
                     If (Not curNode Is Nothing) AndAlso (curNode.ThemeFieldValColl.ContainsKey("KG")) AndAlso (curNode.ThemeFieldValColl.ContainsKey("GNR")) Then

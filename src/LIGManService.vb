@@ -1,32 +1,32 @@
-Imports ISH.XMLStructure.Base
-Imports ISH.XMLStructure
-Imports ISH.PlugInLib
-Imports ISH.XMLStructure.XMLDocument
-Imports ISH.XMLStructure.XMLProject
+Imports TORTERIO.XMLStructure.Base
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.PlugInLib
+Imports TORTERIO.XMLStructure.XMLDocument
+Imports TORTERIO.XMLStructure.XMLProject
 Imports GarlaRen.Liegenschaftsmanagement
-Imports ISH.ISH2DEngine.ISHDocuments
-Imports ISH.ISH2DEngine.ISHGraphObjects
-Imports ISH.ISH2DEngine.Common
+Imports TORTERIO.TORTERIO2DEngine.TORTERIODocuments
+Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
+Imports TORTERIO.TORTERIO2DEngine.Common
 
 <PlugInInfo("Liegenschaftsmanagement_Service", False, "Liegenschaftsmanagement_Service", True, "xxxxxxx"), _
   SecurityInfo({"Liegenschaftsmanagement"})> _
 Public Class LIGManService
-    Implements ISH.PlugInLib.IPlugIn
+    Implements TORTERIO.PlugInLib.IPlugIn
 
 
     Private m_DataProvider As LIGDataProvider
 
     ' current project's datasource
-    Private m_DataSource As ISHDataSource
+    Private m_DataSource As TORTERIODataSource
 
     ' default constructor
     Public Sub New()
         ' The provider is registered only if a project with a default data source is active when
         ' the host creates this instance. Otherwise m_DataProvider stays Nothing, and
         ' XMLDocChanged does nothing for the life of the instance.
-        If Not ISH.XMLStructure.XMLProject.ActiveProject Is Nothing Then
+        If Not TORTERIO.XMLStructure.XMLProject.ActiveProject Is Nothing Then
             ' register project's datasource
-            m_DataSource = ISH.XMLStructure.XMLProject.ActiveProject.DefaultDataSource
+            m_DataSource = TORTERIO.XMLStructure.XMLProject.ActiveProject.DefaultDataSource
             If Not m_DataSource Is Nothing Then
                 RegisterProvider()
             End If
@@ -39,7 +39,7 @@ Public Class LIGManService
         ' The provider is bound to the data source captured in the constructor, so a project
         ' opened later is not picked up by this instance.
         m_DataProvider = New LIGDataProvider(m_DataSource)
-        With ISH.PlugInLib.PlugInManager.Instance
+        With TORTERIO.PlugInLib.PlugInManager.Instance
             ' An existing entry with the same name is overwritten instead of added again, so a
             ' second instance does not fail on a duplicate key. The most recently registered
             ' provider wins.
@@ -52,7 +52,7 @@ Public Class LIGManService
     End Sub
 
     ' refreshes the lists of available elements
-    Public Sub XMLDocChanged(ByVal CurrXMLDoc As ISH.XMLStructure.XMLDocument.XMLDoc) Implements ISH.PlugInLib.IPlugIn.XMLDocChanged
+    Public Sub XMLDocChanged(ByVal CurrXMLDoc As TORTERIO.XMLStructure.XMLDocument.XMLDoc) Implements TORTERIO.PlugInLib.IPlugIn.XMLDocChanged
         ' Errors are only logged, so a failed publish does not interrupt the host while it
         ' switches documents.
         Try
@@ -60,61 +60,61 @@ Public Class LIGManService
                 m_DataProvider.PublishAll(CurrXMLDoc)
             End If
         Catch ex As Exception
-            ISH.LogHandler.LogError(GetType(LIGManService), "Error in XMLDocChanged.", ex)
+            TORTERIO.LogHandler.LogError(GetType(LIGManService), "Error in XMLDocChanged.", ex)
         End Try
     End Sub
 
-    Public Sub CollectedDataChanged(ByVal sender As Object) Implements ISH.PlugInLib.IPlugIn.CollectedDataChanged
+    Public Sub CollectedDataChanged(ByVal sender As Object) Implements TORTERIO.PlugInLib.IPlugIn.CollectedDataChanged
 
     End Sub
 
-    Public Property ContainerForm() As System.Windows.Forms.Form Implements ISH.PlugInLib.IPlugIn.ContainerForm
+    Public Property ContainerForm() As System.Windows.Forms.Form Implements TORTERIO.PlugInLib.IPlugIn.ContainerForm
 
-    Public Property ContainerFormMenu() As System.Windows.Forms.MenuStrip Implements ISH.PlugInLib.IPlugIn.ContainerFormMenu
+    Public Property ContainerFormMenu() As System.Windows.Forms.MenuStrip Implements TORTERIO.PlugInLib.IPlugIn.ContainerFormMenu
 
-    Public Property DockingForm() As WeifenLuo.WinFormsUI.Docking.IDockContent Implements ISH.PlugInLib.IPlugIn.DockingForm
+    Public Property DockingForm() As WeifenLuo.WinFormsUI.Docking.IDockContent Implements TORTERIO.PlugInLib.IPlugIn.DockingForm
 
-    Public Sub GraphDocChanged(ByVal GraphDoc As ISH.ISH2DEngine.ISHDocuments.ISHGDocument) Implements ISH.PlugInLib.IPlugIn.GraphDocChanged
-
-    End Sub
-
-    Public Sub InitializeContainerForm() Implements ISH.PlugInLib.IPlugIn.InitializeContainerForm
+    Public Sub GraphDocChanged(ByVal GraphDoc As TORTERIO.TORTERIO2DEngine.TORTERIODocuments.TORTERIOGDocument) Implements TORTERIO.PlugInLib.IPlugIn.GraphDocChanged
 
     End Sub
 
-    Public Function InitializePlugIn(ByVal GraphDoc As ISH.ISH2DEngine.ISHDocuments.ISHGDocument, ByVal CurrXMLDoc As ISH.XMLStructure.XMLDocument.XMLDoc) As Boolean Implements ISH.PlugInLib.IPlugIn.InitializePlugIn
+    Public Sub InitializeContainerForm() Implements TORTERIO.PlugInLib.IPlugIn.InitializeContainerForm
+
+    End Sub
+
+    Public Function InitializePlugIn(ByVal GraphDoc As TORTERIO.TORTERIO2DEngine.TORTERIODocuments.TORTERIOGDocument, ByVal CurrXMLDoc As TORTERIO.XMLStructure.XMLDocument.XMLDoc) As Boolean Implements TORTERIO.PlugInLib.IPlugIn.InitializePlugIn
 
     End Function
 
-    Public Event PlugInClosed As ISH.PlugInLib.PlugInClosedHandler Implements ISH.PlugInLib.IPlugIn.PlugInClosed
+    Public Event PlugInClosed As TORTERIO.PlugInLib.PlugInClosedHandler Implements TORTERIO.PlugInLib.IPlugIn.PlugInClosed
 
-    Public Event PlugInError As ISH.PlugInLib.PlugInErrorHandler Implements ISH.PlugInLib.IPlugIn.PlugInError
+    Public Event PlugInError As TORTERIO.PlugInLib.PlugInErrorHandler Implements TORTERIO.PlugInLib.IPlugIn.PlugInError
 
-    Public Property PlugInManager() As ISH.PlugInLib.PlugInManager Implements ISH.PlugInLib.IPlugIn.PlugInManager
+    Public Property PlugInManager() As TORTERIO.PlugInLib.PlugInManager Implements TORTERIO.PlugInLib.IPlugIn.PlugInManager
 
-    Public Sub PublishInformation(ByVal Receiver As String, ByVal Sender As String, ByVal Key As String, ByVal Data As Object) Implements ISH.PlugInLib.IPlugIn.PublishInformation
+    Public Sub PublishInformation(ByVal Receiver As String, ByVal Sender As String, ByVal Key As String, ByVal Data As Object) Implements TORTERIO.PlugInLib.IPlugIn.PublishInformation
 
     End Sub
 
-    Public Function QueryInformation(ByVal Key As String, ByVal Queried As String, ByVal sender As String) As Object Implements ISH.PlugInLib.IPlugIn.QueryInformation
+    Public Function QueryInformation(ByVal Key As String, ByVal Queried As String, ByVal sender As String) As Object Implements TORTERIO.PlugInLib.IPlugIn.QueryInformation
 
     End Function
 
-    Public Sub SelectedGraphElementsChanged(ByVal Elements As ISH.ISHCollections.ISHHashArrayList) Implements ISH.PlugInLib.IPlugIn.SelectedGraphElementsChanged
+    Public Sub SelectedGraphElementsChanged(ByVal Elements As TORTERIO.TORTERIOCollections.TORTERIOHashArrayList) Implements TORTERIO.PlugInLib.IPlugIn.SelectedGraphElementsChanged
 
     End Sub
 
-    Public Function ShutDownPlugIn() As Boolean Implements ISH.PlugInLib.IPlugIn.ShutDownPlugIn
+    Public Function ShutDownPlugIn() As Boolean Implements TORTERIO.PlugInLib.IPlugIn.ShutDownPlugIn
         ' This always agrees to shut down. The provider stays registered with the plug-in manager
         ' afterwards.
         Return True
     End Function
 
-    Public Sub UpgradeElementProperties(ByVal BaseElement As ISH.ISH2DEngine.ISHGraphObjects.ISHGBase, ByVal Values As ISH.XMLStructure.ISHTypeDescriptor) Implements ISH.PlugInLib.IPlugIn.UpgradeElementProperties
+    Public Sub UpgradeElementProperties(ByVal BaseElement As TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects.TORTERIOGBase, ByVal Values As TORTERIO.XMLStructure.TORTERIOTypeDescriptor) Implements TORTERIO.PlugInLib.IPlugIn.UpgradeElementProperties
 
     End Sub
 
-    Public Sub UpgradeTypeDescriptorBeforSelect(ByVal SelectedObject As ISH.XMLStructure.ISHTypeDescriptor) Implements ISH.PlugInLib.IPlugIn.UpgradeTypeDescriptorBeforSelect
+    Public Sub UpgradeTypeDescriptorBeforSelect(ByVal SelectedObject As TORTERIO.XMLStructure.TORTERIOTypeDescriptor) Implements TORTERIO.PlugInLib.IPlugIn.UpgradeTypeDescriptorBeforSelect
 
     End Sub
 

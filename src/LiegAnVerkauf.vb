@@ -27,7 +27,7 @@ Public Class LiegAnVerkauf
     Private m_ControlParsers As New Dictionary(Of String, IParser)
     Private m_RegisteredControls As New Dictionary(Of String, ControlValueChanged)
     Private m_errPro As New ErrorProvider
-    Private m_SecPolicy As DRARALIOSecurityPolicy
+    Private m_SecPolicy As LROOESecurityPolicy
 
 
     Public Property LiegId() As String
@@ -91,7 +91,7 @@ Public Class LiegAnVerkauf
         m_LiegMode = Mode
         m_DataSource = DataSource
         Me.txtWirEinAnVer.Text = WirEinheit
-        m_SecPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicy("Liegenschaftsmanagement")
+        m_SecPolicy = LROOESecurityProvider.GetInheritedSecPolicy("Liegenschaftsmanagement")
     End Sub
 
     Private Sub LiegBearbeitung_Load(sender As Object, e As EventArgs) Handles MyBase.Load

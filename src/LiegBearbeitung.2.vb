@@ -1,7 +1,7 @@
 Imports CommonUIControls
-Imports ISH.BLL
-Imports ISH.Interfaces
-Imports ISH.Core
+Imports TORTERIO.BLL
+Imports TORTERIO.Interfaces
+Imports TORTERIO.Core
 
 Partial Public Class LiegBearbeitung
     Inherits System.Windows.Forms.UserControl

@@ -1,20 +1,20 @@
-Imports ISH.Common.Localization
+Imports TORTERIO.Common.Localization
 Imports System.Collections.Generic
 Imports System.Windows.Forms
-Imports ISH.XMLStructure
-Imports ISH.ObjLib1
-Imports ISH.Common.UI
-Imports ISH.BLL
-Imports ISH.Parsers
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.ObjLib1
+Imports TORTERIO.Common.UI
+Imports TORTERIO.BLL
+Imports TORTERIO.Parsers
 Imports SecureStrings
 Imports Secure.Interface
 Imports TableEditor
-Imports ISH.References.CommonReferences
+Imports TORTERIO.References.CommonReferences
 Partial Public Class LiegBearbeitung
     Inherits System.Windows.Forms.UserControl
 
 #Region "Constructor"
-    Public Sub New(ByVal DataSource As ISHDataSource, ByVal LiegId As String, ByVal LiegTabId As Integer, ByVal EditMode As ModeEnum, ByVal PlanGroups As ArrayList)
+    Public Sub New(ByVal DataSource As TORTERIODataSource, ByVal LiegId As String, ByVal LiegTabId As Integer, ByVal EditMode As ModeEnum, ByVal PlanGroups As ArrayList)
         'This call is required by the Windows Form Designer.
         Try
             m_secPolAdresslisteSehen = LROOESecurityProvider.GetInheritedSecPolicy("AdresslisteSehen")
@@ -42,7 +42,7 @@ Partial Public Class LiegBearbeitung
             LoadComboKG()
             LoadComboKGNummer()
             OpenLookUpData()
-            If m_LiegMode = ModeEnum.Insert Then
+            If m_LiegMode = ModeEnum.Add Then
                 ' Insert mode proposes the next ID but leaves the field editable, so the user
                 ' can overwrite it.
                 txtLIEGID.Text = GetNewLiegId()
@@ -110,14 +110,14 @@ Partial Public Class LiegBearbeitung
 
             Try
                 Dim dictRows As New Dictionary(Of Integer, List(Of Control))
-                ISH.BLL.Localization.ISHResourceManager.SR.GroupControlsByTableRows(tpan1, tpan1, dictRows)
+                TORTERIO.BLL.Localization.TORTERIOResourceManager.SR.GroupControlsByTableRows(tpan1, tpan1, dictRows)
 
                 For Each ctrl As Control In lstAlleControls
                     ' The resource key is built per control, for example
                     ' "Liegenschaftsmanagement$Visible_txtPLZ". Only a value that parses to
                     ' False hides the control. A missing or unparseable value leaves it as it
                     ' is, and nothing is ever made visible here.
-                    Dim vis As Object = DirectCast(ISH.BLL.Localization.ISHResourceManager.SR, ISH.Localization.ResourceManager).GetResource("Liegenschaftsmanagement" + "$" + "Visible" + "_" + ctrl.Name)
+                    Dim vis As Object = DirectCast(TORTERIO.BLL.Localization.TORTERIOResourceManager.SR, TORTERIO.Localization.ResourceManager).GetResource("Liegenschaftsmanagement" + "$" + "Visible" + "_" + ctrl.Name)
 
                     Dim visib As Boolean = True
                     If Boolean.TryParse(CStr(vis), visib) Then
@@ -159,11 +159,11 @@ Partial Public Class LiegBearbeitung
                 tpan1.Height = tpan1.Height - iRowSumHeight
 
             Catch ex As Exception
-                ISH.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Ausblenden der Zeile" + vbNewLine + ex.Message, ex)
+                TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Ausblenden der Zeile" + vbNewLine + ex.Message, ex)
             End Try
 
         Catch expt As Exception
-            ISH.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Daten" + vbNewLine + expt.Message, expt)
+            TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Daten" + vbNewLine + expt.Message, expt)
         End Try
     End Sub
 
@@ -404,7 +404,7 @@ Partial Public Class LiegBearbeitung
 
     Public Sub LiegBearbeitung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The customer setting is compared in lower case.
-        Dim strCustomer As String = ISH.PropertyService.Get("RKVView.Costumer").ToLower
+        Dim strCustomer As String = TORTERIO.PropertyService.Get("RKVView.Costumer").ToLower
         ' The address list button and the address ID field are shown only for customer
         ' "zalsavex" with an address-list GroupLevel of 500 or lower.
         If Me.m_secPolAdresslisteSehen.GroupLevel <= 500 Then
@@ -438,7 +438,7 @@ Partial Public Class LiegBearbeitung
 
         ' Everything in both combos was selected just above, so replacing the selection with
         ' an empty string clears their text for a new record.
-        If m_LiegMode = ModeEnum.Insert Then
+        If m_LiegMode = ModeEnum.Add Then
             cmbObjTyp.SelectedText = ""
             cmbEigVerhaeltnisse.SelectedText = ""
         End If
@@ -593,7 +593,7 @@ Partial Public Class LiegBearbeitung
             cbBezirk.ValueMember = "Distinctwert"
             cbBezirk.DataSource = GewerteTable
         Catch ex As Exception
-            ISH.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(Bezirk)" & vbNewLine & ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(Bezirk)" & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Private Sub LoadComboGemeinde()
@@ -605,7 +605,7 @@ Partial Public Class LiegBearbeitung
             cbGemeinde.ValueMember = "Distinctwert"
             cbGemeinde.DataSource = GewerteTable
         Catch ex As Exception
-            ISH.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(Gemeinde) " & vbNewLine & ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(Gemeinde) " & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Private Sub LoadComboKG()
@@ -617,7 +617,7 @@ Partial Public Class LiegBearbeitung
             cbKGName.ValueMember = "Distinctwert"
             cbKGName.DataSource = GewerteTable
         Catch ex As Exception
-            ISH.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(KGName) " & vbNewLine & ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(KGName) " & vbNewLine & ex.Message, ex)
         End Try
     End Sub
     Private Sub LoadComboKGNummer()
@@ -631,7 +631,7 @@ Partial Public Class LiegBearbeitung
             cbKgnr.ValueMember = "Distinctwert"
             cbKgnr.DataSource = GewerteTable
         Catch ex As Exception
-            ISH.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(KGName) " & vbNewLine & ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler beim Laden der Combo(KGName) " & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 #End Region

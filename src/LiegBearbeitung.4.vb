@@ -5,7 +5,7 @@ Imports System.Threading
 Imports TORTERIO.BLL
 Imports TORTERIO.BLL.Documents
 Imports TORTERIO.XMLStructure
-Imports DRARALIOSecure
+Imports LROOESecure
 Imports TORTERIO.PM.Runtime.ClientInterface
 
 Partial Public Class LiegBearbeitung
@@ -210,9 +210,9 @@ Partial Public Class LiegBearbeitung
 
                             ' The transaction is started even when blnSaveOkay is False. In that
                             ' case no statement is executed and the transaction is only disposed.
-                            Dim tr As Common.DbTransaction = ds.Connection.BeginTransaction()
+                            Dim tr As System.Data.Common.DbTransaction = ds.Connection.BeginTransaction()
 
-                            Dim cmd As Common.DbCommand = ds.Connection.CreateCommand
+                            Dim cmd As System.Data.Common.DbCommand = ds.Connection.CreateCommand
 
                             Try
                                 Dim strSQL As String
@@ -269,7 +269,7 @@ Partial Public Class LiegBearbeitung
                                         ' conversions run after the commit, so a failure here
                                         ' cannot undo the saved row.
                                         Dim parTermin As New PM.Parameters.Termin(String.Empty, "Datum der Wiedervorlage für den Abschluss der Tätigkeiten", "Liegenschaftsmanagement", "WiederDat", CInt(txtLIEGID.Text), txtLIEGID.Text, FMCommon.ToX14DateNulled(New Date(CInt(wieddate.Substring(6, 4)), CInt(wieddate.Substring(3, 2)), CInt(wieddate.Substring(0, 2)))))
-                                        FMTerminLayer.HandleTerminEvent(ds, parTermin, DRARALIOSecurityProvider.CurrentUser.ID)
+                                        FMTerminLayer.HandleTerminEvent(ds, parTermin, LROOESecurityProvider.CurrentUser.ID)
                                     Else
                                         ' With an empty reminder date, any pending reminder event
                                         ' for this LiegID is aborted.
@@ -377,13 +377,13 @@ Partial Public Class LiegBearbeitung
                 'Sonderfall für innere Dokumente
 
                 Try
-                    Dim xCmd As Common.DbCommand = m_DataSource.Connection.CreateCommand
+                    Dim xCmd As System.Data.Common.DbCommand = m_DataSource.Connection.CreateCommand
                     xCmd.CommandText = "SELECT ID FROM T_LIEGENSCHAFT WHERE LIEGID = '" & Replace(m_LiegId, "'", "''") & "'"
                     ' Any failure in this block is replaced by one generic exception. The outer
                     ' handler then shows only that message and closes the connection.
                     Dim iRkvId As Integer = CInt(xCmd.ExecuteScalar)
                     xCmd.Dispose()
-                    Dim xCmd2 As Common.DbCommand = m_DataSource.Connection.CreateCommand
+                    Dim xCmd2 As System.Data.Common.DbCommand = m_DataSource.Connection.CreateCommand
 
                     Dim xdt As DataTable
                     ' This counts the ixDOC rows with RKV 'LIEG' for this property's numeric ID.

@@ -12,32 +12,6 @@ Imports TORTERIO.XMLStructure.XMLDefinitionsAndStructures
 Partial Public Class LiegBearbeitung
     Inherits System.Windows.Forms.UserControl
 
-    Private m_LiegMode As ModeEnum
-    Private m_LiegId As String
-    Private m_DataSource As TORTERIODataSource
-    Private m_ChangeTrackingDisabled As Boolean
-    Private m_plangroups As ArrayList
-    Private m_PManager As PlugInManager
-    Private m_ControlParsers As Dictionary(Of String, TORTERIO.Parsers.IParser)
-    Private WertControls As List(Of WertControlGroup)
-
-    Friend WithEvents cmbEigVerhaeltnisse As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbObjTyp As System.Windows.Forms.ComboBox
-    Friend WithEvents txtOrt As System.Windows.Forms.TextBox
-    Friend WithEvents txtLIEGID As System.Windows.Forms.TextBox
-    Friend WithEvents txtx_Koord As System.Windows.Forms.TextBox
-    Friend WithEvents txty_Koord As System.Windows.Forms.TextBox
-    Friend WithEvents txtHausNr As System.Windows.Forms.TextBox
-    Friend WithEvents txtStrasse As System.Windows.Forms.TextBox
-    Friend WithEvents txtGrundStNr As System.Windows.Forms.TextBox
-    Friend WithEvents txtEinlagezahl As System.Windows.Forms.TextBox
-    Friend WithEvents txtGrundStFlaecheltGrundbuch As System.Windows.Forms.TextBox
-    Friend WithEvents lbFehlerPlan As System.Windows.Forms.Label
-    Friend WithEvents tbGstFl As System.Windows.Forms.TextBox
-    Friend WithEvents lstObjMan As TORTERIO.TORTERIO_ListView
-    Friend WithEvents lstPlanDir As TORTERIO.TORTERIO_ListView
-    Friend WithEvents lstNAdr As TORTERIO.TORTERIO_ListView
-
 #Region "Open Data"
     Private Sub OpenLookUpData()
         Try
@@ -48,7 +22,7 @@ Partial Public Class LiegBearbeitung
                     ' every step succeeds, because an exception skips the reset and is swallowed
                     ' below.
                     m_ChangeTrackingDisabled = True
-                    If m_LiegMode = ModeEnum.NewRecord Then
+                    If m_LiegMode = ModeEnum.Add Then
                         cmbObjTyp.DataSource = m_DataSource.RunQuery(LiegBearbeitung.GetObjekttypen)
                     ElseIf m_LiegMode = ModeEnum.Edit Then
                         cmbObjTyp.DataSource = m_DataSource.RunQuery(LiegBearbeitung.GetObjekttypen)
@@ -56,7 +30,7 @@ Partial Public Class LiegBearbeitung
                     cmbObjTyp.ValueMember = "Objekttyp"
                     cmbObjTyp.SelectionLength = 0
 
-                    If m_LiegMode = ModeEnum.NewRecord Then
+                    If m_LiegMode = ModeEnum.Add Then
                         cmbEigVerhaeltnisse.DataSource = m_DataSource.RunQuery(GetEigentuemer(False))
                     ElseIf m_LiegMode = ModeEnum.Edit Then
                         ' Edit mode includes owners named AUFGELASSEN, while a new record offers
@@ -429,7 +403,7 @@ Partial Public Class LiegBearbeitung
         m_ControlParsers.Clear()
 
 
-        If m_LiegMode = ModeEnum.NewRecord Then
+        If m_LiegMode = ModeEnum.Add Then
             ' The id is validated only for new records.
             m_ControlParsers.Add(txtLIEGID.Name, New LiegIdParser("Keine Gültige Liegenschafts ID!"))
         End If

@@ -16,7 +16,7 @@ Imports TORTERIO.Structures
 Imports TORTERIO.Tools
 Imports TORTERIO.XMLStructure
 Imports Secure.Interface
-Imports DRARALIOSecure
+Imports LROOESecure
 Imports TORTERIO.BLL.BezugsgroessenPlugIn
 Imports TORTERIO.Configuration
 Imports TORTERIO.BLL.FileNavigator
@@ -362,10 +362,10 @@ Partial Public Class LiegBearbeitung
                     Dim ItemInt As Integer = CInt(selItem.Tag)
                     ' Write access is granted if either the property-specific policy or the
                     ' general module policy allows it.
-                    Dim docSecPolicy As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend("Liegenschaftsmanagement", m_LiegId)
-                    Dim SecPolicyLiegenschaftsmanagement As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicy("Liegenschaftsmanagement")
+                    Dim docSecPolicy As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicyProjectDependend("Liegenschaftsmanagement", m_LiegId)
+                    Dim SecPolicyLiegenschaftsmanagement As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicy("Liegenschaftsmanagement")
 
-                    Dim doc As New TORTERIO.BLL.DRARALIO.FDoc(m_DataSource, m_PManager, GroupInt, ItemInt, m_LiegId, docSecPolicy.AllowWrite Or SecPolicyLiegenschaftsmanagement.AllowWrite)
+                    Dim doc As New TORTERIO.BLL.LROOE.FDoc(m_DataSource, m_PManager, GroupInt, ItemInt, m_LiegId, docSecPolicy.AllowWrite Or SecPolicyLiegenschaftsmanagement.AllowWrite)
                     doc.DocServerPath = PropertyService.Get("RKVView.Documents.DocServerPath", "L:\RKVView_Dokumente")
                     doc.DocServerVerifyPath = PropertyService.Get("RKVView.Documents.DocServerVerifyPath", "L:\RKVView_Dokumente\Verify")
                     doc.DocServerTimeOut = PropertyService.Get(Of Integer)("RKVView.Documents.Timeout", 120)

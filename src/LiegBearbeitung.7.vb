@@ -1,19 +1,19 @@
 Imports System.Drawing
 Imports System.Windows.Forms
-Imports ISH.ISH2DEngine.ISHGraphObjects
-Imports ISH.ISH2DEngine.ISHDocuments
-Imports ISH.ISH2DEngine.ISHGraphFacilities
-Imports ISH.XMLStructure
-Imports ISH.ISHCollections
-Imports ISH.PlugInLib
-Imports ISH.XMLStructure.XMLDocument
-Imports ISH.XMLStructure.XMLProject
+Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
+Imports TORTERIO.TORTERIO2DEngine.TORTERIODocuments
+Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphFacilities
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.TORTERIOCollections
+Imports TORTERIO.PlugInLib
+Imports TORTERIO.XMLStructure.XMLDocument
+Imports TORTERIO.XMLStructure.XMLProject
 Imports GarlaRen.Liegenschaftsmanagement
-Imports ISH.XMLStructure.Base
-Imports ISH.ISH2DEngine.Common
+Imports TORTERIO.XMLStructure.Base
+Imports TORTERIO.TORTERIO2DEngine.Common
 Imports PMRuntime.ClientLibrary
 Imports LROOESecure.Interface
-Imports ISH.XMLStructure.GraphElements
+Imports TORTERIO.XMLStructure.GraphElements
 
 Partial Public Class LiegBearbeitung
     Inherits System.Windows.Forms.UserControl
@@ -31,7 +31,7 @@ Partial Public Class LiegBearbeitung
         Catch ex As Exception
             ' Any failure while building or showing the picker, the icon included, is shown to the
             ' user and does not leave the click handler.
-            ISH.LogHandler.ShowError(GetType(ObjektEdit), "Fehler beim Öffnen der Adressenliste. " & vbNewLine & ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(ObjektEdit), "Fehler beim Öffnen der Adressenliste. " & vbNewLine & ex.Message, ex)
         End Try
     End Sub
 

@@ -1,20 +1,20 @@
 Imports RKVView.BLL
 Imports XMLStructure
-Imports PlugInLib.ISHEvents
-Imports ISH.XMLStructure
-Imports ISH.Interfaces
-Imports ISH.Classes
-Imports ISH.BLL
+Imports PlugInLib.TORTERIOEvents
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.Interfaces
+Imports TORTERIO.Classes
+Imports TORTERIO.BLL
 Imports System.ComponentModel
 Imports GarlaRen.Base
-Imports ISH.Parsers
+Imports TORTERIO.Parsers
 Imports PlugInLib
-Imports ISH_Localization
+Imports TORTERIO_Localization
 Imports FormPrinting
-Imports ISH
+Imports TORTERIO
 Imports PlugInLib.ChangeTracking
-Imports SecureBase.ISH_Secure.Base
-Imports SecureBase.ISH_Secure
+Imports SecureBase.TORTERIO_Secure.Base
+Imports SecureBase.TORTERIO_Secure
 Imports GarlaRen.ReportView
 
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
@@ -55,7 +55,7 @@ Partial Public Class LiegBearbeitung
     Friend WithEvents txtKbez As TextBox
     Friend WithEvents KbezLayoutPanel As TableLayoutPanel
     Friend WithEvents Label22 As Label
-    Friend WithEvents hlp As ISH.BLL.ISHHelpProvider
+    Friend WithEvents hlp As TORTERIO.BLL.TORTERIOHelpProvider
     ''' <summary>
     ''' This field and the list views below are Private, so only this class can reach them. The
     ''' Friend fields are visible to the whole assembly, and narrowing one of those breaks any other
@@ -73,12 +73,12 @@ Partial Public Class LiegBearbeitung
     Private WithEvents AdressenlisteBtn As Button
     Friend WithEvents txtAD_ID As TextBox
     Private WithEvents lAdressId As Label
-    Private WithEvents lstFMAreas As ISH.ISH_ListView
-    Private WithEvents lstContracts As ISH.ISH_ListView
-    Private WithEvents lstDocs As ISH.ISH_ListView
-    Private WithEvents lstObjMan As ISH.ISH_ListView
-    Private WithEvents lstPlanDir As ISH.ISH_ListView
-    Private WithEvents lstNAdr As ISH.ISH_ListView
+    Private WithEvents lstFMAreas As TORTERIO.TORTERIO_ListView
+    Private WithEvents lstContracts As TORTERIO.TORTERIO_ListView
+    Private WithEvents lstDocs As TORTERIO.TORTERIO_ListView
+    Private WithEvents lstObjMan As TORTERIO.TORTERIO_ListView
+    Private WithEvents lstPlanDir As TORTERIO.TORTERIO_ListView
+    Private WithEvents lstNAdr As TORTERIO.TORTERIO_ListView
 
 #Region "Declarations"
     ''' <summary>
@@ -92,7 +92,7 @@ Partial Public Class LiegBearbeitung
     Dim m_Cancled As Boolean
     Dim m_LiegId As String
     Dim m_LiegTabId As Integer
-    Dim m_DataSource As ISH.XMLStructure.ISHDataSource
+    Dim m_DataSource As TORTERIO.XMLStructure.TORTERIODataSource
     Dim m_ChangedValueAufgelassen As Boolean
     Dim m_ChangeTrackingDisabled As Boolean
     Dim m_ValidatingDisabled As Boolean
@@ -106,7 +106,7 @@ Partial Public Class LiegBearbeitung
     ''' wrong element type only fails at run time, at the cast.
     ''' </summary>
     Dim m_plangroups As ArrayList
-    Dim m_PManager As ISH.PlugInLib.PlugInManager
+    Dim m_PManager As TORTERIO.PlugInLib.PlugInManager
     ''' <summary>
     ''' On a Dictionary, Add throws ArgumentException for a key that is already present, and the
     ''' indexer throws KeyNotFoundException for a missing key. ContainsKey or TryGetValue avoid
@@ -125,12 +125,12 @@ Partial Public Class LiegBearbeitung
     ''' Private Const, so the value is fixed at compile time and only this class can use it.
     ''' </summary>
     Private Const SepPNR As String = ";"
-    Private m_secPolicyBezugsgroessen As DRARALIOSecurityPolicy
-    Private m_secPolicyBezugsgroessenAdmin As DRARALIOSecurityPolicy
-    Private m_secPolicy As DRARALIOSecurityPolicy
+    Private m_secPolicyBezugsgroessen As LROOESecurityPolicy
+    Private m_secPolicyBezugsgroessenAdmin As LROOESecurityPolicy
+    Private m_secPolicy As LROOESecurityPolicy
     Private WertControls As List(Of WertControlGroup)
-    Private m_secPolAdresslisteSehen As DRARALIOSecurityPolicy
-    Private m_secPolArchivPfadAnzeigen As DRARALIOSecurityPolicy
+    Private m_secPolAdresslisteSehen As LROOESecurityPolicy
+    Private m_secPolArchivPfadAnzeigen As LROOESecurityPolicy
 #End Region
 
 End Class

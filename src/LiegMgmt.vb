@@ -1,14 +1,14 @@
 Imports System.Collections.Generic
 Imports CommonUIControls
-Imports ISH.XMLStructure
-Imports ISH.PlugInLib
-Imports ISH.BLL
-Imports ISH.BLL.LROOE
-Imports ISH.BLL.Documents
-Imports ISH.BLL.Report
-Imports ISH.BLL.Permission
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.PlugInLib
+Imports TORTERIO.BLL
+Imports TORTERIO.BLL.LROOE
+Imports TORTERIO.BLL.Documents
+Imports TORTERIO.BLL.Report
+Imports TORTERIO.BLL.Permission
 Imports WebPlugInLib.RkvDesktopBridge
-Imports ISH.BLL.Common
+Imports TORTERIO.BLL.Common
 
 
 <PlugInInfo("Liegenschaftsmanagement_Web", True, "Liegenschaftsmanagement_Web.", False, "", True)> _
@@ -41,7 +41,7 @@ Partial Public Class LiegMgmt
             ElseIf e.DialogName = "LiegenschaftsmanagementBezugsgroessen" Then
                 ' The reference values dialog uses its own admin policy, not m_SecPolicy.
                 Dim secPol As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicy("LiegenschaftsmanagementBezugsgroesseAdmin")
-                Dim f As Form = New FBezugsgroessenAnzeige(m_ds, liegId, secPol, ISH.BLL.EnumModulname.LIEG, "", Me.PlugInManager)
+                Dim f As Form = New FBezugsgroessenAnzeige(m_ds, liegId, secPol, TORTERIO.BLL.EnumModulname.LIEG, "", Me.PlugInManager)
 
                 f.StartPosition = FormStartPosition.CenterParent
                 f.ShowDialog(Me)
@@ -58,7 +58,7 @@ Partial Public Class LiegMgmt
                 e.ShouldReload = True
             End If
         Catch ex As Exception
-            ISH.LogHandler.ShowError(GetType(LiegMgmt), "Fehler beim Öffnen " + ControlChars.NewLine + ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LiegMgmt), "Fehler beim Öffnen " + ControlChars.NewLine + ex.Message, ex)
         End Try
     End Sub
 
@@ -104,10 +104,10 @@ Partial Public Class LiegMgmt
             ' With no selection, no report window is opened and the user is told to select
             ' properties first.
             If sInString <> String.Empty Then
-                Dim repdes As String = ISH.PlugInLib.PlugInManager.ReportsPath
-                Dim FRep As New FReports(repdes, "LIEG", liegKey, m_ds.Connection, sKey, LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.Modal, EnumReportAusgabe.PRINTANDEXPORT)
+                Dim repdes As String = TORTERIO.PlugInLib.PlugInManager.ReportsPath
+                Dim FRep As New TORTERIO.BLL.LROOE.FReports(repdes, "LIEG", liegKey, m_ds.Connection, sKey, LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.Modal, EnumReportAusgabe.PRINTANDEXPORT)
                 'setting filter
-                FRep.Filter = FReports.FilterScope.Liegenschaft
+                FRep.Filter = TORTERIO.BLL.LROOE.FReports.FilterScope.Liegenschaft
 
                 '#Überwacht das Schliessen des Report Fensters um ggf. die zu öffnenden Reportfenster aus der Liste zu entfernen
                 AddHandler FRep.FormClosing, AddressOf ReportFormClosing
@@ -126,7 +126,7 @@ Partial Public Class LiegMgmt
                 FRep.SQLParameters.Add("@idOhne", sInString2)
                 ' @year is always the current calendar year.
                 FRep.SQLParameters.Add("@year", Now.Year)
-                FRep.SQLParameters.Add("@TempPfad", ISH.PlugInLib.PlugInManager.AppDataPath)
+                FRep.SQLParameters.Add("@TempPfad", TORTERIO.PlugInLib.PlugInManager.AppDataPath)
 
                 Dim InventarIDs As String = ""
                 ' Inventory rows are matched by the first six characters of their liegid.
@@ -156,12 +156,12 @@ Partial Public Class LiegMgmt
 
 #Region "Reporting-Zusatzsteuerung mit mehreren Fenstern"
 
-    Private m_ReportWindows As New Dictionary(Of Guid, FReports)
+    Private m_ReportWindows As New Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports)
     Private m_ListSelLiegIDs As New List(Of String)
 
     Private Sub ReportFormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
         Try
-            Dim f As FReports = DirectCast(sender, FReports)
+            Dim f As TORTERIO.BLL.LROOE.FReports = DirectCast(sender, TORTERIO.BLL.LROOE.FReports)
             Dim key As Guid = f.ID()
 
 
@@ -181,7 +181,7 @@ Partial Public Class LiegMgmt
 
     Private Sub CloseAllReportWindows()
         Try
-            For Each f As FReports In m_ReportWindows.Values
+            For Each f As TORTERIO.BLL.LROOE.FReports In m_ReportWindows.Values
                 ' The tag must be set before Close so ReportFormClosing skips the removal; the
                 ' whole dictionary is cleared once the loop has finished.
                 f.Tag = "IGNORE"
@@ -199,7 +199,7 @@ Partial Public Class LiegMgmt
         Dim arObjectList() As String = ObjectKeyProvider.GetFloorIds_FromROOMs_SQLIn().Split(","c)
         ' Every open report window receives the same selection and floor list.
         Dim selectedObjects As String = ObjectKeyProvider.GetRKVIds_FromCurrentSel_SQLIn("NETTOFLAECHE")
-        For Each f As FReports In m_ReportWindows.Values
+        For Each f As TORTERIO.BLL.LROOE.FReports In m_ReportWindows.Values
             f.SelectedObjects = selectedObjects
             f.ObjectList = arObjectList
         Next
@@ -214,7 +214,7 @@ Partial Public Class LiegMgmt
 
         ' The screen is taken from the window that raised the event, so all windows are tiled onto
         ' that one screen.
-        Dim screen_ As Screen = Screen.FromHandle(DirectCast(sender, FReports).Handle)
+        Dim screen_ As Screen = Screen.FromHandle(DirectCast(sender, TORTERIO.BLL.LROOE.FReports).Handle)
         ' The working area width is shared equally. For example, 1920 pixels and 3 windows give
         ' 640 each; 1920 / 7 = 274.28 becomes 274.
         Dim iWidth As Integer = CInt(screen_.WorkingArea.Width / m_ReportWindows.Count)
@@ -285,7 +285,7 @@ Partial Public Class LiegMgmt
                         ' The timestamp in the file name keeps repeated exports of the same report
                         ' from overwriting each other in My Documents.
                         Dim OutDocument As String = System.IO.Path.Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), e.ReportName + "_" + Now.ToString("yyyyMMddhhmmss") + ".docx")
-                        ISH.BLL.Report.Word.NewWordFromTemplate(m_ds, e.ReportPath, OutDocument, LigDataset.Tables("Liegenschaften"))
+                        TORTERIO.BLL.Report.Word.NewWordFromTemplate(m_ds, e.ReportPath, OutDocument, LigDataset.Tables("Liegenschaften"))
                         If IO.File.Exists(OutDocument) AndAlso MsgBox("Möchten Sie den Bericht öffnen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Bericht...") = MsgBoxResult.Yes Then
                             Process.Start(OutDocument)
                         End If
@@ -298,7 +298,7 @@ Partial Public Class LiegMgmt
                         Dim excelConfig As New ExcelReportConfig(e.ReportName, e.ReportPath)
                         ' Column captions are replaced where a translation exists for the column
                         ' name; other columns keep their caption.
-                        Dim foreignTranslations = ISH.BLL.Report.Word.GetColumnDisplayNames(m_ds, 0, LigDataset.DataSetName)
+                        Dim foreignTranslations = TORTERIO.BLL.Report.Word.GetColumnDisplayNames(m_ds, 0, LigDataset.DataSetName)
                         UniversHelper.RemoveTabColumnsFromTable(LigDataset, Nothing, Nothing)
                         If foreignTranslations IsNot Nothing AndAlso foreignTranslations.Count > 0 Then
                             For Each t As DataTable In LigDataset.Tables
@@ -312,7 +312,7 @@ Partial Public Class LiegMgmt
                                 t.AcceptChanges()
                             Next
                         End If
-                        ISH.BLL.Report.Excel.WriteExcel(m_ds, LigDataset, excelConfig, True)
+                        TORTERIO.BLL.Report.Excel.WriteExcel(m_ds, LigDataset, excelConfig, True)
                         ' Excel output is opened only if WriteExcel actually produced the file and
                         ' the user agrees.
                         If IO.File.Exists(excelConfig.OutPutPath) AndAlso MsgBox("Möchten Sie den Bericht öffnen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Bericht...") = MsgBoxResult.Yes Then
@@ -579,9 +579,9 @@ Partial Public Class LiegMgmt
                                     Dim sql = "select * from ixdoc where rkvid='" & dr.Item("liegid").ToString.Replace("'", "''") & "' and ID in (select DocID from T_DOC_EXT where CategoryID=1755)"
                                     Dim odt = m_ds.RunQuery(sql)
                                     If odt.Rows.Count > 0 Then
-                                        Dim doc As Document = ISH.BLL.Documents.DocumentHelper.LoadDocument(CInt(odt.Rows(0).Item("id")), m_ds)
+                                        Dim doc As Document = TORTERIO.BLL.Documents.DocumentHelper.LoadDocument(CInt(odt.Rows(0).Item("id")), m_ds)
                                         If Not doc.Data Is Nothing Then
-                                            strImgPath = ISH.Utilites.Info.TempFolder
+                                            strImgPath = TORTERIO.Utilites.Info.TempFolder
                                             ' Each row gets its own GUID-named temp file and keeps
                                             ' the document's extension, so rows do not overwrite
                                             ' each other's image.
@@ -722,9 +722,9 @@ Partial Public Class LiegMgmt
                                 If Not IsDBNull(dr("PLAN_ID")) Then
                                     Dim plan_id As System.Guid = CType(dr("PLAN_ID"), System.Guid)
 
-                                    Dim isPoint As ISH.ISHGeometrics.ISHPoint
+                                    Dim isPoint As TORTERIO.TORTERIOGeometrics.TORTERIOPoint
 
-                                    isPoint = New ISH.ISHGeometrics.ISHPoint(dr("X"), dr("Y"))
+                                    isPoint = New TORTERIO.TORTERIOGeometrics.TORTERIOPoint(dr("X"), dr("Y"))
                                     Dim diameter As Double = 0.4925373134328358 'm
                                     Dim Radius As Integer = 8 'Meter
                                     ' picWidthM = 8 * 0.4925373134328358 ≈ 3.9403. ratio = 1400 *
@@ -789,7 +789,7 @@ Partial Public Class LiegMgmt
             End If 'e.ReportType = UpdateReportDataSetEventArgs.ReportTypes.WORD Then
 
         Catch ex As Exception
-            ISH.LogHandler.ShowError(GetType(LIGMan), "Fehler beim Report!" + ex.Message, ex)
+            TORTERIO.LogHandler.ShowError(GetType(LIGMan), "Fehler beim Report!" + ex.Message, ex)
         End Try
     End Sub
 
@@ -801,7 +801,7 @@ Partial Public Class LiegMgmt
         Return False
     End Function
 
-    Private Function GetDocumentImageCorrected(ByVal ds As ISHDataSource, ByVal docid As Integer, ByVal size As Size?) As Byte()
+    Private Function GetDocumentImageCorrected(ByVal ds As TORTERIODataSource, ByVal docid As Integer, ByVal size As Size?) As Byte()
         '20160708: using größenanpassung kommt ausgedehntes (tiles) Bild raus.. 
         Dim document As Document = Documents.DocumentHelper.GetDocumentWeb(docid, ds, True)
         ' Only the extension of DestFile matters to this check; the random GUID just forms a file

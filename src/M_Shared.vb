@@ -1,6 +1,6 @@
 Imports TORTERIO
 Imports WeifenLuo.WinFormsUI.Docking
-Imports ISHLIG.Constants
+Imports TORTERIOLIG.Constants
 Imports System.IO
 Imports System.Xml
 

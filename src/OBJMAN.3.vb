@@ -15,7 +15,7 @@ Partial Public Class OBJMan
 			' Kept False until loading finishes, so handlers gated on it ignore events raised
 			' by the initial filling.
 			m_EventsEnabled = False
-			m_SecPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicy(ProvidedName)
+			m_SecPolicy = LROOESecurityProvider.GetInheritedSecPolicy(ProvidedName)
 
 			LoadHeader()
 			InitializeControlState()
@@ -153,7 +153,7 @@ Partial Public Class OBJMan
 				Dim toDeleteRows As New ArrayList()
 				For Each row As DataRow In dt.Rows
 					Try
-						If Not DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, row("LIEGID")).AllowRead Then
+						If Not LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, row("LIEGID")).AllowRead Then
 							toDeleteRows.Add(row)
 						End If
 					Catch : End Try
@@ -311,7 +311,7 @@ Partial Public Class OBJMan
 				End If
 
 				' max. Speed für Security Policy
-				Dim secPol As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(My.Resources.strSecProvidedName, LiegId)
+				Dim secPol As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(My.Resources.strSecProvidedName, LiegId)
 
 				' VB gives And precedence over Or, so this reads secPol.AllowWrite Or
 				' (GroupLevel <= 100 And AllowWrite); neither operator short-circuits. Rows
@@ -323,7 +323,7 @@ Partial Public Class OBJMan
 					Dim sourceTable As EnumerableRowCollection(Of DataRow) = ds.Tables(0).AsEnumerable()
 					' Per-building policies are keyed "LIEGID-objid", the same form as the
 					' publish key built in PublishInfo.
-					Dim toDeleteRowsEnum As EnumerableRowCollection(Of DataRow) = sourceTable.Where(Function(row) DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, String.Format("{0}-{1}", row.Item("LIEGID"), row.Item("objid"))).AllowRead = False)
+					Dim toDeleteRowsEnum As EnumerableRowCollection(Of DataRow) = sourceTable.Where(Function(row) LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, String.Format("{0}-{1}", row.Item("LIEGID"), row.Item("objid"))).AllowRead = False)
 					Dim deletedRows As Integer = toDeleteRowsEnum.Count
 					' ToList materializes the lazy Where first, so the rows are not removed
 					' from the table while it is still being enumerated.

@@ -1,5 +1,5 @@
 Partial Public Class OBJMan
-    Inherits ISH.PlugInLib.AbstractPlugInUC
+    Inherits TORTERIO.PlugInLib.AbstractPlugInUC
 
     Friend WithEvents cmbWEinheit As System.Windows.Forms.ComboBox
     Friend WithEvents cmbLiegID As System.Windows.Forms.ComboBox
@@ -15,7 +15,7 @@ Partial Public Class OBJMan
     Friend WithEvents ObjektHinzufügenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuAddObjekt As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DataGridFilterBox1 As ISH.DataGridFilterBox
+    Friend WithEvents DataGridFilterBox1 As TORTERIO.DataGridFilterBox
     Friend WithEvents cmnuDelSelObjekte As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents cmdVerwaltung As System.Windows.Forms.Button
     Friend WithEvents cmsVerwaltung As System.Windows.Forms.ContextMenuStrip
@@ -25,8 +25,8 @@ Partial Public Class OBJMan
     Friend WithEvents ObjekthistorieImportierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents colRepObj As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents colHistorieObjekt As System.Windows.Forms.DataGridViewImageColumn
-    Friend WithEvents colEdit As ISH.ISH_LinkColumn
-    Friend WithEvents colEditEnBer As ISH.ISH_LinkColumn
+    Friend WithEvents colEdit As TORTERIO.TORTERIO_LinkColumn
+    Friend WithEvents colEditEnBer As TORTERIO.TORTERIO_LinkColumn
     Friend WithEvents colObjLiegId As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colObjID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colOBJBEZ As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -44,7 +44,7 @@ Partial Public Class OBJMan
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents hlp As ISH.BLL.ISHHelpProvider
+    Friend WithEvents hlp As TORTERIO.BLL.TORTERIOHelpProvider
     Friend WithEvents colDatW As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents colHistorie As System.Windows.Forms.DataGridViewImageColumn
     Friend WithEvents colDorisLnk As System.Windows.Forms.DataGridViewImageColumn

@@ -1,11 +1,11 @@
-Imports ISH.ADGV.Misc
-Imports ISHObjectLibrary
+Imports TORTERIO.ADGV.Misc
+Imports TORTERIOObjectLibrary
 Imports CommonUIControls
-Imports ISH.ADGV
+Imports TORTERIO.ADGV
 Imports [GLOBALS] = Secure.Interface.ModulesBaseGlobal
 
 Partial Public Class OBJMan
-    Inherits ISH.PlugInLib.AbstractPlugInUC
+    Inherits TORTERIO.PlugInLib.AbstractPlugInUC
 
 #Region "Designer"
 

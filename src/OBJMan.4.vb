@@ -1,7 +1,7 @@
 Imports TORTERIO
 Imports TORTERIO.Objekt
 Imports TORTERIO.XMLStructure
-Imports TORTERIO.XMLStructureISHDB
+Imports TORTERIO.XMLStructureTORTERIODB
 Imports TORTERIO.XMLStructureTORTERIO
 Imports System.Data.Common
 Imports TORTERIO.PlugInLib
@@ -100,7 +100,7 @@ Partial Public Class OBJMan
             Dim strLigID As String = Row.Cells(colObjLiegId.Name).Value
 
 
-            Dim securityPolicy As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(OBJMan.ProvidedName, strLigID)
+            Dim securityPolicy As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(OBJMan.ProvidedName, strLigID)
             ' Writing is allowed if the property-specific policy grants it, or if the plug-in
             ' policy grants write at group level 100 or lower.
             If securityPolicy.AllowWrite OrElse (m_SecPolicy.GroupLevel <= 100 And m_SecPolicy.AllowWrite) Then
@@ -178,7 +178,7 @@ Partial Public Class OBJMan
             Me.SelectActivePanel("lieglist")
 
             Dim strLigID As String = dgLIGObj.SelectedRows(0).Cells(colLigID.Name).Value
-            Dim securityPolicy As DRARALIOSecurityPolicy = DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(My.Resources.strSecProvidedName, strLigID)
+            Dim securityPolicy As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(My.Resources.strSecProvidedName, strLigID)
             ' The list is reloaded only for users who may write.
             If securityPolicy.AllowWrite Or (m_SecPolicy.GroupLevel <= 100 And m_SecPolicy.AllowWrite) Then
                 dgLIG_SelectionChanged(Nothing, Nothing)

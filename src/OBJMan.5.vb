@@ -1,6 +1,6 @@
 Imports System.Data.Common
 Imports TORTERIO
-Imports TORTERIO.BLL.DRARALIO
+Imports TORTERIO.BLL.LROOE
 Imports TORTERIO.LiegtMgmt
 Imports TORTERIO.LiegtMgmt.UI.Forms
 Imports TORTERIO.LiegtMgmt.UI.Widgets
@@ -200,7 +200,7 @@ Inherits AbstractPlugInUC
                 ' Rows during For Each would break the enumeration.
                 For Each row As DataRow In dtList.Rows
                     Try
-                        If DRARALIOSecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, row("LIEGID")).AllowRead = False Then
+                        If LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, row("LIEGID")).AllowRead = False Then
                             RowstoRemove.Add(row)
                         End If
 
@@ -414,9 +414,9 @@ Inherits AbstractPlugInUC
             If m_ReportObjIds <> String.Empty OrElse m_ReportLiegIds <> String.Empty Then
 
 
-                Dim rp As New FReports(PlugInManager.ReportsPath, "OBJ", objids, m_dataSource.Connection, reportTitle, _
-                DRARALIOSecurityProvider.CurrentUser.Name, ReportWindowStyle.SingleWindow, EnumReportAusgabe.Anzeige)
-                rp.Filter = FReports.FilterScope.Everything
+                Dim rp As New TORTERIO.BLL.LROOE.FReports(PlugInManager.ReportsPath, "OBJ", objids, m_dataSource.Connection, reportTitle, _
+                LROOESecurityProvider.CurrentUser.Name, ReportWindowStyle.SingleWindow, EnumReportAusgabe.Anzeige)
+                rp.Filter = TORTERIO.BLL.LROOE.FReports.FilterScope.Everything
 
                 AddHandler rp.FormClosing, AddressOf ReportFormClosing
                 AddHandler rp.ArrangeReportWindows, AddressOf ArrangeReportWindows

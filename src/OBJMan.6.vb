@@ -12,9 +12,9 @@ Partial Public Class OBJMan
 
 #Region "Bericht"
 
-    Private Sub UpdateReportDataSet(sender As Object, e As DRARALIO.UpdateReportDataSetEventArgs)
+    Private Sub UpdateReportDataSet(sender As Object, e As TORTERIO.BLL.LROOE.UpdateReportDataSetEventArgs)
         Try
-            If e.ReportType = DRARALIO.UpdateReportDataSetEventArgs.ReportTypes.Word Then
+            If e.ReportType = TORTERIO.BLL.LROOE.UpdateReportDataSetEventArgs.ReportTypes.Word Then
                 Using objObjUniverse As DataSet = TORTERIO.BLL.FMObjektLayer.GetObjUniverse(Me.m_dataSource, Me.m_ReportObjIds)
                     If objObjUniverse Is Nothing = False AndAlso objObjUniverse.Tables.Count > 0 AndAlso objObjUniverse.Tables.Contains("Objekte") Then
                         ' The file goes to the user's Documents folder, named by report name plus
@@ -28,7 +28,7 @@ Partial Public Class OBJMan
                         End If
                     End If
                 End Using
-            ElseIf e.ReportType = DRARALIO.UpdateReportDataSetEventArgs.ReportTypes.Excel Then
+            ElseIf e.ReportType = TORTERIO.BLL.LROOE.UpdateReportDataSetEventArgs.ReportTypes.Excel Then
                 Using objObjUniverse As DataSet = TORTERIO.BLL.FMObjektLayer.GetObjUniverse(Me.m_dataSource, Me.m_ReportObjIds)
                     If objObjUniverse Is Nothing = False AndAlso objObjUniverse.Tables.Count > 0 Then
                         Dim strReportPath As TORTERIO.BLL.Report.ExcelReportConfig = New TORTERIO.BLL.Report.ExcelReportConfig(e.ReportName, e.ReportPath)
@@ -213,7 +213,7 @@ Partial Public Class OBJMan
     Private Sub ReportFormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs)
 
         Try
-            Dim objRep As DRARALIO.FReports = sender
+            Dim objRep As TORTERIO.BLL.LROOE.FReports = sender
             Dim objRepID As Guid = objRep.ID
             ' Windows closed by CloseAllReportWindows carry the "IGNORE" tag. Skipping them keeps
             ' the dictionary from being changed while that loop is still enumerating its Values.
@@ -227,7 +227,7 @@ Partial Public Class OBJMan
 
     Private Sub CloseAllReportWindows()
         Try
-            For Each objWin As DRARALIO.FReports In Me.m_ReportWindows.Values
+            For Each objWin As TORTERIO.BLL.LROOE.FReports In Me.m_ReportWindows.Values
                 objWin.Tag = "IGNORE"
                 objWin.Close()
                 objWin.Dispose()
@@ -245,14 +245,14 @@ Partial Public Class OBJMan
         ' The floor ids come as a comma-separated SQL IN list and are split into single ids.
         Dim aryFloorIDs() As String = TORTERIO.BLL.Common.ObjectKeyProvider.GetFloorIds_FromROOMs_SQLIn.Split(","c)
         Dim strRKVIds As String = TORTERIO.BLL.Common.ObjectKeyProvider.GetRKVIds_FromCurrentSel_SQLIn("NETTOFLAECHE")
-        For Each objForm As DRARALIO.FReports In Me.m_ReportWindows.Values
+        For Each objForm As TORTERIO.BLL.LROOE.FReports In Me.m_ReportWindows.Values
             objForm.SelectedObjects = strRKVIds
             objForm.ObjectList = aryFloorIDs
         Next
     End Sub
 
     Private Sub ArrangeReportWindows(ByVal sender As Object, ByVal e As EventArgs)
-        Dim CurrentScreen As Screen = Screen.FromHandle(DirectCast(sender, DRARALIO.FReports).Handle)
+        Dim CurrentScreen As Screen = Screen.FromHandle(DirectCast(sender, TORTERIO.BLL.LROOE.FReports).Handle)
 
 
         ' Splits the working area evenly. With 1920 pixels and 3 windows each gets 640, placed at

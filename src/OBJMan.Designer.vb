@@ -28,11 +28,11 @@ Partial Class OBJMan
         Me.cmbAdresse = New System.Windows.Forms.ComboBox()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
         Me.DataGridFilterBox1 = New TORTERIO.DataGridFilterBox()
-        Me.dgVELDEZAObj = New TORTERIO.ADGV.AdvancedDataGridView()
+        Me.dgLIGObj = New TORTERIO.ADGV.AdvancedDataGridView()
         Me.colDatW = New System.Windows.Forms.DataGridViewImageColumn()
         Me.colHistorie = New System.Windows.Forms.DataGridViewImageColumn()
         Me.colDorisLnk = New System.Windows.Forms.DataGridViewImageColumn()
-        Me.colVeldezaID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colLigID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colWIEinheit = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colAdr = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colGRST = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -133,7 +133,7 @@ Partial Class OBJMan
         Me.TableLayoutPanel1.SuspendLayout()
         Me.FlowLayoutPanel4.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
-        CType(Me.dgVELDEZAObj, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgLIGObj, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.cmnuLiegList.SuspendLayout()
         Me.FlowLayoutPanel3.SuspendLayout()
         Me.cmsVerwaltung.SuspendLayout()
@@ -236,7 +236,7 @@ Partial Class OBJMan
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 91.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.FlowLayoutPanel4, 0, 2)
         Me.TableLayoutPanel1.Controls.Add(Me.FlowLayoutPanel1, 1, 2)
-        Me.TableLayoutPanel1.Controls.Add(Me.dgVELDEZAObj, 0, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.dgLIGObj, 0, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.panHTrim_Filter, 0, 3)
         Me.TableLayoutPanel1.Controls.Add(Me.FlowLayoutPanel3, 0, 1)
         Me.TableLayoutPanel1.Controls.Add(Me.cmdVerwaltung, 2, 0)
@@ -310,7 +310,7 @@ Partial Class OBJMan
         'DataGridFilterBox1
         '
         Me.DataGridFilterBox1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGridFilterBox1.Datagrid = Me.dgVELDEZAObj
+        Me.DataGridFilterBox1.Datagrid = Me.dgLIGObj
         Me.DataGridFilterBox1.ExcludeColumns = New String(-1) {}
         Me.DataGridFilterBox1.FilterDelay = 300
         Me.DataGridFilterBox1.FilterLabel = Me.lblFilterCount
@@ -326,25 +326,25 @@ Partial Class OBJMan
         Me.DataGridFilterBox1.Size = New System.Drawing.Size(197, 22)
         Me.DataGridFilterBox1.TabIndex = 50
         '
-        'dgVELDEZAObj
+        'dgLIGObj
         '
-        Me.dgVELDEZAObj.AllowUserToAddRows = False
-        Me.dgVELDEZAObj.AllowUserToDeleteRows = False
-        Me.dgVELDEZAObj.AllowUserToOrderColumns = True
-        Me.dgVELDEZAObj.AllowUserToResizeRows = False
-        Me.dgVELDEZAObj.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.dgLIGObj.AllowUserToAddRows = False
+        Me.dgLIGObj.AllowUserToDeleteRows = False
+        Me.dgLIGObj.AllowUserToOrderColumns = True
+        Me.dgLIGObj.AllowUserToResizeRows = False
+        Me.dgLIGObj.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                         Or System.Windows.Forms.AnchorStyles.Left) _
                         Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.dgVELDEZAObj.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
-        Me.dgVELDEZAObj.BackgroundColor = System.Drawing.Color.White
-        Me.dgVELDEZAObj.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.dgVELDEZAObj.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
-        Me.dgVELDEZAObj.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        Me.dgVELDEZAObj.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgVELDEZAObj.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDatW, Me.colHistorie, Me.colDorisLnk, Me.colVeldezaID, Me.colWIEinheit, Me.colAdr, Me.colGRST, Me.colAnVerkauf, Me.colArea, Me.colRepLiegObj, Me.colDatWieder, Me.colObjektnutzung, Me.colObjektadresse, Me.colSelObj, Me.colObjCount, Me.colAufgObjCnt, Me.colLiegSpan})
-        Me.TableLayoutPanel1.SetColumnSpan(Me.dgVELDEZAObj, 5)
-        Me.dgVELDEZAObj.ContextMenuStrip = Me.cmnuLiegList
-        Me.dgVELDEZAObj.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.All
+        Me.dgLIGObj.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.dgLIGObj.BackgroundColor = System.Drawing.Color.White
+        Me.dgLIGObj.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.dgLIGObj.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
+        Me.dgLIGObj.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
+        Me.dgLIGObj.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgLIGObj.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDatW, Me.colHistorie, Me.colDorisLnk, Me.colLigID, Me.colWIEinheit, Me.colAdr, Me.colGRST, Me.colAnVerkauf, Me.colArea, Me.colRepLiegObj, Me.colDatWieder, Me.colObjektnutzung, Me.colObjektadresse, Me.colSelObj, Me.colObjCount, Me.colAufgObjCnt, Me.colLiegSpan})
+        Me.TableLayoutPanel1.SetColumnSpan(Me.dgLIGObj, 5)
+        Me.dgLIGObj.ContextMenuStrip = Me.cmnuLiegList
+        Me.dgLIGObj.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.All
         DataGridViewCellStyle29.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle29.BackColor = System.Drawing.Color.White
         DataGridViewCellStyle29.Font = New System.Drawing.Font("Arial", 9.0!)
@@ -352,20 +352,20 @@ Partial Class OBJMan
         DataGridViewCellStyle29.SelectionBackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         DataGridViewCellStyle29.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle29.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.dgVELDEZAObj.DefaultCellStyle = DataGridViewCellStyle29
-        Me.dgVELDEZAObj.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.DefaultHierarchy
-        Me.dgVELDEZAObj.EnableHeadersVisualStyles = False
-        Me.dgVELDEZAObj.Font = New System.Drawing.Font("Arial", 9.0!)
-        Me.dgVELDEZAObj.GridColor = System.Drawing.Color.White
-        Me.dgVELDEZAObj.Location = New System.Drawing.Point(3, 103)
-        Me.dgVELDEZAObj.MultiSelect = False
-        Me.dgVELDEZAObj.Name = "dgVELDEZAObj"
-        Me.dgVELDEZAObj.ReadOnly = True
-        Me.dgVELDEZAObj.RowHeadersVisible = False
-        Me.dgVELDEZAObj.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.dgVELDEZAObj.Size = New System.Drawing.Size(857, 174)
-        Me.dgVELDEZAObj.SortDescription = CType(resources.GetObject("dgVELDEZAObj.SortDescription"), System.Collections.Generic.Dictionary(Of String, String))
-        Me.dgVELDEZAObj.TabIndex = 9
+        Me.dgLIGObj.DefaultCellStyle = DataGridViewCellStyle29
+        Me.dgLIGObj.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.DefaultHierarchy
+        Me.dgLIGObj.EnableHeadersVisualStyles = False
+        Me.dgLIGObj.Font = New System.Drawing.Font("Arial", 9.0!)
+        Me.dgLIGObj.GridColor = System.Drawing.Color.White
+        Me.dgLIGObj.Location = New System.Drawing.Point(3, 103)
+        Me.dgLIGObj.MultiSelect = False
+        Me.dgLIGObj.Name = "dgLIGObj"
+        Me.dgLIGObj.ReadOnly = True
+        Me.dgLIGObj.RowHeadersVisible = False
+        Me.dgLIGObj.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.dgLIGObj.Size = New System.Drawing.Size(857, 174)
+        Me.dgLIGObj.SortDescription = CType(resources.GetObject("dgLIGObj.SortDescription"), System.Collections.Generic.Dictionary(Of String, String))
+        Me.dgLIGObj.TabIndex = 9
         '
         'colDatW
         '
@@ -399,16 +399,16 @@ Partial Class OBJMan
         Me.colDorisLnk.Visible = False
         Me.colDorisLnk.Width = 80
         '
-        'colVeldezaID
+        'colLigID
         '
-        Me.colVeldezaID.DataPropertyName = "LIEGID"
-        Me.colVeldezaID.HeaderText = "Lieg-ID"
-        Me.colVeldezaID.MinimumWidth = 24
-        Me.colVeldezaID.Name = "colVeldezaID"
-        Me.colVeldezaID.ReadOnly = True
-        Me.colVeldezaID.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.colVeldezaID.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.colVeldezaID.Width = 69
+        Me.colLigID.DataPropertyName = "LIEGID"
+        Me.colLigID.HeaderText = "Lieg-ID"
+        Me.colLigID.MinimumWidth = 24
+        Me.colLigID.Name = "colLigID"
+        Me.colLigID.ReadOnly = True
+        Me.colLigID.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.colLigID.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.colLigID.Width = 69
         '
         'colWIEinheit
         '
@@ -1388,7 +1388,7 @@ Partial Class OBJMan
         Me.FlowLayoutPanel4.PerformLayout()
         Me.FlowLayoutPanel1.ResumeLayout(False)
         Me.FlowLayoutPanel1.PerformLayout()
-        CType(Me.dgVELDEZAObj, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgLIGObj, System.ComponentModel.ISupportInitialize).EndInit()
         Me.cmnuLiegList.ResumeLayout(False)
         Me.FlowLayoutPanel3.ResumeLayout(False)
         Me.FlowLayoutPanel3.PerformLayout()

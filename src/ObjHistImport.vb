@@ -1,15 +1,15 @@
 Imports System.IO
-Imports ISH.XMLStructure
+Imports TORTERIO.XMLStructure
 
 ''' <summary>Objekthistorie-Import</summary>
 Public Class ObjHistImport
 
-    Public Property Datasource As ISHDataSource
+    Public Property Datasource As TORTERIODataSource
 
     Public Sub New()
     End Sub
 
-    Public Sub New(datasource As ISHDataSource)
+    Public Sub New(datasource As TORTERIODataSource)
         Me.Datasource = datasource
     End Sub
 

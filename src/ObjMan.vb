@@ -85,7 +85,7 @@ Partial Public Class OBJMan
     ''' </summary>
     Private m_AnVerControlParsers As New Dictionary(Of String, TORTERIO.Parsers.IParser)
 
-    Private m_SecPolicy As DRARALIOSecurityPolicy
+    Private m_SecPolicy As LROOESecurityPolicy
 
     ''' <summary>
     ''' This is nullable so that Nothing can mean no key time has been recorded, which no real Date
@@ -116,7 +116,7 @@ Partial Public Class OBJMan
     ''' <summary>
     ''' One report window per Guid, and Dictionary.Add throws on a key that is already present.
     ''' </summary>
-    Private m_ReportWindows As New Dictionary(Of Guid, TORTERIO.BLL.DRARALIO.FReports)
+    Private m_ReportWindows As New Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports)
 
     ''' <summary>
     ''' These id strings start as String.Empty rather than Nothing, so they can be concatenated or

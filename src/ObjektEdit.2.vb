@@ -1,11 +1,11 @@
 Partial Public Class ObjektEdit
     Inherits System.Windows.Forms.UserControl
 
-    Private WithEvents hlp As ISH.BLL.ISHHelpProvider
+    Private WithEvents hlp As TORTERIO.BLL.TORTERIOHelpProvider
     ''' <summary>
     ''' Users may add rows here but not delete them.
     ''' </summary>
-    Private WithEvents dgBT As ISH.ISH_DataGridView
+    Private WithEvents dgBT As TORTERIO.TORTERIO_DataGridView
     ''' <summary>
     ''' This column is hidden but bound to BTID, so each row keeps its key without showing it.
     ''' </summary>
@@ -83,7 +83,7 @@ Partial Public Class ObjektEdit
     ''' Users cannot add rows directly. New addresses are entered through the Nebenadressen text
     ''' boxes and cmdAddAdr.
     ''' </summary>
-    Private WithEvents dgNebenadressen As ISH.ISH_DataGridView
+    Private WithEvents dgNebenadressen As TORTERIO.TORTERIO_DataGridView
     Private WithEvents lnkUEnBerVer As LinkLabel
     Private WithEvents TableLayoutPanel1 As TableLayoutPanel
     Private WithEvents Label37 As Label
@@ -91,8 +91,8 @@ Partial Public Class ObjektEdit
     ''' Rows cannot be added in the grid. The "Fassade hinzufügen" context menu is the entry point,
     ''' and dgDach works the same way through cmsDach.
     ''' </summary>
-    Private WithEvents dgFassaden As ISH.ISH_DataGridView
-    Private WithEvents dgDach As ISH.ISH_DataGridView
+    Private WithEvents dgFassaden As TORTERIO.TORTERIO_DataGridView
+    Private WithEvents dgDach As TORTERIO.TORTERIO_DataGridView
     Private WithEvents FlowLayoutPanel1 As FlowLayoutPanel
     Private WithEvents Label53 As Label
     Private WithEvents lbSummeFassade As Label
@@ -116,7 +116,7 @@ Partial Public Class ObjektEdit
     ''' at least its minimum of 400.
     ''' </summary>
     Private WithEvents SplitContainer1 As SplitContainer
-    Private WithEvents dgZusaetzlichePersonen As ISH.ISH_DataGridView
+    Private WithEvents dgZusaetzlichePersonen As TORTERIO.TORTERIO_DataGridView
     Private WithEvents txtAlarmZutritt As TextBox
     Private WithEvents Label16 As Label
     Private WithEvents txtPortier As TextBox
@@ -244,7 +244,7 @@ Partial Public Class ObjektEdit
     ''' <summary>
     ''' The minimum height of 300 keeps the owner-drawn list usable when the row span is squeezed.
     ''' </summary>
-    Private WithEvents lstDocs As ISH.ISH_ListView
+    Private WithEvents lstDocs As TORTERIO.TORTERIO_ListView
     Private WithEvents cmnuDoc As ContextMenuStrip
     Private WithEvents mnuShowDoc As ToolStripMenuItem
     Private WithEvents colBez As ColumnHeader
@@ -254,28 +254,28 @@ Partial Public Class ObjektEdit
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim DefaultTheme1 As ISH.ISH_Theming.Themes.DefaultTheme = New ISH.ISH_Theming.Themes.DefaultTheme()
+        Dim DefaultTheme1 As TORTERIO.TORTERIO_Theming.Themes.DefaultTheme = New TORTERIO.TORTERIO_Theming.Themes.DefaultTheme()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ObjektEdit))
-        Dim ISH_AlternatingRowsDefaultCellStyleDG1 As ISH.ISH_AlternatingRowsDefaultCellStyleDG = New ISH.ISH_AlternatingRowsDefaultCellStyleDG()
-        Dim ISH_ColumnHeadersDefaultCellStyleDG1 As ISH.ISH_ColumnHeadersDefaultCellStyleDG = New ISH.ISH_ColumnHeadersDefaultCellStyleDG()
-        Dim ISH_DefaultCellStyleDG1 As ISH.ISH_DefaultCellStyleDG = New ISH.ISH_DefaultCellStyleDG()
-        Dim ISH_RowHeadersDefaultCellStyleDG1 As ISH.ISH_RowHeadersDefaultCellStyleDG = New ISH.ISH_RowHeadersDefaultCellStyleDG()
-        Dim ISH_AlternatingRowsDefaultCellStyleDG2 As ISH.ISH_AlternatingRowsDefaultCellStyleDG = New ISH.ISH_AlternatingRowsDefaultCellStyleDG()
-        Dim ISH_ColumnHeadersDefaultCellStyleDG2 As ISH.ISH_ColumnHeadersDefaultCellStyleDG = New ISH.ISH_ColumnHeadersDefaultCellStyleDG()
-        Dim ISH_DefaultCellStyleDG2 As ISH.ISH_DefaultCellStyleDG = New ISH.ISH_DefaultCellStyleDG()
-        Dim ISH_RowHeadersDefaultCellStyleDG2 As ISH.ISH_RowHeadersDefaultCellStyleDG = New ISH.ISH_RowHeadersDefaultCellStyleDG()
-        Dim ISH_AlternatingRowsDefaultCellStyleDG3 As ISH.ISH_AlternatingRowsDefaultCellStyleDG = New ISH.ISH_AlternatingRowsDefaultCellStyleDG()
-        Dim ISH_ColumnHeadersDefaultCellStyleDG3 As ISH.ISH_ColumnHeadersDefaultCellStyleDG = New ISH.ISH_ColumnHeadersDefaultCellStyleDG()
-        Dim ISH_DefaultCellStyleDG3 As ISH.ISH_DefaultCellStyleDG = New ISH.ISH_DefaultCellStyleDG()
-        Dim ISH_RowHeadersDefaultCellStyleDG3 As ISH.ISH_RowHeadersDefaultCellStyleDG = New ISH.ISH_RowHeadersDefaultCellStyleDG()
-        Dim ISH_AlternatingRowsDefaultCellStyleDG4 As ISH.ISH_AlternatingRowsDefaultCellStyleDG = New ISH.ISH_AlternatingRowsDefaultCellStyleDG()
-        Dim ISH_ColumnHeadersDefaultCellStyleDG4 As ISH.ISH_ColumnHeadersDefaultCellStyleDG = New ISH.ISH_ColumnHeadersDefaultCellStyleDG()
-        Dim ISH_DefaultCellStyleDG4 As ISH.ISH_DefaultCellStyleDG = New ISH.ISH_DefaultCellStyleDG()
-        Dim ISH_RowHeadersDefaultCellStyleDG4 As ISH.ISH_RowHeadersDefaultCellStyleDG = New ISH.ISH_RowHeadersDefaultCellStyleDG()
-        Dim ISH_AlternatingRowsDefaultCellStyleDG5 As ISH.ISH_AlternatingRowsDefaultCellStyleDG = New ISH.ISH_AlternatingRowsDefaultCellStyleDG()
-        Dim ISH_ColumnHeadersDefaultCellStyleDG5 As ISH.ISH_ColumnHeadersDefaultCellStyleDG = New ISH.ISH_ColumnHeadersDefaultCellStyleDG()
-        Dim ISH_DefaultCellStyleDG5 As ISH.ISH_DefaultCellStyleDG = New ISH.ISH_DefaultCellStyleDG()
-        Dim ISH_RowHeadersDefaultCellStyleDG5 As ISH.ISH_RowHeadersDefaultCellStyleDG = New ISH.ISH_RowHeadersDefaultCellStyleDG()
+        Dim TORTERIO_AlternatingRowsDefaultCellStyleDG1 As TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG = New TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG()
+        Dim TORTERIO_ColumnHeadersDefaultCellStyleDG1 As TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG()
+        Dim TORTERIO_DefaultCellStyleDG1 As TORTERIO.TORTERIO_DefaultCellStyleDG = New TORTERIO.TORTERIO_DefaultCellStyleDG()
+        Dim TORTERIO_RowHeadersDefaultCellStyleDG1 As TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG()
+        Dim TORTERIO_AlternatingRowsDefaultCellStyleDG2 As TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG = New TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG()
+        Dim TORTERIO_ColumnHeadersDefaultCellStyleDG2 As TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG()
+        Dim TORTERIO_DefaultCellStyleDG2 As TORTERIO.TORTERIO_DefaultCellStyleDG = New TORTERIO.TORTERIO_DefaultCellStyleDG()
+        Dim TORTERIO_RowHeadersDefaultCellStyleDG2 As TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG()
+        Dim TORTERIO_AlternatingRowsDefaultCellStyleDG3 As TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG = New TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG()
+        Dim TORTERIO_ColumnHeadersDefaultCellStyleDG3 As TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG()
+        Dim TORTERIO_DefaultCellStyleDG3 As TORTERIO.TORTERIO_DefaultCellStyleDG = New TORTERIO.TORTERIO_DefaultCellStyleDG()
+        Dim TORTERIO_RowHeadersDefaultCellStyleDG3 As TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG()
+        Dim TORTERIO_AlternatingRowsDefaultCellStyleDG4 As TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG = New TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG()
+        Dim TORTERIO_ColumnHeadersDefaultCellStyleDG4 As TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG()
+        Dim TORTERIO_DefaultCellStyleDG4 As TORTERIO.TORTERIO_DefaultCellStyleDG = New TORTERIO.TORTERIO_DefaultCellStyleDG()
+        Dim TORTERIO_RowHeadersDefaultCellStyleDG4 As TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG()
+        Dim TORTERIO_AlternatingRowsDefaultCellStyleDG5 As TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG = New TORTERIO.TORTERIO_AlternatingRowsDefaultCellStyleDG()
+        Dim TORTERIO_ColumnHeadersDefaultCellStyleDG5 As TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_ColumnHeadersDefaultCellStyleDG()
+        Dim TORTERIO_DefaultCellStyleDG5 As TORTERIO.TORTERIO_DefaultCellStyleDG = New TORTERIO.TORTERIO_DefaultCellStyleDG()
+        Dim TORTERIO_RowHeadersDefaultCellStyleDG5 As TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG = New TORTERIO.TORTERIO_RowHeadersDefaultCellStyleDG()
         Me.tpanLiegAnVer = New System.Windows.Forms.TableLayoutPanel()
         Me.tbBHG_Bemerkung = New System.Windows.Forms.TextBox()
         Me.cbBehindertengerecht = New System.Windows.Forms.ComboBox()
@@ -290,7 +290,7 @@ Partial Public Class ObjektEdit
         Me.Label36 = New System.Windows.Forms.Label()
         Me.Label35 = New System.Windows.Forms.Label()
         Me.Label34 = New System.Windows.Forms.Label()
-        Me.lstDocs = New ISH.ISH_ListView()
+        Me.lstDocs = New TORTERIO.TORTERIO_ListView()
         Me.colBez = New System.Windows.Forms.ColumnHeader()
         Me.colCount = New System.Windows.Forms.ColumnHeader()
         Me.cmnuDoc = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -358,7 +358,7 @@ Partial Public Class ObjektEdit
         Me.txtBez = New System.Windows.Forms.TextBox()
         Me.txtNutz = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.dgBT = New ISH.ISH_DataGridView()
+        Me.dgBT = New TORTERIO.TORTERIO_DataGridView()
         Me.colBTID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colBTNR = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colBAUJAHR = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -373,7 +373,7 @@ Partial Public Class ObjektEdit
         Me.Label27 = New System.Windows.Forms.Label()
         Me.txtSchneeFlaeche = New System.Windows.Forms.TextBox()
         Me.cmdObjManInt = New System.Windows.Forms.Button()
-        Me.lstPlanDir = New ISH.ISH_ListView()
+        Me.lstPlanDir = New TORTERIO.TORTERIO_ListView()
         Me.Planname = New System.Windows.Forms.ColumnHeader()
         Me.colLastWrite = New System.Windows.Forms.ColumnHeader()
         Me.cmsOpenPlan = New System.Windows.Forms.ContextMenuStrip(Me.components)
@@ -430,14 +430,14 @@ Partial Public Class ObjektEdit
         Me.lbBezeichnung = New System.Windows.Forms.Label()
         Me.Label52 = New System.Windows.Forms.Label()
         Me.tbBezeichnung = New System.Windows.Forms.TextBox()
-        Me.dgNebenadressen = New ISH.ISH_DataGridView()
+        Me.dgNebenadressen = New TORTERIO.TORTERIO_DataGridView()
         Me.lnkUEnBerVer = New System.Windows.Forms.LinkLabel()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.Label37 = New System.Windows.Forms.Label()
-        Me.dgFassaden = New ISH.ISH_DataGridView()
+        Me.dgFassaden = New TORTERIO.TORTERIO_DataGridView()
         Me.cmsFassade = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.FassadeHinzufügenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.dgDach = New ISH.ISH_DataGridView()
+        Me.dgDach = New TORTERIO.TORTERIO_DataGridView()
         Me.cmsDach = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.DachHinzufügenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
@@ -454,7 +454,7 @@ Partial Public Class ObjektEdit
         Me.tbVerwaltungText = New System.Windows.Forms.TextBox()
         Me.tbInstandhaltungText = New System.Windows.Forms.TextBox()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
-        Me.dgZusaetzlichePersonen = New ISH.ISH_DataGridView()
+        Me.dgZusaetzlichePersonen = New TORTERIO.TORTERIO_DataGridView()
         Me.btnObjektverantwortlicheUbertragen = New System.Windows.Forms.Button()
         Me.cmdVerantwortliche = New System.Windows.Forms.Button()
         Me.cmdHelp = New System.Windows.Forms.Button()
@@ -494,7 +494,7 @@ Partial Public Class ObjektEdit
         Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn4 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn5 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.hlp = New ISH.BLL.ISHHelpProvider()
+        Me.hlp = New TORTERIO.BLL.TORTERIOHelpProvider()
         Me.tpanLiegAnVer.SuspendLayout()
         Me.cmnuDoc.SuspendLayout()
         CType(Me.dgBT, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -1783,52 +1783,52 @@ Partial Public Class ObjektEdit
         'dgBT
         '
         Me.dgBT.AllowUserToDeleteRows = False
-        ISH_AlternatingRowsDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
-        ISH_AlternatingRowsDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_AlternatingRowsDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
-        ISH_AlternatingRowsDefaultCellStyleDG1.Theme = DefaultTheme1
-        Me.dgBT.AlternatingRowsDefaultCellStyle = ISH_AlternatingRowsDefaultCellStyleDG1
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_AlternatingRowsDefaultCellStyleDG1.Theme = DefaultTheme1
+        Me.dgBT.AlternatingRowsDefaultCellStyle = TORTERIO_AlternatingRowsDefaultCellStyleDG1
         Me.dgBT.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         Me.dgBT.BackgroundColor = System.Drawing.Color.White
         Me.dgBT.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgBT.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.dgBT.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        ISH_ColumnHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_ColumnHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        ISH_ColumnHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG1.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
-        ISH_ColumnHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
-        ISH_ColumnHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgBT.ColumnHeadersDefaultCellStyle = ISH_ColumnHeadersDefaultCellStyleDG1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgBT.ColumnHeadersDefaultCellStyle = TORTERIO_ColumnHeadersDefaultCellStyleDG1
         Me.dgBT.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgBT.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colBTID, Me.colBTNR, Me.colBAUJAHR, Me.colBESCHR, Me.colBTSpan})
         Me.tpanLiegAnVer.SetColumnSpan(Me.dgBT, 6)
-        ISH_DefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_DefaultCellStyleDG1.BackColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_DefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_DefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_DefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG1.Theme = DefaultTheme1
-        ISH_DefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.False
-        Me.dgBT.DefaultCellStyle = ISH_DefaultCellStyleDG1
+        TORTERIO_DefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_DefaultCellStyleDG1.BackColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_DefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_DefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_DefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG1.Theme = DefaultTheme1
+        TORTERIO_DefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.False
+        Me.dgBT.DefaultCellStyle = TORTERIO_DefaultCellStyleDG1
         Me.dgBT.EnableHeadersVisualStyles = False
         Me.dgBT.Font = New System.Drawing.Font("Arial", 9.0!)
         Me.dgBT.GridColor = System.Drawing.Color.White
         Me.dgBT.Location = New System.Drawing.Point(3, 707)
         Me.dgBT.Name = "dgBT"
-        ISH_RowHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_RowHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_RowHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_RowHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_RowHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
-        ISH_RowHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgBT.RowHeadersDefaultCellStyle = ISH_RowHeadersDefaultCellStyleDG1
+        TORTERIO_RowHeadersDefaultCellStyleDG1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_RowHeadersDefaultCellStyleDG1.BackColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG1.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_RowHeadersDefaultCellStyleDG1.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_RowHeadersDefaultCellStyleDG1.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_RowHeadersDefaultCellStyleDG1.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG1.Theme = DefaultTheme1
+        TORTERIO_RowHeadersDefaultCellStyleDG1.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgBT.RowHeadersDefaultCellStyle = TORTERIO_RowHeadersDefaultCellStyleDG1
         Me.dgBT.RowHeadersVisible = False
         Me.dgBT.RowHeadersWidth = 82
         Me.tpanLiegAnVer.SetRowSpan(Me.dgBT, 6)
@@ -2715,52 +2715,52 @@ Partial Public Class ObjektEdit
         Me.dgNebenadressen.AllowUserToAddRows = False
         Me.dgNebenadressen.AllowUserToDeleteRows = False
         Me.dgNebenadressen.AllowUserToOrderColumns = True
-        ISH_AlternatingRowsDefaultCellStyleDG2.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
-        ISH_AlternatingRowsDefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_AlternatingRowsDefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.White
-        ISH_AlternatingRowsDefaultCellStyleDG2.Theme = DefaultTheme1
-        Me.dgNebenadressen.AlternatingRowsDefaultCellStyle = ISH_AlternatingRowsDefaultCellStyleDG2
+        TORTERIO_AlternatingRowsDefaultCellStyleDG2.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_AlternatingRowsDefaultCellStyleDG2.Theme = DefaultTheme1
+        Me.dgNebenadressen.AlternatingRowsDefaultCellStyle = TORTERIO_AlternatingRowsDefaultCellStyleDG2
         Me.dgNebenadressen.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         Me.dgNebenadressen.BackgroundColor = System.Drawing.Color.White
         Me.dgNebenadressen.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgNebenadressen.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.dgNebenadressen.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        ISH_ColumnHeadersDefaultCellStyleDG2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_ColumnHeadersDefaultCellStyleDG2.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        ISH_ColumnHeadersDefaultCellStyleDG2.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG2.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
-        ISH_ColumnHeadersDefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG2.Theme = DefaultTheme1
-        ISH_ColumnHeadersDefaultCellStyleDG2.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgNebenadressen.ColumnHeadersDefaultCellStyle = ISH_ColumnHeadersDefaultCellStyleDG2
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.Theme = DefaultTheme1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG2.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgNebenadressen.ColumnHeadersDefaultCellStyle = TORTERIO_ColumnHeadersDefaultCellStyleDG2
         Me.dgNebenadressen.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.tpanLiegAnVer.SetColumnSpan(Me.dgNebenadressen, 6)
-        ISH_DefaultCellStyleDG2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_DefaultCellStyleDG2.BackColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG2.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_DefaultCellStyleDG2.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_DefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_DefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG2.Theme = DefaultTheme1
-        ISH_DefaultCellStyleDG2.WrapMode = System.Windows.Forms.DataGridViewTriState.False
-        Me.dgNebenadressen.DefaultCellStyle = ISH_DefaultCellStyleDG2
+        TORTERIO_DefaultCellStyleDG2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_DefaultCellStyleDG2.BackColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG2.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_DefaultCellStyleDG2.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_DefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_DefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG2.Theme = DefaultTheme1
+        TORTERIO_DefaultCellStyleDG2.WrapMode = System.Windows.Forms.DataGridViewTriState.False
+        Me.dgNebenadressen.DefaultCellStyle = TORTERIO_DefaultCellStyleDG2
         Me.dgNebenadressen.EnableHeadersVisualStyles = False
         Me.dgNebenadressen.Font = New System.Drawing.Font("Arial", 9.0!)
         Me.dgNebenadressen.GridColor = System.Drawing.Color.White
         Me.dgNebenadressen.Location = New System.Drawing.Point(3, 594)
         Me.dgNebenadressen.MultiSelect = False
         Me.dgNebenadressen.Name = "dgNebenadressen"
-        ISH_RowHeadersDefaultCellStyleDG2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_RowHeadersDefaultCellStyleDG2.BackColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG2.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_RowHeadersDefaultCellStyleDG2.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_RowHeadersDefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_RowHeadersDefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG2.Theme = DefaultTheme1
-        ISH_RowHeadersDefaultCellStyleDG2.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgNebenadressen.RowHeadersDefaultCellStyle = ISH_RowHeadersDefaultCellStyleDG2
+        TORTERIO_RowHeadersDefaultCellStyleDG2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_RowHeadersDefaultCellStyleDG2.BackColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG2.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_RowHeadersDefaultCellStyleDG2.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_RowHeadersDefaultCellStyleDG2.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_RowHeadersDefaultCellStyleDG2.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG2.Theme = DefaultTheme1
+        TORTERIO_RowHeadersDefaultCellStyleDG2.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgNebenadressen.RowHeadersDefaultCellStyle = TORTERIO_RowHeadersDefaultCellStyleDG2
         Me.dgNebenadressen.RowHeadersVisible = False
         Me.dgNebenadressen.RowHeadersWidth = 25
         Me.dgNebenadressen.RowTemplate.Height = 24
@@ -2822,38 +2822,38 @@ Partial Public Class ObjektEdit
         Me.dgFassaden.AllowUserToDeleteRows = False
         Me.dgFassaden.AllowUserToOrderColumns = True
         Me.dgFassaden.AllowUserToResizeRows = False
-        ISH_AlternatingRowsDefaultCellStyleDG3.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
-        ISH_AlternatingRowsDefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_AlternatingRowsDefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.White
-        ISH_AlternatingRowsDefaultCellStyleDG3.Theme = DefaultTheme1
-        Me.dgFassaden.AlternatingRowsDefaultCellStyle = ISH_AlternatingRowsDefaultCellStyleDG3
+        TORTERIO_AlternatingRowsDefaultCellStyleDG3.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_AlternatingRowsDefaultCellStyleDG3.Theme = DefaultTheme1
+        Me.dgFassaden.AlternatingRowsDefaultCellStyle = TORTERIO_AlternatingRowsDefaultCellStyleDG3
         Me.dgFassaden.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         Me.dgFassaden.BackgroundColor = System.Drawing.Color.White
         Me.dgFassaden.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgFassaden.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.dgFassaden.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        ISH_ColumnHeadersDefaultCellStyleDG3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_ColumnHeadersDefaultCellStyleDG3.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        ISH_ColumnHeadersDefaultCellStyleDG3.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG3.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
-        ISH_ColumnHeadersDefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG3.Theme = DefaultTheme1
-        ISH_ColumnHeadersDefaultCellStyleDG3.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgFassaden.ColumnHeadersDefaultCellStyle = ISH_ColumnHeadersDefaultCellStyleDG3
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.Theme = DefaultTheme1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG3.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgFassaden.ColumnHeadersDefaultCellStyle = TORTERIO_ColumnHeadersDefaultCellStyleDG3
         Me.dgFassaden.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.TableLayoutPanel1.SetColumnSpan(Me.dgFassaden, 2)
         Me.dgFassaden.ContextMenuStrip = Me.cmsFassade
-        ISH_DefaultCellStyleDG3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_DefaultCellStyleDG3.BackColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG3.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_DefaultCellStyleDG3.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_DefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_DefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG3.Theme = DefaultTheme1
-        ISH_DefaultCellStyleDG3.WrapMode = System.Windows.Forms.DataGridViewTriState.False
-        Me.dgFassaden.DefaultCellStyle = ISH_DefaultCellStyleDG3
+        TORTERIO_DefaultCellStyleDG3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_DefaultCellStyleDG3.BackColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG3.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_DefaultCellStyleDG3.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_DefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_DefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG3.Theme = DefaultTheme1
+        TORTERIO_DefaultCellStyleDG3.WrapMode = System.Windows.Forms.DataGridViewTriState.False
+        Me.dgFassaden.DefaultCellStyle = TORTERIO_DefaultCellStyleDG3
         Me.dgFassaden.EnableHeadersVisualStyles = False
         Me.dgFassaden.Font = New System.Drawing.Font("Arial", 9.0!)
         Me.dgFassaden.GridColor = System.Drawing.Color.White
@@ -2861,15 +2861,15 @@ Partial Public Class ObjektEdit
         Me.dgFassaden.Margin = New System.Windows.Forms.Padding(0)
         Me.dgFassaden.MultiSelect = False
         Me.dgFassaden.Name = "dgFassaden"
-        ISH_RowHeadersDefaultCellStyleDG3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_RowHeadersDefaultCellStyleDG3.BackColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG3.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_RowHeadersDefaultCellStyleDG3.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_RowHeadersDefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_RowHeadersDefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG3.Theme = DefaultTheme1
-        ISH_RowHeadersDefaultCellStyleDG3.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgFassaden.RowHeadersDefaultCellStyle = ISH_RowHeadersDefaultCellStyleDG3
+        TORTERIO_RowHeadersDefaultCellStyleDG3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_RowHeadersDefaultCellStyleDG3.BackColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG3.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_RowHeadersDefaultCellStyleDG3.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_RowHeadersDefaultCellStyleDG3.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_RowHeadersDefaultCellStyleDG3.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG3.Theme = DefaultTheme1
+        TORTERIO_RowHeadersDefaultCellStyleDG3.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgFassaden.RowHeadersDefaultCellStyle = TORTERIO_RowHeadersDefaultCellStyleDG3
         Me.dgFassaden.RowHeadersVisible = False
         Me.dgFassaden.RowHeadersWidth = 25
         Me.dgFassaden.RowTemplate.Height = 24
@@ -2899,39 +2899,39 @@ Partial Public Class ObjektEdit
         Me.dgDach.AllowUserToDeleteRows = False
         Me.dgDach.AllowUserToOrderColumns = True
         Me.dgDach.AllowUserToResizeRows = False
-        ISH_AlternatingRowsDefaultCellStyleDG4.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
-        ISH_AlternatingRowsDefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_AlternatingRowsDefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.White
-        ISH_AlternatingRowsDefaultCellStyleDG4.Theme = DefaultTheme1
-        Me.dgDach.AlternatingRowsDefaultCellStyle = ISH_AlternatingRowsDefaultCellStyleDG4
+        TORTERIO_AlternatingRowsDefaultCellStyleDG4.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_AlternatingRowsDefaultCellStyleDG4.Theme = DefaultTheme1
+        Me.dgDach.AlternatingRowsDefaultCellStyle = TORTERIO_AlternatingRowsDefaultCellStyleDG4
         Me.dgDach.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         Me.dgDach.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
         Me.dgDach.BackgroundColor = System.Drawing.Color.White
         Me.dgDach.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgDach.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.dgDach.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        ISH_ColumnHeadersDefaultCellStyleDG4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_ColumnHeadersDefaultCellStyleDG4.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        ISH_ColumnHeadersDefaultCellStyleDG4.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG4.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
-        ISH_ColumnHeadersDefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG4.Theme = DefaultTheme1
-        ISH_ColumnHeadersDefaultCellStyleDG4.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgDach.ColumnHeadersDefaultCellStyle = ISH_ColumnHeadersDefaultCellStyleDG4
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.Theme = DefaultTheme1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG4.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgDach.ColumnHeadersDefaultCellStyle = TORTERIO_ColumnHeadersDefaultCellStyleDG4
         Me.dgDach.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.TableLayoutPanel1.SetColumnSpan(Me.dgDach, 2)
         Me.dgDach.ContextMenuStrip = Me.cmsDach
-        ISH_DefaultCellStyleDG4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_DefaultCellStyleDG4.BackColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG4.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_DefaultCellStyleDG4.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_DefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_DefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG4.Theme = DefaultTheme1
-        ISH_DefaultCellStyleDG4.WrapMode = System.Windows.Forms.DataGridViewTriState.False
-        Me.dgDach.DefaultCellStyle = ISH_DefaultCellStyleDG4
+        TORTERIO_DefaultCellStyleDG4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_DefaultCellStyleDG4.BackColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG4.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_DefaultCellStyleDG4.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_DefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_DefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG4.Theme = DefaultTheme1
+        TORTERIO_DefaultCellStyleDG4.WrapMode = System.Windows.Forms.DataGridViewTriState.False
+        Me.dgDach.DefaultCellStyle = TORTERIO_DefaultCellStyleDG4
         Me.dgDach.EnableHeadersVisualStyles = False
         Me.dgDach.Font = New System.Drawing.Font("Arial", 9.0!)
         Me.dgDach.GridColor = System.Drawing.Color.White
@@ -2939,15 +2939,15 @@ Partial Public Class ObjektEdit
         Me.dgDach.Margin = New System.Windows.Forms.Padding(0)
         Me.dgDach.MultiSelect = False
         Me.dgDach.Name = "dgDach"
-        ISH_RowHeadersDefaultCellStyleDG4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_RowHeadersDefaultCellStyleDG4.BackColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG4.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_RowHeadersDefaultCellStyleDG4.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_RowHeadersDefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_RowHeadersDefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG4.Theme = DefaultTheme1
-        ISH_RowHeadersDefaultCellStyleDG4.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgDach.RowHeadersDefaultCellStyle = ISH_RowHeadersDefaultCellStyleDG4
+        TORTERIO_RowHeadersDefaultCellStyleDG4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_RowHeadersDefaultCellStyleDG4.BackColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG4.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_RowHeadersDefaultCellStyleDG4.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_RowHeadersDefaultCellStyleDG4.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_RowHeadersDefaultCellStyleDG4.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG4.Theme = DefaultTheme1
+        TORTERIO_RowHeadersDefaultCellStyleDG4.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgDach.RowHeadersDefaultCellStyle = TORTERIO_RowHeadersDefaultCellStyleDG4
         Me.dgDach.RowHeadersVisible = False
         Me.dgDach.RowHeadersWidth = 25
         Me.dgDach.RowTemplate.Height = 24
@@ -3130,35 +3130,35 @@ Partial Public Class ObjektEdit
         Me.dgZusaetzlichePersonen.AllowUserToAddRows = False
         Me.dgZusaetzlichePersonen.AllowUserToDeleteRows = False
         Me.dgZusaetzlichePersonen.AllowUserToResizeRows = False
-        ISH_AlternatingRowsDefaultCellStyleDG5.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
-        ISH_AlternatingRowsDefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_AlternatingRowsDefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.White
-        ISH_AlternatingRowsDefaultCellStyleDG5.Theme = DefaultTheme1
-        Me.dgZusaetzlichePersonen.AlternatingRowsDefaultCellStyle = ISH_AlternatingRowsDefaultCellStyleDG5
+        TORTERIO_AlternatingRowsDefaultCellStyleDG5.BackColor = System.Drawing.Color.FromArgb(245, 246, 246)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_AlternatingRowsDefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_AlternatingRowsDefaultCellStyleDG5.Theme = DefaultTheme1
+        Me.dgZusaetzlichePersonen.AlternatingRowsDefaultCellStyle = TORTERIO_AlternatingRowsDefaultCellStyleDG5
         Me.dgZusaetzlichePersonen.BackgroundColor = System.Drawing.Color.White
         Me.dgZusaetzlichePersonen.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.dgZusaetzlichePersonen.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleHorizontal
         Me.dgZusaetzlichePersonen.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.None
-        ISH_ColumnHeadersDefaultCellStyleDG5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_ColumnHeadersDefaultCellStyleDG5.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        ISH_ColumnHeadersDefaultCellStyleDG5.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG5.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
-        ISH_ColumnHeadersDefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
-        ISH_ColumnHeadersDefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_ColumnHeadersDefaultCellStyleDG5.Theme = DefaultTheme1
-        ISH_ColumnHeadersDefaultCellStyleDG5.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgZusaetzlichePersonen.ColumnHeadersDefaultCellStyle = ISH_ColumnHeadersDefaultCellStyleDG5
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.BackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.Padding = New System.Windows.Forms.Padding(0, 5, 0, 5)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(241, 241, 242)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.Theme = DefaultTheme1
+        TORTERIO_ColumnHeadersDefaultCellStyleDG5.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgZusaetzlichePersonen.ColumnHeadersDefaultCellStyle = TORTERIO_ColumnHeadersDefaultCellStyleDG5
         Me.dgZusaetzlichePersonen.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        ISH_DefaultCellStyleDG5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_DefaultCellStyleDG5.BackColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG5.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_DefaultCellStyleDG5.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_DefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_DefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.White
-        ISH_DefaultCellStyleDG5.Theme = DefaultTheme1
-        ISH_DefaultCellStyleDG5.WrapMode = System.Windows.Forms.DataGridViewTriState.False
-        Me.dgZusaetzlichePersonen.DefaultCellStyle = ISH_DefaultCellStyleDG5
+        TORTERIO_DefaultCellStyleDG5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_DefaultCellStyleDG5.BackColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG5.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_DefaultCellStyleDG5.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_DefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_DefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_DefaultCellStyleDG5.Theme = DefaultTheme1
+        TORTERIO_DefaultCellStyleDG5.WrapMode = System.Windows.Forms.DataGridViewTriState.False
+        Me.dgZusaetzlichePersonen.DefaultCellStyle = TORTERIO_DefaultCellStyleDG5
         Me.dgZusaetzlichePersonen.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgZusaetzlichePersonen.EnableHeadersVisualStyles = False
         Me.dgZusaetzlichePersonen.Font = New System.Drawing.Font("Arial", 9.0!)
@@ -3167,15 +3167,15 @@ Partial Public Class ObjektEdit
         Me.dgZusaetzlichePersonen.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
         Me.dgZusaetzlichePersonen.MultiSelect = False
         Me.dgZusaetzlichePersonen.Name = "dgZusaetzlichePersonen"
-        ISH_RowHeadersDefaultCellStyleDG5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        ISH_RowHeadersDefaultCellStyleDG5.BackColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG5.Font = New System.Drawing.Font("Arial", 9.0!)
-        ISH_RowHeadersDefaultCellStyleDG5.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
-        ISH_RowHeadersDefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
-        ISH_RowHeadersDefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.White
-        ISH_RowHeadersDefaultCellStyleDG5.Theme = DefaultTheme1
-        ISH_RowHeadersDefaultCellStyleDG5.WrapMode = System.Windows.Forms.DataGridViewTriState.True
-        Me.dgZusaetzlichePersonen.RowHeadersDefaultCellStyle = ISH_RowHeadersDefaultCellStyleDG5
+        TORTERIO_RowHeadersDefaultCellStyleDG5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        TORTERIO_RowHeadersDefaultCellStyleDG5.BackColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG5.Font = New System.Drawing.Font("Arial", 9.0!)
+        TORTERIO_RowHeadersDefaultCellStyleDG5.ForeColor = System.Drawing.Color.FromArgb(35, 31, 32)
+        TORTERIO_RowHeadersDefaultCellStyleDG5.SelectionBackColor = System.Drawing.Color.FromArgb(31, 121, 255)
+        TORTERIO_RowHeadersDefaultCellStyleDG5.SelectionForeColor = System.Drawing.Color.White
+        TORTERIO_RowHeadersDefaultCellStyleDG5.Theme = DefaultTheme1
+        TORTERIO_RowHeadersDefaultCellStyleDG5.WrapMode = System.Windows.Forms.DataGridViewTriState.True
+        Me.dgZusaetzlichePersonen.RowHeadersDefaultCellStyle = TORTERIO_RowHeadersDefaultCellStyleDG5
         Me.dgZusaetzlichePersonen.RowHeadersVisible = False
         Me.dgZusaetzlichePersonen.RowHeadersWidth = 25
         Me.dgZusaetzlichePersonen.RowTemplate.Height = 24

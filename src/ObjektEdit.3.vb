@@ -1,9 +1,9 @@
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ToolBar
-Imports ISH
-Imports ISH.BLL.Localization
-Imports ISH.BLL.ModuleBase
-Imports ISH.XMLConstants
-Imports ISH.XMLStructure
+Imports TORTERIO
+Imports TORTERIO.BLL.Localization
+Imports TORTERIO.BLL.ModuleBase
+Imports TORTERIO.XMLConstants
+Imports TORTERIO.XMLStructure
 
 Partial Public Class ObjektEdit
     Inherits System.Windows.Forms.UserControl
@@ -17,11 +17,11 @@ Partial Public Class ObjektEdit
 
     Private m_EventsEnabled As Boolean = True
 
-    Public Property DataSource() As ISHDataSource
+    Public Property DataSource() As TORTERIODataSource
         Get
             Return m_dataSource
         End Get
-        Set(ByVal value As ISHDataSource)
+        Set(ByVal value As TORTERIODataSource)
             m_dataSource = value
         End Set
     End Property
@@ -32,7 +32,7 @@ Partial Public Class ObjektEdit
     ''' </summary>
     Public Sub New(ByVal LiegId As String,
                    ByVal ObjId As String,
-                   ByVal dataSource As ISHDataSource,
+                   ByVal dataSource As TORTERIODataSource,
                    ByVal PluginManager As PlugInLib.PlugInManager,
                    ByVal PlanGroups As ArrayList,
                    ByVal secpol As LROOESecurityPolicy)
@@ -150,11 +150,11 @@ Partial Public Class ObjektEdit
 
             ' Groups the controls by their row in tpanLiegAnVer so a row can be collapsed once all
             ' of its controls are hidden.
-            ISHResourceManager.SR.GroupControlsByTableRows(tpanLiegAnVer, tpanLiegAnVer, groupedElements)
+            TORTERIOResourceManager.SR.GroupControlsByTableRows(tpanLiegAnVer, tpanLiegAnVer, groupedElements)
             For Each ctl As Control In dcontrols
                 ' Only a resource that parses as "false", in any letter case, hides a control. A
                 ' missing entry or any other value leaves it as it is.
-                Dim cv As Object = ISHResourceManager.SR.GetResource("Objektmanagement$Visible_" & ctl.Name)
+                Dim cv As Object = TORTERIOResourceManager.SR.GetResource("Objektmanagement$Visible_" & ctl.Name)
                 Dim isV As Boolean = True
                 If Boolean.TryParse(CType(cv, String), isV) AndAlso cv <> String.Empty AndAlso CType(cv, Boolean) = False Then
                     ctl.Visible = False

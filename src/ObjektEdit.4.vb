@@ -1,8 +1,8 @@
 Imports System.Data.Common
-Imports ISH.BLL
-Imports ISH.BLL.FMPerson
-Imports ISH.LogHandler
-Imports DRARALIOSecure
+Imports TORTERIO.BLL
+Imports TORTERIO.BLL.FMPerson
+Imports TORTERIO.LogHandler
+Imports LROOESecure
 Imports CommonUIControls
 
 Partial Public Class ObjektEdit

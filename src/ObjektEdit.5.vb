@@ -189,7 +189,7 @@ Partial Public Class ObjektEdit
 
                     ' Every facade row is written back by its autoid, changed or not. Facade rows
                     ' set only bezeichnung, m2 and material.
-                    Dim iup As New ISH.BLL.InsertUpateManager(m_dataSource, "t_objekt_huellflaechen")
+                    Dim iup As New TORTERIO.BLL.InsertUpateManager(m_dataSource, "t_objekt_huellflaechen")
                     iup.AddDataParameter("bezeichnung", zd("bezeichnung").ToString)
                     iup.AddDataParameter("m2", zd("m2").ToString)
                     iup.AddDataParameter("material", zd("material").ToString)
@@ -202,7 +202,7 @@ Partial Public Class ObjektEdit
                     ' Roof rows go to the same table as the facades, but they also write typ, the
                     ' fall protection text, snow load, priority, on-site responsibility and
                     ' remark.
-                    Dim iup As New ISH.BLL.InsertUpateManager(m_dataSource, "t_objekt_huellflaechen")
+                    Dim iup As New TORTERIO.BLL.InsertUpateManager(m_dataSource, "t_objekt_huellflaechen")
                     iup.AddDataParameter("bezeichnung", zd("bezeichnung").ToString)
                     iup.AddDataParameter("m2", zd("m2").ToString)
                     iup.AddDataParameter("material", zd("material").ToString)

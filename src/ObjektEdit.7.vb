@@ -318,7 +318,7 @@ Partial Public Class ObjektEdit
             ' In VB, And binds tighter than Or. Write access is therefore granted by the
             ' building policy alone, or by a write right from the management policy at group
             ' level 100 or below.
-            Dim frmDocAdd As New FDoc(m_dataSource, m_PluginManager, _
+            Dim frmDocAdd As New TORTERIO.BLL.LROOE.FDoc(m_dataSource, m_PluginManager, _
                                DocCategory, DocCatVersion, m_LiegId + "-" + m_ObjId, (ObjektSecPolicyResult.AllowWrite Or ObjektManagementSecPolicyResult.AllowWrite And ObjektManagementSecPolicyResult.GroupLevel <= 100))
 
             ' These defaults apply when the property service has no value for the key.
@@ -357,7 +357,7 @@ Partial Public Class ObjektEdit
                 ' policy, the management policy at level 100 or below, or the document edit
                 ' policy.
                 Dim AllowWrite As Boolean = (ObjektSecPolicyResult.AllowWrite OrElse ObjektManagementSecPolicyResult.AllowWrite And ObjektManagementSecPolicyResult.GroupLevel <= 100 OrElse DokumenteBearbeitenSecPolicyResult.AllowWrite)
-                Dim frmDoc As New FDoc(m_dataSource, m_PluginManager, _
+                Dim frmDoc As New TORTERIO.BLL.LROOE.FDoc(m_dataSource, m_PluginManager, _
                        DocCategory, DocCatVersion, m_LiegId + "-" + m_ObjId, AllowWrite)
 
                 frmDoc.DocServerPath = PropertyService.Get(Of String)("RKVView.Documents.DocServerPath", "L:\RKVView_Dokumente")
@@ -391,7 +391,7 @@ Partial Public Class ObjektEdit
                 ' Here too, the level and write conditions of the management policy must both
                 ' hold.
                 Dim AllowWrite As Boolean = (ObjektSecPolicyResult.AllowWrite OrElse ObjektmanagementSecPolicyResult.GroupLevel <= 100 And ObjektmanagementSecPolicyResult.AllowWrite)
-                Dim frmDocFms As New FDocixfms(Modul, m_LiegId, m_ObjId, Versionsnr, AllowWrite, m_dataSource, m_PluginManager)
+                Dim frmDocFms As New FDocixfms(Modul, m_LiegId, m_ObjId, Versionsnr, AllowWrite, m_dataSource)
                 frmDocFms.StartPosition = FormStartPosition.CenterParent
                 frmDocFms.ShowDialog(Me)
                 frmDocFms.Dispose()

@@ -1,11 +1,11 @@
-Imports ISH
-Imports ISH.XMLStructure
-Imports ISH.LROOESecure
-Imports ISH.lsi.UI
-Imports ISH.PlugInLib
+Imports TORTERIO
+Imports TORTERIO.XMLStructure
+Imports TORTERIO.LROOESecure
+Imports TORTERIO.lsi.UI
+Imports TORTERIO.PlugInLib
 Imports System.Data.Common
-Imports ISH.CommonUIControls
-Imports ISH.RKVView.CommonUIControls
+Imports TORTERIO.CommonUIControls
+Imports TORTERIO.RKVView.CommonUIControls
 
 
 Partial Public Class ObjektEdit
@@ -68,10 +68,10 @@ Partial Public Class ObjektEdit
             dtMaterial.Rows.Add("Stein")
 
 
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgFassaden, "colBez", "Fassaden", "Bezeichnung", 100, 160, DataGridViewAutoSizeColumnsMode.Fill, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgFassaden, "colM2", "m2", "m2", 20, 60, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
-            ISH.BLL.FMCommon.AddCmbBoxColumnToDG(dgFassaden, "colMaterial", "Material", "material", 130, dtMaterial, "anzeige", "anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
-            ISH.BLL.FMCommon.AddDeleteColumnToDG(dgFassaden)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgFassaden, "colBez", "Fassaden", "Bezeichnung", 100, 160, DataGridViewAutoSizeColumnsMode.Fill, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgFassaden, "colM2", "m2", "m2", 20, 60, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddCmbBoxColumnToDG(dgFassaden, "colMaterial", "Material", "material", 130, dtMaterial, "anzeige", "anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
+            TORTERIO.BLL.FMCommon.AddDeleteColumnToDG(dgFassaden)
 
         Catch ex As Exception
             LogHandler.ShowError(GetType(ObjektEdit), "Fehler beim Befüllen der Struktur " & vbNewLine & ex.Message, ex)
@@ -166,7 +166,7 @@ Partial Public Class ObjektEdit
 
             ' Lookup entries replace the built-in list completely. The fixed names below are used
             ' only when the lookup returns no rows.
-            Dim dtFromDB As DataTable = ISH.BLL.FMCommon.GetLookup(m_dataSource, "Objektmanagement", "Eingabe", "Material")
+            Dim dtFromDB As DataTable = TORTERIO.BLL.FMCommon.GetLookup(m_dataSource, "Objektmanagement", "Eingabe", "Material")
 
             If dtFromDB.Rows.Count > 0 Then
 
@@ -192,7 +192,7 @@ Partial Public Class ObjektEdit
             dtTyp.Columns.Add("anzeige")
             ' This works the same way for the roof type. A non-empty lookup replaces the whole
             ' fixed list.
-            Dim dtlookup As DataTable = ISH.BLL.FMCommon.GetLookup(m_dataSource, "Objektmanagement", "Eingabe", "Dach")
+            Dim dtlookup As DataTable = TORTERIO.BLL.FMCommon.GetLookup(m_dataSource, "Objektmanagement", "Eingabe", "Dach")
 
             If dtlookup.Rows.Count > 0 Then
                 For Each drlk As DataRow In dtlookup.Rows
@@ -214,16 +214,16 @@ Partial Public Class ObjektEdit
 
             ' Unlike the façade grid, the description column here does not fill the width. The
             ' note column at the end takes the remaining space instead.
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colBez", "Dach", "Bezeichnung", 100, 160, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colBez", "Dach", "Bezeichnung", 100, 160, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
             dgDach.Columns("colBez").DefaultCellStyle.WrapMode = DataGridViewTriState.True
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colM2", "m2", "m2", 20, 60, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colM2", "m2", "m2", 20, 60, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
 
-            ISH.BLL.FMCommon.AddCmbBoxColumnToDG(dgDach, "colMaterial", "Material", "material", 130, dtMaterial, "anzeige", "anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
+            TORTERIO.BLL.FMCommon.AddCmbBoxColumnToDG(dgDach, "colMaterial", "Material", "material", 130, dtMaterial, "anzeige", "anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
 
-            ISH.BLL.FMCommon.AddCmbBoxColumnToDG(dgDach, "colTyp", "Typ", "typ", 130, dtTyp, "anzeige", "anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colSchneelast", "Schneelast", "schneelast", 150, 100, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colkritischeBT", "kritische Bauteile", "kritischeBT", 350, 150, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colAbsturzsicherung", "Absturzsicherung", "AbsturzsicherungText", 150, 100, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddCmbBoxColumnToDG(dgDach, "colTyp", "Typ", "typ", 130, dtTyp, "anzeige", "anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colSchneelast", "Schneelast", "schneelast", 150, 100, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colkritischeBT", "kritische Bauteile", "kritischeBT", 350, 150, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colAbsturzsicherung", "Absturzsicherung", "AbsturzsicherungText", 150, 100, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
 
             ' Prioritaet
             Dim dtPrio As New DataTable
@@ -244,14 +244,14 @@ Partial Public Class ObjektEdit
             drNew("Anzeige") = "A-B"
             dtPrio.Rows.Add(drNew)
 
-            ISH.BLL.FMCommon.AddCmbBoxColumnToDG(dgDach, "colPrioritaet", "Priorität", "prioritaet", 70, dtPrio, "Anzeige", "Anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
+            TORTERIO.BLL.FMCommon.AddCmbBoxColumnToDG(dgDach, "colPrioritaet", "Priorität", "prioritaet", 70, dtPrio, "Anzeige", "Anzeige", DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.NotSet)
 
 
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colZustaendig", "Zuständig vor Ort", "zustaendigVorOrt", 150, 100, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colZustaendig", "Zuständig vor Ort", "zustaendigVorOrt", 150, 100, DataGridViewAutoSizeColumnsMode.None, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
             dgDach.Columns("colZustaendig").DefaultCellStyle.WrapMode = DataGridViewTriState.True
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colAnmerkung", "Anmerkung", "Anmerkung", 150, 100, DataGridViewAutoSizeColumnsMode.Fill, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgDach, "colAnmerkung", "Anmerkung", "Anmerkung", 150, 100, DataGridViewAutoSizeColumnsMode.Fill, False, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
             dgDach.Columns("colAnmerkung").DefaultCellStyle.WrapMode = DataGridViewTriState.True
-            ISH.BLL.FMCommon.AddDeleteColumnToDG(dgDach)
+            TORTERIO.BLL.FMCommon.AddDeleteColumnToDG(dgDach)
 
 
         Catch ex As Exception
@@ -361,9 +361,9 @@ Partial Public Class ObjektEdit
         Try
             ' These columns are read-only, so responsible persons can only be changed through the
             ' responsible-persons dialog.
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgZusaetzlichePersonen, "colKategorie", "Kategorie", "kategorie", 150, 133, DataGridViewAutoSizeColumnsMode.None, True, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgZusaetzlichePersonen, "colIdent", "Person", "ident", 50, 150, DataGridViewAutoSizeColumnsMode.Fill, True, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
-            ISH.BLL.FMCommon.AddTextboxColumnToDG(dgZusaetzlichePersonen, "colBeschreibung", "Beschreibung", "Beschreibung", 150, 250, DataGridViewAutoSizeColumnsMode.Fill, True, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgZusaetzlichePersonen, "colKategorie", "Kategorie", "kategorie", 150, 133, DataGridViewAutoSizeColumnsMode.None, True, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgZusaetzlichePersonen, "colIdent", "Person", "ident", 50, 150, DataGridViewAutoSizeColumnsMode.Fill, True, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
+            TORTERIO.BLL.FMCommon.AddTextboxColumnToDG(dgZusaetzlichePersonen, "colBeschreibung", "Beschreibung", "Beschreibung", 150, 250, DataGridViewAutoSizeColumnsMode.Fill, True, True, "", DataGridViewContentAlignment.MiddleLeft, Nothing)
         Catch ex As Exception
             LogHandler.ShowError(GetType(ObjektEdit), "Fehler beim Laden der Struktur " & ex.Message, ex)
         End Try
@@ -427,7 +427,6 @@ Partial Public Class ObjektEdit
 #Region "Overhead"
 
     Public Delegate Sub EditFinalizedEventHandler(sender As Object, e As System.EventArgs)
-    Public Property DataSource As ISHDataSource
 
 #End Region
 
@@ -438,7 +437,7 @@ Partial Public Class ObjektEdit
 
         ' The stored procedure is checked before the dialog opens. This way a missing procedure is
         ' reported at once, not only after the user has made a selection.
-        If ISH.BLL.FMCommon.ExistsDbObject(m_dataSource, "dbo.createObjektVerantwortliche") Then
+        If TORTERIO.BLL.FMCommon.ExistsDbObject(m_dataSource, "dbo.createObjektVerantwortliche") Then
 
             Dim plist As DbParameter() = New DbParameter() _
                         {m_dataSource.GetNewParameter("@RKVID", m_LiegId & "-" & m_ObjId)}
@@ -471,8 +470,8 @@ Partial Public Class ObjektEdit
 
     Private Sub copyObjektverantwortliche(sender As Button, e As EventArgs)
 
-        Dim viewModel As New ISH.BLL.ucMultiObjektLiegenschaftSelectorViewModel()
-        viewModel.RKVType = ISH.BLL.ucMultiObjektLiegenschaftSelector.RKVIDType.Objekt
+        Dim viewModel As New TORTERIO.BLL.ucMultiObjektLiegenschaftSelectorViewModel()
+        viewModel.RKVType = TORTERIO.BLL.ucMultiObjektLiegenschaftSelector.RKVIDType.Objekt
         viewModel.OpenSelectionDialog()
 
         ' If no objects are selected, nothing is copied and no message is shown.

@@ -15,7 +15,7 @@ Partial Public Class ObjektEdit
     ''' import, and a type with the same name in GarlaRen would take precedence over it.
     ''' </summary>
     Friend WithEvents cmdHelpPDFDirekt As Button
-    Friend WithEvents lstPlanDir As ISH.ISH_ListView
+    Friend WithEvents lstPlanDir As TORTERIO.TORTERIO_ListView
 
 #Region "Declarations"
     Private m_errorToolTip As System.Windows.Forms.ToolTip                  ' Tooltip für Fehlerhinweis (roter Text)
@@ -30,8 +30,8 @@ Partial Public Class ObjektEdit
     ''' Reference fields start as Nothing. Members of the data source and the plug-in manager can
     ''' only be used after these fields have been assigned.
     ''' </summary>
-    Private m_dataSource As ISH.XMLStructure.ISHDataSource
-    Private m_PluginManager As ISH.PlugInLib.PlugInManager
+    Private m_dataSource As TORTERIO.XMLStructure.TORTERIODataSource
+    Private m_PluginManager As TORTERIO.PlugInLib.PlugInManager
     ''' <summary>
     ''' String fields start as Nothing, not as an empty string. In VB, = treats Nothing and "" as
     ''' equal, but member calls such as Length on Nothing throw NullReferenceException.
@@ -42,11 +42,11 @@ Partial Public Class ObjektEdit
     ''' These policy fields start as Nothing, like every reference field, until a policy object is
     ''' assigned.
     ''' </summary>
-    Private m_secPol As DRARALIOSecurityPolicy 'Sicherheitsrichtlinie für die Bearbeitung (normal)
-    Private m_secPolBezugsgroesse As DRARALIOSecurityPolicy 'Sicherheitsrichtlinie für die Bearbeitung der Bezugsgrößen
+    Private m_secPol As LROOESecurityPolicy 'Sicherheitsrichtlinie für die Bearbeitung (normal)
+    Private m_secPolBezugsgroesse As LROOESecurityPolicy 'Sicherheitsrichtlinie für die Bearbeitung der Bezugsgrößen
 
-    Private m_secPolObjektverantwortlicheUbertragung As DRARALIOSecurityPolicy ' Sicherheitsrichtlinie zur Übertragung der Verantwortlichkeit für die Objekt/Raumstrukturdaten bei Ausgliederung eines Bereichs in ein untergeordnetes Unternehmen
-    Private m_secPolAdresslisteSehen As DRARALIOSecurityPolicy 'Sicherheitsrichtlinie zur Berechtigung zum Ansehen der Adressen
+    Private m_secPolObjektverantwortlicheUbertragung As LROOESecurityPolicy ' Sicherheitsrichtlinie zur Übertragung der Verantwortlichkeit für die Objekt/Raumstrukturdaten bei Ausgliederung eines Bereichs in ein untergeordnetes Unternehmen
+    Private m_secPolAdresslisteSehen As LROOESecurityPolicy 'Sicherheitsrichtlinie zur Berechtigung zum Ansehen der Adressen
 
     ''' <summary>
     ''' Starts as Nothing. Reading Rows or Columns before a table is assigned throws

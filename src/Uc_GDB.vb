@@ -1,6 +1,6 @@
-Imports ISH.Classes
+Imports TORTERIO.Classes
 Imports System.Runtime.InteropServices
-Imports ISH.Report.AddOns
+Imports TORTERIO.Report.AddOns
 Imports LROOESecure
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

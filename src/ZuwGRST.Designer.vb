@@ -35,8 +35,8 @@ Partial Class ZuwGRST
         Me.cmbGEM = New System.Windows.Forms.ComboBox()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.cmbKG = New System.Windows.Forms.ComboBox()
-        Me.dgGRST = New ISH.ISH_DataGridView()
-        Me.colAddGRST = New ISH.ISH_LinkColumn()
+        Me.dgGRST = New TORTERIO.TORTERIO_DataGridView()
+        Me.colAddGRST = New TORTERIO.TORTERIO_LinkColumn()
         Me.colGSTNR = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colKGNR = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colEZNR = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -44,8 +44,8 @@ Partial Class ZuwGRST
         Me.colSpan = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
-        Me.dgZugwGRST = New ISH.ISH_DataGridView()
-        Me.colRem = New ISH.ISH_LinkColumn()
+        Me.dgZugwGRST = New TORTERIO.TORTERIO_DataGridView()
+        Me.colRem = New TORTERIO.TORTERIO_LinkColumn()
         Me.colBEZGEM = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colKGKG = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colEZ = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -61,7 +61,7 @@ Partial Class ZuwGRST
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel5 = New System.Windows.Forms.Panel()
-        Me.DataGridViewLinkColumn1 = New ISH.ISH_LinkColumn()
+        Me.DataGridViewLinkColumn1 = New TORTERIO.TORTERIO_LinkColumn()
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -72,7 +72,7 @@ Partial Class ZuwGRST
         Me.DataGridViewCheckBoxColumn1 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.DataGridViewTextBoxColumn8 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn9 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.DataGridViewLinkColumn2 = New ISH.ISH_LinkColumn()
+        Me.DataGridViewLinkColumn2 = New TORTERIO.TORTERIO_LinkColumn()
         Me.DataGridViewTextBoxColumn10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -475,7 +475,7 @@ Partial Class ZuwGRST
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel1.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.TableLayoutPanel1.SetColumnSpan(Me.Panel1, 2)
         Me.Panel1.Location = New System.Drawing.Point(3, 239)
         Me.Panel1.Name = "Panel1"
@@ -486,7 +486,7 @@ Partial Class ZuwGRST
         '
         Me.Panel5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel5.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel5.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.TableLayoutPanel1.SetColumnSpan(Me.Panel5, 2)
         Me.Panel5.Location = New System.Drawing.Point(3, 129)
         Me.Panel5.Name = "Panel5"
@@ -651,22 +651,22 @@ Partial Class ZuwGRST
     Friend WithEvents cmbGEM As System.Windows.Forms.ComboBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents cmbKG As System.Windows.Forms.ComboBox
-    Friend WithEvents dgGRST As ISH.ISH_DataGridView
+    Friend WithEvents dgGRST As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents dgZugwGRST As ISH.ISH_DataGridView
+    Friend WithEvents dgZugwGRST As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents cmdBack As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
-    Friend WithEvents colAddGRST As ISH.ISH_LinkColumn
+    Friend WithEvents colAddGRST As TORTERIO.TORTERIO_LinkColumn
     Friend WithEvents colGSTNR As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colKGNR As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colEZNR As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colGSTADR As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colSpan As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents colRem As ISH.ISH_LinkColumn
+    Friend WithEvents colRem As TORTERIO.TORTERIO_LinkColumn
     Friend WithEvents colBEZGEM As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colKGKG As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents colEZ As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -691,7 +691,7 @@ Partial Class ZuwGRST
     Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DataGridViewLinkColumn1 As ISH.ISH_LinkColumn
+    Friend WithEvents DataGridViewLinkColumn1 As TORTERIO.TORTERIO_LinkColumn
     Friend WithEvents DataGridViewCheckBoxColumn1 As System.Windows.Forms.DataGridViewCheckBoxColumn
-    Friend WithEvents DataGridViewLinkColumn2 As ISH.ISH_LinkColumn
+    Friend WithEvents DataGridViewLinkColumn2 As TORTERIO.TORTERIO_LinkColumn
 End Class

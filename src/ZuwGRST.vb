@@ -4,9 +4,9 @@
 ''' </summary>
 Public Class ZuwGRST
 
-    Private m_datasource As ISH.XMLStructure.ISHDataSource
+    Private m_datasource As TORTERIO.XMLStructure.TORTERIODataSource
     Private m_liegid As String
-    Public Sub New(ByVal datasource As ISH.XMLStructure.ISHDataSource, ByVal LiegId As String)
+    Public Sub New(ByVal datasource As TORTERIO.XMLStructure.TORTERIODataSource, ByVal LiegId As String)
         InitializeComponent()
         m_datasource = datasource
         m_liegid = LiegId

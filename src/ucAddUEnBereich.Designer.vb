@@ -33,7 +33,7 @@ Partial Class ucAddUEnBereich
         Me.errPro = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.cmdCancel = New System.Windows.Forms.Button()
         Me.cmdSave = New System.Windows.Forms.Button()
-        Me.dgUEnBer = New ISH.ISH_DataGridView()
+        Me.dgUEnBer = New TORTERIO.TORTERIO_DataGridView()
         Me.colEnID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colUEnK = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.colEnBerName = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -96,7 +96,7 @@ Partial Class ucAddUEnBereich
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel1.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.Panel1.Location = New System.Drawing.Point(4, 302)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(540, 3)
@@ -106,7 +106,7 @@ Partial Class ucAddUEnBereich
         '
         Me.Panel2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel2.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel2.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.Panel2.Location = New System.Drawing.Point(4, 42)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(540, 3)
@@ -473,7 +473,7 @@ Partial Class ucAddUEnBereich
     Friend WithEvents errPro As System.Windows.Forms.ErrorProvider
     Friend WithEvents cmdCancel As System.Windows.Forms.Button
     Friend WithEvents cmdSave As System.Windows.Forms.Button
-    Friend WithEvents dgUEnBer As ISH.ISH_DataGridView
+    Friend WithEvents dgUEnBer As TORTERIO.TORTERIO_DataGridView
     Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn

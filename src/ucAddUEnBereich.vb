@@ -3,7 +3,7 @@
 ''' done.
 ''' </summary>
 Public Class ucAddUEnBereich
-    Private m_dslrooe As ISH.XMLStructure.ISHDataSource
+    Private m_dslrooe As TORTERIO.XMLStructure.TORTERIODataSource
     Private m_dtUEnBer As DataTable
     Private m_EnBerId As Integer
     Private m_dtUEnBerChanged As Boolean = False
@@ -14,7 +14,7 @@ Public Class ucAddUEnBereich
     ''' With the default EnBerId of -1, the placeholder is selected and the edit panel stays
     ''' disabled.
     ''' </summary>
-    Public Sub New(ByVal dslrooe As ISH.XMLStructure.ISHDataSource, Optional ByVal EnBerId As Integer = -1)
+    Public Sub New(ByVal dslrooe As TORTERIO.XMLStructure.TORTERIODataSource, Optional ByVal EnBerId As Integer = -1)
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 

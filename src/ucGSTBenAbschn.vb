@@ -1,11 +1,11 @@
 Option Strict Off
 Option Explicit On
 
-Imports ISH.BLL
-Imports ISH.XMLStructure
+Imports TORTERIO.BLL
+Imports TORTERIO.XMLStructure
 
 Public Class ucGSTBenAbschn
-    Private m_ds As ISHDataSource
+    Private m_ds As TORTERIODataSource
     Private m_BenAbschn As String
 
 #Region "Properties"
@@ -61,7 +61,7 @@ Public Class ucGSTBenAbschn
 #End Region
 
 #Region "Konstruktoren und Destruktoren"
-    Public Sub New(ByVal ds As ISHDataSource, ByVal benAbschn As String)
+    Public Sub New(ByVal ds As TORTERIODataSource, ByVal benAbschn As String)
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
 

@@ -677,7 +677,7 @@ Partial Class uc_GDS
         '
         'txtCodenr
         '
-        Me.txtCodenr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtCodenr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtCodenr.Location = New System.Drawing.Point(542, 164)
         Me.txtCodenr.Name = "txtCodenr"
         Me.txtCodenr.ReadOnly = True
@@ -695,7 +695,7 @@ Partial Class uc_GDS
         '
         'txtJahr
         '
-        Me.txtJahr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtJahr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtJahr.Location = New System.Drawing.Point(427, 164)
         Me.txtJahr.Name = "txtJahr"
         Me.txtJahr.ReadOnly = True
@@ -713,7 +713,7 @@ Partial Class uc_GDS
         '
         'txtBlattnr
         '
-        Me.txtBlattnr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtBlattnr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtBlattnr.Location = New System.Drawing.Point(339, 164)
         Me.txtBlattnr.Name = "txtBlattnr"
         Me.txtBlattnr.ReadOnly = True
@@ -731,7 +731,7 @@ Partial Class uc_GDS
         '
         'txtEBBAbkuerzung
         '
-        Me.txtEBBAbkuerzung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtEBBAbkuerzung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtEBBAbkuerzung.Location = New System.Drawing.Point(370, 138)
         Me.txtEBBAbkuerzung.Name = "txtEBBAbkuerzung"
         Me.txtEBBAbkuerzung.ReadOnly = True
@@ -770,7 +770,7 @@ Partial Class uc_GDS
         '
         'txtAnschrift3
         '
-        Me.txtAnschrift3.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift3.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift3.Location = New System.Drawing.Point(370, 66)
         Me.txtAnschrift3.Name = "txtAnschrift3"
         Me.txtAnschrift3.ReadOnly = True
@@ -779,7 +779,7 @@ Partial Class uc_GDS
         '
         'txtAnschrift2
         '
-        Me.txtAnschrift2.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift2.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift2.Location = New System.Drawing.Point(370, 40)
         Me.txtAnschrift2.Name = "txtAnschrift2"
         Me.txtAnschrift2.ReadOnly = True
@@ -788,7 +788,7 @@ Partial Class uc_GDS
         '
         'txtAnschrift1
         '
-        Me.txtAnschrift1.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift1.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtAnschrift1.Location = New System.Drawing.Point(370, 15)
         Me.txtAnschrift1.Name = "txtAnschrift1"
@@ -798,7 +798,7 @@ Partial Class uc_GDS
         '
         'txtAnmerkung
         '
-        Me.txtAnmerkung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnmerkung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnmerkung.Location = New System.Drawing.Point(370, 92)
         Me.txtAnmerkung.Name = "txtAnmerkung"
         Me.txtAnmerkung.ReadOnly = True

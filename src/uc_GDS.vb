@@ -78,7 +78,7 @@ Public Class uc_GDS
             m_errPro.BlinkStyle = ErrorBlinkStyle.NeverBlink
             Select Case Control.GetType.Name
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
-                    Dim parser As ISH.Parsers.IParser = m_ControlParsers.Item(Control.Name)
+                    Dim parser As TORTERIO.Parsers.IParser = m_ControlParsers.Item(Control.Name)
                     If Not parser Is Nothing Then
                         If Not parser.Parse(Control.Text) Then
                             m_errPro.SetError(Control, parser.ErrorText)
@@ -99,14 +99,14 @@ Public Class uc_GDS
     ''' Only the five power fields are parsed as numbers; year and text fields accept any text.
     ''' </summary>
     Private Sub AddControlParsers()
-        Me.m_ControlParsers.Add(txtEigErz_elektLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
-        Me.m_ControlParsers.Add(txtEigErz_Motorleistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
-        Me.m_ControlParsers.Add(txtHeizKw_elektLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
-        Me.m_ControlParsers.Add(txtHeizKw_thermLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
-        Me.m_ControlParsers.Add(txtSonstigesKw.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
+        Me.m_ControlParsers.Add(txtEigErz_elektLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
+        Me.m_ControlParsers.Add(txtEigErz_Motorleistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
+        Me.m_ControlParsers.Add(txtHeizKw_elektLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
+        Me.m_ControlParsers.Add(txtHeizKw_thermLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
+        Me.m_ControlParsers.Add(txtSonstigesKw.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungseingabe!", True))
     End Sub
 
-    Public Sub New(ByVal dsLrooe As ISH.XMLStructure.ISHDataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
+    Public Sub New(ByVal dsLrooe As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
         MyBase.New(dsLrooe, EnID, EnBerID, BlattNr, AllowWrite)
 
         ' This call is required by the Windows Form Designer.

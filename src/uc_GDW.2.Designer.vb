@@ -1416,7 +1416,7 @@ Partial Class uc_GDW
         '
         'txtCodenr
         '
-        Me.txtCodenr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtCodenr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtCodenr.Location = New System.Drawing.Point(505, 164)
         Me.txtCodenr.Name = "txtCodenr"
         Me.txtCodenr.ReadOnly = True
@@ -1434,7 +1434,7 @@ Partial Class uc_GDW
         '
         'txtJahr
         '
-        Me.txtJahr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtJahr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtJahr.Location = New System.Drawing.Point(390, 164)
         Me.txtJahr.Name = "txtJahr"
         Me.txtJahr.ReadOnly = True
@@ -1452,7 +1452,7 @@ Partial Class uc_GDW
         '
         'txtBlattnr
         '
-        Me.txtBlattnr.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtBlattnr.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtBlattnr.Location = New System.Drawing.Point(302, 164)
         Me.txtBlattnr.Name = "txtBlattnr"
         Me.txtBlattnr.ReadOnly = True
@@ -1470,7 +1470,7 @@ Partial Class uc_GDW
         '
         'txtEBBAbkuerzung
         '
-        Me.txtEBBAbkuerzung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtEBBAbkuerzung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtEBBAbkuerzung.Location = New System.Drawing.Point(333, 138)
         Me.txtEBBAbkuerzung.Name = "txtEBBAbkuerzung"
         Me.txtEBBAbkuerzung.ReadOnly = True
@@ -1509,7 +1509,7 @@ Partial Class uc_GDW
         '
         'txtAnschrift3
         '
-        Me.txtAnschrift3.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift3.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift3.Location = New System.Drawing.Point(333, 67)
         Me.txtAnschrift3.Name = "txtAnschrift3"
         Me.txtAnschrift3.ReadOnly = True
@@ -1518,7 +1518,7 @@ Partial Class uc_GDW
         '
         'txtAnschrift2
         '
-        Me.txtAnschrift2.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift2.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift2.Location = New System.Drawing.Point(333, 41)
         Me.txtAnschrift2.Name = "txtAnschrift2"
         Me.txtAnschrift2.ReadOnly = True
@@ -1527,7 +1527,7 @@ Partial Class uc_GDW
         '
         'txtAnschrift1
         '
-        Me.txtAnschrift1.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift1.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtAnschrift1.Location = New System.Drawing.Point(333, 16)
         Me.txtAnschrift1.Name = "txtAnschrift1"
@@ -1537,7 +1537,7 @@ Partial Class uc_GDW
         '
         'txtAnmerkung
         '
-        Me.txtAnmerkung.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnmerkung.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnmerkung.Location = New System.Drawing.Point(333, 93)
         Me.txtAnmerkung.Name = "txtAnmerkung"
         Me.txtAnmerkung.ReadOnly = True

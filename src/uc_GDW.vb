@@ -83,7 +83,7 @@ Partial Public Class uc_GDW
             m_errPro.BlinkStyle = ErrorBlinkStyle.NeverBlink
             Select Case Control.GetType().Name
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
-                    Dim Parser As ISH.Parsers.IParser = m_ControlParsers(Control.Name)
+                    Dim Parser As TORTERIO.Parsers.IParser = m_ControlParsers(Control.Name)
                     If Parser IsNot Nothing Then
                         ' On failure the parser's own message is shown next to the field, for
                         ' example the whole-number hint on count fields.
@@ -112,36 +112,36 @@ Partial Public Class uc_GDW
     ''' ValidateControl.
     ''' </summary>
     Private Sub AddControlParsers()
-        m_ControlParsers.Add(txtZB_ZHKAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZB_ZHKLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtZB_WWHKAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZB_WWHKLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtZB_GTAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZB_GTLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtZB_EBAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZB_EBLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtZB_FWAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZB_FWLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtZB_sonstigesAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZB_sonstigesLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtZBsA_GesSpInhalt.Name, New ISH.Parsers.IntParser("Keine gültige Angabe! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtZBsA_Wassertemp.Name, New ISH.Parsers.IntParser("Keine gültige Temperatur! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtDZB_EDAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtDZB_EDGesLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtDZB_EKAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtDZB_EKGesLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtDZB_GDAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtDZB_GDGesLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtDZB_sonstigesAnzahl.Name, New ISH.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
-        m_ControlParsers.Add(txtDZB_sonstigesGesLeistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtWasserVerbrauch.Name, New ISH.Parsers.DoubleParser("Keine gültige Verbrauchsangabe!", True))
-        m_ControlParsers.Add(txtPW_Heizleistung.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtPWTemp.Name, New ISH.Parsers.DoubleParser("Keine gültige Temperatur!", True))
-        m_ControlParsers.Add(txtPWVerbrauch.Name, New ISH.Parsers.DoubleParser("Keine gültige Verbrauchsangabe!", True))
+        m_ControlParsers.Add(txtZB_ZHKAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZB_ZHKLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtZB_WWHKAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZB_WWHKLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtZB_GTAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZB_GTLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtZB_EBAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZB_EBLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtZB_FWAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZB_FWLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtZB_sonstigesAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZB_sonstigesLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtZBsA_GesSpInhalt.Name, New TORTERIO.Parsers.IntParser("Keine gültige Angabe! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtZBsA_Wassertemp.Name, New TORTERIO.Parsers.IntParser("Keine gültige Temperatur! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtDZB_EDAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtDZB_EDGesLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtDZB_EKAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtDZB_EKGesLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtDZB_GDAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtDZB_GDGesLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtDZB_sonstigesAnzahl.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
+        m_ControlParsers.Add(txtDZB_sonstigesGesLeistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtWasserVerbrauch.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Verbrauchsangabe!", True))
+        m_ControlParsers.Add(txtPW_Heizleistung.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtPWTemp.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Temperatur!", True))
+        m_ControlParsers.Add(txtPWVerbrauch.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Verbrauchsangabe!", True))
     End Sub
 
 
-    Public Sub New(ByVal dsLrooe As ISH.XMLStructure.ISHDataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
+    Public Sub New(ByVal dsLrooe As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
         MyBase.New(dsLrooe, EnID, EnBerID, BlattNr, AllowWrite)
 
         ' This call is required by the Windows Form Designer.

@@ -1545,7 +1545,7 @@ Partial Class uc_GDWA
         '
         'txtCodenr
         '
-        Me.txtCodenr.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtCodenr.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtCodenr.Location = New System.Drawing.Point(505, 170)
         Me.txtCodenr.Name = "txtCodenr"
         Me.txtCodenr.ReadOnly = True
@@ -1563,7 +1563,7 @@ Partial Class uc_GDWA
         '
         'txtJahr
         '
-        Me.txtJahr.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtJahr.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtJahr.Location = New System.Drawing.Point(390, 170)
         Me.txtJahr.Name = "txtJahr"
         Me.txtJahr.ReadOnly = True
@@ -1581,7 +1581,7 @@ Partial Class uc_GDWA
         '
         'txtBlattnr
         '
-        Me.txtBlattnr.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtBlattnr.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtBlattnr.Location = New System.Drawing.Point(302, 170)
         Me.txtBlattnr.Name = "txtBlattnr"
         Me.txtBlattnr.ReadOnly = True
@@ -1599,7 +1599,7 @@ Partial Class uc_GDWA
         '
         'txtEBBAbkuerzung
         '
-        Me.txtEBBAbkuerzung.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtEBBAbkuerzung.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtEBBAbkuerzung.Location = New System.Drawing.Point(333, 144)
         Me.txtEBBAbkuerzung.Name = "txtEBBAbkuerzung"
         Me.txtEBBAbkuerzung.ReadOnly = True
@@ -1638,7 +1638,7 @@ Partial Class uc_GDWA
         '
         'txtAnschrift3
         '
-        Me.txtAnschrift3.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift3.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift3.Location = New System.Drawing.Point(333, 66)
         Me.txtAnschrift3.Name = "txtAnschrift3"
         Me.txtAnschrift3.ReadOnly = True
@@ -1647,7 +1647,7 @@ Partial Class uc_GDWA
         '
         'txtAnschrift2
         '
-        Me.txtAnschrift2.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift2.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift2.Location = New System.Drawing.Point(333, 40)
         Me.txtAnschrift2.Name = "txtAnschrift2"
         Me.txtAnschrift2.ReadOnly = True
@@ -1656,7 +1656,7 @@ Partial Class uc_GDWA
         '
         'txtAnschrift1
         '
-        Me.txtAnschrift1.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnschrift1.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnschrift1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtAnschrift1.Location = New System.Drawing.Point(333, 15)
         Me.txtAnschrift1.Name = "txtAnschrift1"
@@ -1666,7 +1666,7 @@ Partial Class uc_GDWA
         '
         'txtAnmerkung
         '
-        Me.txtAnmerkung.BackColor = Global.ISH.ISH_Theming.Theming.CurrentTheme.InfoColor
+        Me.txtAnmerkung.BackColor = Global.TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.InfoColor
         Me.txtAnmerkung.Location = New System.Drawing.Point(333, 92)
         Me.txtAnmerkung.Name = "txtAnmerkung"
         Me.txtAnmerkung.ReadOnly = True

@@ -1,8 +1,8 @@
 Imports CommonUIControls.DialogBox.uc_FormDoc
 Imports CommonUIControls.DragDrop
 Imports CommonUIControls.Toolbar
-Imports ISHObjectLibrary.Controls
-Imports ISHObjectLibrary.DataClasses.ReadWrite
+Imports TORTERIOObjectLibrary.Controls
+Imports TORTERIOObjectLibrary.DataClasses.ReadWrite
 Imports System.Data.Common
 Imports System.Windows.Forms
 

@@ -1,5 +1,5 @@
 Imports System.Windows.Forms
-Imports ISH.XMLStructure
+Imports TORTERIO.XMLStructure
 Imports GarlaRen.ObjektMgmt
 
 Partial Public Class uc_GDWA
@@ -87,7 +87,7 @@ Partial Public Class uc_GDWA
         m_errPro.BlinkStyle = ErrorBlinkStyle.NeverBlink
         Select Case Control.GetType.Name
             Case GetType(TextBox).Name, GetType(ComboBox).Name
-                Dim parser As ISH.Parsers.IParser = Me.m_ControlParsers(Control.Name)
+                Dim parser As TORTERIO.Parsers.IParser = Me.m_ControlParsers(Control.Name)
                 ' A parser entry that is Nothing is treated as valid.
                 If Not parser Is Nothing Then
                     If Not parser.Parse(Control.Text) Then
@@ -106,12 +106,12 @@ Partial Public Class uc_GDWA
     End Sub
 
     Private Sub AddControlParsers()
-        m_ControlParsers.Add(txtWS_ungefSpeiVol_Zisterne.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtWS_ungefSpeiVol_Öltank.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
-        m_ControlParsers.Add(txtWS_ungefSpeiVol_sonstiges.Name, New ISH.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtWS_ungefSpeiVol_Zisterne.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtWS_ungefSpeiVol_Öltank.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
+        m_ControlParsers.Add(txtWS_ungefSpeiVol_sonstiges.Name, New TORTERIO.Parsers.DoubleParser("Keine gültige Leistungsangabe!", True))
     End Sub
 
-    Public Sub New(ByVal dsLrooe As ISHDataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
+    Public Sub New(ByVal dsLrooe As TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
         MyBase.New(dsLrooe, EnID, EnBerID, BlattNr, AllowWrite)
         'This call is required by the Windows Form Designer.
         InitializeComponent()

@@ -1,6 +1,6 @@
 Option Strict Off
 
-Imports ISH.XMLStructure
+Imports TORTERIO.XMLStructure
 
 
 Public Class uc_Uebersicht
@@ -9,10 +9,10 @@ Public Class uc_Uebersicht
     'es sind maximal 5 Eintraege zugelassen
 
     Private m_EnBereichID As Integer
-    Private m_dssql As ISHDataSource
+    Private m_dssql As TORTERIODataSource
 
 
-    Public Sub New(ByVal dssql As ISHDataSource, ByVal EnBereichId As Integer)
+    Public Sub New(ByVal dssql As TORTERIODataSource, ByVal EnBereichId As Integer)
 
         InitializeComponent()
 

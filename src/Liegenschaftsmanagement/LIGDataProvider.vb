@@ -94,7 +94,7 @@ Public Class LIGDataProvider
             Dim cIDString As String
             objLand = New Dictionary(Of String, DataRow)
             'Da in der LDB ein Alleinstellungsmerkmal wie z.B. die Grundstücksnummer fehlt, können zum Auffinden nur KG und GNr dienen
-            If (From tBase As ISHGBase In Doc.GraphDoc.GraphObjects Where tBase.GewerkID = 206).Count > 0 Then
+            If (From tBase As TORTERIOGBase In Doc.GraphDoc.GraphObjects Where tBase.GewerkID = 206).Count > 0 Then
                 'Da das GEOlfa derzeit nicht OBJ-ID oder ID bereitstellt, dient die Kombination von KG und GNr als Kennzeichnung
                 Dim strSQLlandWalk = ""
                 strSQLlandWalk += "select grst.*,lieg.Wirtschaftskoerper" & vbCrLf
@@ -128,7 +128,7 @@ Public Class LIGDataProvider
                 dtAbschn = m_ds.RunQuery(strSQLAbschn)
 
             End If
-            For Each tBase As ISHGBase In CType(Doc.GraphDoc.GraphObjects, ArrayList)
+            For Each tBase As TORTERIOGBase In CType(Doc.GraphDoc.GraphObjects, ArrayList)
                 If tBase.RKVId <> String.Empty Then
                     'Einzelne Elemente
                     ldDict = New Dictionary(Of String, PropertyValue)

@@ -47,7 +47,7 @@ Public Class DBLayer
     Catch ex As Exception
       ' On failure the error is logged and Nothing is returned, so callers must check for Nothing
       ' before executing.
-      ISH.LogHandler.ShowError(GetType(DBLayer), "Fehler " + ex.Message, ex)
+      TORTERIO.LogHandler.ShowError(GetType(DBLayer), "Fehler " + ex.Message, ex)
       GetLiegSQL = Nothing
     End Try
   End Function
@@ -218,7 +218,7 @@ Public Class DBLayer
 
     Catch ex As Exception
       ' On failure the error is logged and Nothing is returned.
-      ISH.LogHandler.ShowError(GetType(DBLayer), "Fehler " + ex.Message, ex)
+      TORTERIO.LogHandler.ShowError(GetType(DBLayer), "Fehler " + ex.Message, ex)
       GetsqlLiegListFilter_SS = Nothing
     End Try
   End Function
@@ -287,7 +287,7 @@ Public Class DBLayer
 
     Catch ex As Exception
       ' Unlike the other two builders, this one returns an empty string on failure, not Nothing.
-      ISH.LogHandler.ShowError(GetType(LIGMan), "Fehler beim Sql " & vbCrLf + ex.Message, ex)
+      TORTERIO.LogHandler.ShowError(GetType(LIGMan), "Fehler beim Sql " & vbCrLf + ex.Message, ex)
       GETSqlLiegList_SS = ""
     End Try
   End Function

@@ -24,7 +24,7 @@ Public Class DBLayer
             im.AddDataParameter("kategorie", Kategorie)
             im.AddDataParameter("Beschreibung", Beschreibung)
             im.AddDataParameter("CRDAT", Now)
-            im.AddDataParameter("CRUID", DRARALIOSecurity.DRARALIOSecurityProvider.CurrentUser.ID)
+            im.AddDataParameter("CRUID", LROOESecurityProvider.CurrentUser.ID)
             im.PerformInsert()
 
             Return True
@@ -108,7 +108,7 @@ Public Class DBLayer
             im.AddDataParameter("Beschreibung", dr("Beschreibung").ToString)
             im.AddDataParameter("PNR", dr("pnr"))
             im.AddDataParameter("CHDAT", Now)
-            im.AddDataParameter("CHUID", DRARALIOSecurity.DRARALIOSecurityProvider.CurrentUser.ID)
+            im.AddDataParameter("CHUID", LROOESecurityProvider.CurrentUser.ID)
             im.AddWhereParameter("autoid", dr("autoid"))
             im.PerformUpdate()
             Return True
@@ -198,7 +198,7 @@ Public Class DBLayer
                 .AddDataParameter("rkvid", rkvid)
                 .AddDataParameter("unterscheidung", Unterscheidung)
                 .AddDataParameter("bezeichnung", Bezeichnung)
-                .AddDataParameter("Cruid", DRARALIOSecurity.DRARALIOSecurityProvider.CurrentUser.ID)
+                .AddDataParameter("Cruid", LROOESecurityProvider.CurrentUser.ID)
                 .AddDataParameter("crdat", Now)
                 .PerformInsert()
             End With

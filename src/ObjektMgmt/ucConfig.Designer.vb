@@ -23,13 +23,13 @@ Partial Class ucConfig
         Me.lblDataFolder = New System.Windows.Forms.Label()
         Me.cmdOpenFolderSelect = New System.Windows.Forms.Button()
         Me.cmdOK = New System.Windows.Forms.Button()
-        Me.trvPGroups = New ISH.ISH_TreeView()
+        Me.trvPGroups = New TORTERIO.TORTERIO_TreeView()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.txtPGrp = New System.Windows.Forms.TextBox()
         Me.cmdAddPGrp = New System.Windows.Forms.Button()
         Me.cmdRemPGrp = New System.Windows.Forms.Button()
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer()
-        Me.prgPlan = New ISH.ISH_PropertyGrid()
+        Me.prgPlan = New TORTERIO.TORTERIO_PropertyGrid()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.Panel10 = New System.Windows.Forms.Panel()
         Me.Panel1 = New System.Windows.Forms.Panel()
@@ -169,7 +169,7 @@ Partial Class ucConfig
         '
         Me.Panel10.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel10.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel10.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.Panel10.Location = New System.Drawing.Point(3, 69)
         Me.Panel10.Name = "Panel10"
         Me.Panel10.Size = New System.Drawing.Size(397, 3)
@@ -179,7 +179,7 @@ Partial Class ucConfig
         '
         Me.Panel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Panel1.BackColor = ISH.ISH_Theming.Theming.CurrentTheme.AccentColor
+        Me.Panel1.BackColor = TORTERIO.TORTERIO_Theming.Theming.CurrentTheme.AccentColor
         Me.Panel1.Location = New System.Drawing.Point(3, 330)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(397, 3)

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Xml.Serialization
-Imports ISH
+Imports TORTERIO
 
 Namespace ObjektMgmt
 Public Class ucConfig

@@ -1,0 +1,286 @@
+' Stand-ins for the vendor's WinForms controls: themed grid, list, tree and property grid, the link column,
+' the themed cell styles, the grid filter box, the advanced grid (column filter and sort), grid helpers,
+' and FormPrinting (prints a control's image).
+Imports System.ComponentModel
+Imports System.Drawing.Printing
+Imports TORTERIO.TORTERIO_Theming
+
+Namespace TORTERIO
+
+    Public Class TORTERIO_DataGridView
+        Inherits DataGridView
+        <DefaultValue(GetType(Theme), Nothing)> Public Property Theme As Theme
+    End Class
+
+    Public Class TORTERIO_LinkColumn
+        Inherits DataGridViewLinkColumn
+    End Class
+
+    Public Class TORTERIO_ListView
+        Inherits ListView
+        <DefaultValue(GetType(Theme), Nothing)> Public Property Theme As Theme
+    End Class
+
+    Public Class TORTERIO_TreeView
+        Inherits TreeView
+    End Class
+
+    Public Class TORTERIO_PropertyGrid
+        Inherits PropertyGrid
+    End Class
+
+    Public Class TORTERIO_DefaultCellStyleDG
+        Inherits DataGridViewCellStyle
+        Public Property Theme As Theme
+    End Class
+
+    Public Class TORTERIO_AlternatingRowsDefaultCellStyleDG
+        Inherits DataGridViewCellStyle
+        Public Property Theme As Theme
+    End Class
+
+    Public Class TORTERIO_ColumnHeadersDefaultCellStyleDG
+        Inherits DataGridViewCellStyle
+        Public Property Theme As Theme
+    End Class
+
+    Public Class TORTERIO_RowHeadersDefaultCellStyleDG
+        Inherits DataGridViewCellStyle
+        Public Property Theme As Theme
+    End Class
+
+    ''' <summary>A text box that filters the rows of the grid it is bound to (all words must occur in a row).</summary>
+    Public Class DataGridFilterBox
+        Inherits UserControl
+        Private WithEvents txtFilter As New TextBox With {.Dock = DockStyle.Fill}
+        Private WithEvents tmr As New Timer()
+        Public Property Datagrid As DataGridView
+        Public Property ExcludeColumns As String() = {}
+        Public Property FilterLabel As Label
+        Public Property FilterPrefix As String
+        Public Property FilterPrefixOr As Boolean
+        Public Property ManualFilter As String
+        Public Property ManualFilterOr As Boolean
+
+        Public Sub New()
+            Controls.Add(txtFilter)
+            FilterDelay = 500
+        End Sub
+
+        Public Property FilterDelay As Integer
+            Get
+                Return tmr.Interval
+            End Get
+            Set(value As Integer)
+                tmr.Interval = Math.Max(1, value)
+            End Set
+        End Property
+
+        Public Property SetFiltertext As String
+            Get
+                Return txtFilter.Text
+            End Get
+            Set(value As String)
+                txtFilter.Text = value
+            End Set
+        End Property
+
+        Private Sub txtFilter_TextChanged(sender As Object, e As EventArgs) Handles txtFilter.TextChanged
+            tmr.Stop() : tmr.Start()
+        End Sub
+
+        Private Sub tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick
+            tmr.Stop()
+            ApplyFilter()
+        End Sub
+
+        ''' <summary>Shows only the rows that contain every word of the filter text in one of their visible columns.</summary>
+        Public Sub ApplyFilter()
+            If Datagrid Is Nothing Then Return
+            Dim words = txtFilter.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim cm = TryCast(Datagrid.BindingContext?(Datagrid.DataSource, Datagrid.DataMember), CurrencyManager)
+            cm?.SuspendBinding()
+            Dim shown = 0
+            For Each row As DataGridViewRow In Datagrid.Rows
+                If row.IsNewRow Then Continue For
+                Dim text = String.Join(" ", From c As DataGridViewCell In row.Cells
+                                            Where c.OwningColumn.Visible AndAlso Not ExcludeColumns.Contains(c.OwningColumn.Name)
+                                            Select Convert.ToString(c.FormattedValue)).ToLowerInvariant()
+                row.Visible = words.All(Function(w) text.Contains(w.ToLowerInvariant()))
+                If row.Visible Then shown += 1
+            Next
+            cm?.ResumeBinding()
+            If FilterLabel IsNot Nothing Then FilterLabel.Text = shown & " Einträge"
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace TORTERIO.ADGV
+
+    Public Enum ADGVColumnHeaderCellBehavior
+        [Default]
+        LeftAlignText
+        WindowsExplorer
+        Filter
+        Sort
+        All
+    End Enum
+
+    Public Enum ADGVFilterMenuDateTimeGrouping
+        [Default]
+        GroupingEnabledByDefault
+        Minutes
+        Year_Month
+        YearMonthDay
+        DefaultHierarchy
+    End Enum
+
+    ''' <summary>A grid with a filter string and a sort string over its bound DataView.</summary>
+    Public Class AdvancedDataGridView
+        Inherits DataGridView
+        Private m_filter As String = ""
+        Private m_sort As String = ""
+        Public Property DefaultCellBehavior As ADGVColumnHeaderCellBehavior
+        Public Property DefaultDateTimeGrouping As ADGVFilterMenuDateTimeGrouping
+        <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
+        Public Property SortDescription As Dictionary(Of String, String)
+        Public Event FilterStringChanged As EventHandler
+        Public Event SortStringChanged As EventHandler
+
+        Public Property FilterString As String
+            Get
+                Return m_filter
+            End Get
+            Set(value As String)
+                m_filter = If(value, "")
+                Dim dv = BoundView()
+                If dv IsNot Nothing Then dv.RowFilter = m_filter
+                RaiseEvent FilterStringChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Public Property SortString As String
+            Get
+                Return m_sort
+            End Get
+            Set(value As String)
+                m_sort = If(value, "")
+                Dim dv = BoundView()
+                If dv IsNot Nothing Then dv.Sort = m_sort
+                RaiseEvent SortStringChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Private Function BoundView() As DataView
+            If TypeOf DataSource Is DataTable Then Return DirectCast(DataSource, DataTable).DefaultView
+            If TypeOf DataSource Is DataView Then Return DirectCast(DataSource, DataView)
+            If TypeOf DataSource Is BindingSource Then Return TryCast(DirectCast(DataSource, BindingSource).List, DataView)
+            Return Nothing
+        End Function
+
+        ''' <summary>Binds the table and applies the current filter and sort to it.</summary>
+        Public Sub Fill(table As DataTable)
+            DataSource = table
+            If table IsNot Nothing Then
+                table.DefaultView.RowFilter = m_filter
+                table.DefaultView.Sort = m_sort
+            End If
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace TORTERIO.RKVView.CommonUIControls.Tools
+
+    ''' <summary>Binds tables to grids, keeping the registered grids' filter and sort.</summary>
+    Public Class DataGridViewServiceProvider
+        Private Shared ReadOnly s_registered As New List(Of DataGridView)
+
+        Public Shared Sub Register(grid As DataGridView)
+            If Not s_registered.Contains(grid) Then s_registered.Add(grid)
+        End Sub
+
+        Public Shared Sub Fill(grid As DataGridView, table As DataTable)
+            If TypeOf grid Is TORTERIO.ADGV.AdvancedDataGridView Then
+                DirectCast(grid, TORTERIO.ADGV.AdvancedDataGridView).Fill(table)
+            Else
+                grid.DataSource = table
+            End If
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace TORTERIO.Tools
+
+    Public Module DataGridViewTools
+        ''' <summary>Switches double buffering of a grid on or off (less flicker when scrolling).</summary>
+        Public Sub DoubleBuffered(grid As DataGridView, value As Boolean)
+            GetType(Control).GetProperty("DoubleBuffered", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(grid, value, Nothing)
+        End Sub
+    End Module
+
+End Namespace
+
+Namespace FormPrinting
+
+    ''' <summary>
+    ''' Prints the image of a control on a print document, one control a page, with an optional page number.
+    ''' Without an installed printer the page is written as a PNG file into OutputFolder.
+    ''' </summary>
+    Public Class FormPrinting
+        Public Shared Property OutputFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "GarlaRen-Druck")
+        Private Shared s_pageNumber As Integer
+        Private ReadOnly m_control As Control
+        Public Property TextBoxBoxed As Boolean
+        Public Property LabelInBold As Boolean
+        Public Property PageNumbering As Boolean
+        Public Property PageNumberingFormat As String = "Seite: {0}"
+        Public Property PrintPreview As Boolean
+        Public Property LastOutputFile As String
+
+        Public Sub New(ctl As Control)
+            m_control = ctl
+        End Sub
+
+        Public Sub Print()
+            Print(New PrintDocument())
+        End Sub
+
+        Public Sub Print(doc As PrintDocument)
+            s_pageNumber += 1
+            Dim size = m_control.PreferredSize
+            If m_control.Width > 0 Then size = New Size(Math.Max(m_control.Width, size.Width), Math.Max(m_control.Height, size.Height))
+            Using bmp As New Bitmap(Math.Max(1, size.Width), Math.Max(1, size.Height) + 30)
+                Using g = Graphics.FromImage(bmp)
+                    g.Clear(Color.White)
+                End Using
+                m_control.DrawToBitmap(bmp, New Rectangle(0, 0, size.Width, size.Height))
+                If PageNumbering Then
+                    Using g = Graphics.FromImage(bmp)
+                        g.DrawString(String.Format(PageNumberingFormat, s_pageNumber), SystemFonts.DefaultFont, Brushes.Black, 0, size.Height + 5)
+                    End Using
+                End If
+                Dim handler As PrintPageEventHandler = Sub(s, e) e.Graphics.DrawImage(bmp, e.MarginBounds.Location)
+                AddHandler doc.PrintPage, handler
+                Try
+                    If PrintPreview Then
+                        Using dlg As New PrintPreviewDialog With {.Document = doc}
+                            dlg.ShowDialog()
+                        End Using
+                    ElseIf PrinterSettings.InstalledPrinters.Count > 0 Then
+                        doc.Print()
+                    Else
+                        IO.Directory.CreateDirectory(OutputFolder)
+                        LastOutputFile = IO.Path.Combine(OutputFolder, String.Format("Seite{0:000}.png", s_pageNumber))
+                        bmp.Save(LastOutputFile, Imaging.ImageFormat.Png)
+                    End If
+                Finally
+                    RemoveHandler doc.PrintPage, handler
+                End Try
+            End Using
+        End Sub
+    End Class
+
+End Namespace
