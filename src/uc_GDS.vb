@@ -369,7 +369,7 @@ Public Class uc_GDS
             Me.Height = Me.Height + 88
         End If
     End Sub
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         RaiseFinalizedEvent()
     End Sub
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
