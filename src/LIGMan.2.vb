@@ -70,6 +70,7 @@ Partial Public Class LIGMan
             .CMDReserve.Width = 110
             AddHandler .ReserveClicked, AddressOf OnEditLDB
             AddHandler .HelpClicked, AddressOf cmdHelp_Click
+            .ContextMenuStrip = cmnuConfig
             .Dock = DockStyle.Fill
         End With
     End Sub

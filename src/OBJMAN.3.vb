@@ -62,6 +62,13 @@ Partial Public Class OBJMan
 		uc.ShowReports = True
 		AddHandler uc.HelpClicked, AddressOf Me.HelpClicked
 		AddHandler uc.ReportClicked, AddressOf Reports_Click
+		AddHandler uc.MouseUp, Sub(s As Object, ev As MouseEventArgs)
+								   If ev.Button <> MouseButtons.Right Then Return
+								   Dim cmsConfig As New ContextMenuStrip
+								   cmsConfig.Items.Add("Konfiguration")
+								   AddHandler cmsConfig.ItemClicked, AddressOf ConfigContext
+								   cmsConfig.Show(uc, ev.Location)
+							   End Sub
 		uc.Dock = DockStyle.Fill
 	End Sub
 

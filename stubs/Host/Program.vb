@@ -10,6 +10,7 @@ Namespace Host
         <STAThread>
         Public Sub Main()
             Application.EnableVisualStyles()
+            Trace.Listeners.Add(New ConsoleTraceListener())
             Dim connectionString = SqlServerStandIn.DatabaseSetup.ConnectionString
             SqlServerStandIn.DatabaseSetup.EnsureDatabase(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database"), connectionString)
             Dim session As New HostSession(connectionString)
@@ -33,7 +34,8 @@ Namespace Host
             Controls.Add(BuildDrawingPanel())
             Controls.Add(m_menu)
             MainMenuStrip = m_menu
-            For Each t In session.PlugInTypes
+            ' The plug-ins with a window of their own first, then the web plug-in.
+            For Each t In session.PlugInTypes.OrderBy(Function(pt) GetType(WebPlugInLib.AbstractWebPlugInUC).IsAssignableFrom(pt))
                 Dim info = DirectCast(t.GetCustomAttributes(GetType(PlugInInfoAttribute), False)(0), PlugInInfoAttribute)
                 Dim plugIn = session.CreatePlugIn(t, Me, m_menu)
                 Dim page As New TabPage(info.Caption) With {.Name = t.Name}

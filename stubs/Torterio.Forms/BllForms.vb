@@ -68,6 +68,13 @@ Namespace TORTERIO.BLL
             AddHandler cmdSave.Click, Sub(s, e) Save()
             AddHandler cmdClose.Click, Sub(s, e) Close()
             AddHandler dgCat.SelectionChanged, Sub(s, e) ShowWords()
+            For Each dg In {dgCat, dgWord}
+                AddHandler dg.DataBindingComplete, Sub(s, a)
+                                                        For Each c As DataGridViewColumn In DirectCast(s, DataGridView).Columns
+                                                            c.ReadOnly = Not c.Name.Equals("Sortierung", StringComparison.OrdinalIgnoreCase)
+                                                        Next
+                                                    End Sub
+            Next
             Controls.Add(split)
             Controls.Add(New Label With {.Text = "Kategorien und Schlagwörter: Reihenfolge in der Spalte Sortierung", .Dock = DockStyle.Top})
             Controls.Add(ButtonRow(cmdClose, cmdSave))
@@ -78,14 +85,6 @@ Namespace TORTERIO.BLL
             m_cats = m_ds.RunQuery("SELECT CategoryId, Category, Sortierung FROM T_DOC_CAT ORDER BY Sortierung, CategoryId")
             m_words = m_ds.RunQuery("SELECT CategoryId, WID, Word, Sortierung FROM T_DOC_WORDTOCAT ORDER BY CategoryId, Sortierung, WID")
             dgCat.DataSource = m_cats
-            For Each dg In {dgCat, dgWord}
-                AddHandler dg.DataBindingComplete, Sub(s, a)
-                                                        Dim g = DirectCast(s, DataGridView)
-                                                        For Each c As DataGridViewColumn In g.Columns
-                                                            c.ReadOnly = Not c.Name.Equals("Sortierung", StringComparison.OrdinalIgnoreCase)
-                                                        Next
-                                                    End Sub
-            Next
             ShowWords()
         End Sub
 
@@ -96,7 +95,7 @@ Namespace TORTERIO.BLL
         End Sub
 
         Private Sub Save()
-            dgCat.EndEdit() : dgWord.EndEdit()
+            CommitEdits(dgCat) : CommitEdits(dgWord)
             For Each r In m_cats.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState = DataRowState.Modified)
                 m_ds.ExcecuteNonQuery("UPDATE T_DOC_CAT SET Sortierung = @sort WHERE CategoryId = @cat", m_ds.GetNewParameter("@sort", r("Sortierung")), m_ds.GetNewParameter("@cat", r("CategoryId")))
             Next
@@ -159,7 +158,7 @@ Namespace TORTERIO.BLL
         ''' <summary>The ids of the checked rows.</summary>
         Public ReadOnly Property SelectedRKVIDs As List(Of String)
             Get
-                dg.EndEdit()
+                CommitEdits(dg)
                 If m_data Is Nothing Then Return New List(Of String)
                 Return m_data.Rows.Cast(Of DataRow)().Where(Function(r) r("check") IsNot DBNull.Value AndAlso CBool(r("check"))).Select(Function(r) Convert.ToString(r("RKVID"))).ToList()
             End Get

@@ -128,7 +128,7 @@ Namespace TORTERIO.BLL.LROOE
             m_ds.ExcecuteNonQuery("DELETE FROM t_doc_bin WHERE DocId = @id", m_ds.GetNewParameter("@id", id))
             m_ds.ExcecuteNonQuery("DELETE FROM ixDoc WHERE ID = @id", m_ds.GetNewParameter("@id", id))
             row.Delete()
-            m_table.AcceptChanges()
+            row.AcceptChanges()
         End Sub
 
         Private Sub AddDocument()
@@ -192,7 +192,7 @@ Namespace TORTERIO.BLL.LROOE
         End Function
 
         Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
-            dg.EndEdit()
+            CommitEdits(dg)
             If m_table IsNot Nothing Then
                 For Each r As DataRow In m_table.Rows
                     If r.RowState <> DataRowState.Modified Then Continue For

@@ -1,10 +1,7 @@
-' Stand-ins for the vendor framework's forms and their helper types: report window (FReports, ucReports,
-' UpdateReportDataSetEventArgs), document form (FDoc), person selector, reference-quantity view, keyword
-' editors, input box, generic grid, object sorting, inventory, multi-object selector, documents and
-' follow-up dates. Working forms on the database, kept plain.
-Imports System.Data.Common
-Imports TORTERIO.PlugInLib
-Imports TORTERIO.XMLStructure
+' Stand-ins for the vendor framework's forms and their helper types: the report window (FReports, its
+' event arguments UpdateReportDataSetEventArgs; work in FReports.vb), the document form (FDoc; FDoc.vb),
+' the keyword kinds (enumSchlagwort). The other forms are in SmallForms.vb, BllForms.vb and
+' PersonSelector.vb. Working forms on the database, kept plain.
 
 Namespace TORTERIO.BLL.LROOE
 
@@ -39,7 +36,7 @@ Namespace TORTERIO.BLL.LROOE
         End Enum
     End Class
 
-    ''' <summary>The host's document form: documents of a category for one key.</summary>
+    ''' <summary>The host's document form: documents of a category for one key (see FDoc.vb).</summary>
     Partial Public Class FDoc
         Inherits Form
     End Class

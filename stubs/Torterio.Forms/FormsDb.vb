@@ -45,6 +45,16 @@ Namespace TORTERIO.BLL.LROOE
             dt.AcceptChanges()
         End Sub
 
+        ''' <summary>Ends the grid's cell and row edit, so the rows of its table show the user's changes.</summary>
+        Friend Sub CommitEdits(dg As DataGridView)
+            dg.EndEdit()
+            Dim table = If(TryCast(dg.DataSource, DataTable), TryCast(dg.DataSource, DataView)?.Table)
+            If table Is Nothing Then Return
+            For Each r As DataRow In table.Rows
+                If r.RowState <> DataRowState.Deleted Then r.EndEdit()
+            Next
+        End Sub
+
         ''' <summary>A bottom row of buttons, right aligned.</summary>
         Friend Function ButtonRow(ParamArray buttons() As Button) As FlowLayoutPanel
             Dim p As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 36, .FlowDirection = FlowDirection.RightToLeft}

@@ -102,7 +102,7 @@ Namespace TORTERIO.BLL.LROOE
         End Sub
 
         Private Sub Save()
-            dg.EndEdit()
+            CommitEdits(dg)
             If m_data Is Nothing Then Return
             ' New rows without a value in the main column are dropped; a value may occur once.
             For Each r In m_data.Rows.Cast(Of DataRow)().Where(Function(x) x.RowState = DataRowState.Added AndAlso Convert.ToString(x(m_column)).Trim() = "").ToList()
@@ -195,6 +195,7 @@ Namespace TORTERIO.BLL.LROOE
             AddHandler cmdHelp.Click, Sub(s, e) ShowHelpTopic()
             lblHeader.Controls.Add(cmdHelp)
             AddHandler SaveButton.Click, Sub(s, e) saveHandler(SaveButton, e)
+            AddHandler dg.DataBindingComplete, Sub(s, e) LayoutCheckColumn()
             dg.DataSource = data
             Controls.Add(dg)
             Controls.Add(lblHeader)
@@ -212,14 +213,22 @@ Namespace TORTERIO.BLL.LROOE
 
         ''' <summary>Adds the editable check column "check" in front, every row set to the given value; the other columns are read-only.</summary>
         Public Sub AddCheckboxColumn(value As Boolean)
-            If Not m_data.Columns.Contains("check") Then m_data.Columns.Add("check", GetType(Boolean)).DefaultValue = value
+            If Not m_data.Columns.Contains("check") Then
+                m_data.Columns.Add("check", GetType(Boolean)).DefaultValue = value
+                m_data.Columns("check").SetOrdinal(0)
+            End If
             For Each r As DataRow In m_data.Rows
                 r("check") = value
             Next
+            LayoutCheckColumn()
+        End Sub
+
+        Private Sub LayoutCheckColumn()
+            If Not dg.Columns.Contains("check") Then Return
             For Each c As DataGridViewColumn In dg.Columns
                 c.ReadOnly = (c.Name <> "check")
             Next
-            If dg.Columns.Contains("check") Then dg.Columns("check").DisplayIndex = 0
+            dg.Columns("check").DisplayIndex = 0
         End Sub
 
         Private Sub ShowHelpTopic()
@@ -277,7 +286,7 @@ Namespace TORTERIO.BLL.LROOE
         End Sub
 
         Private Sub Save()
-            dg.EndEdit()
+            CommitEdits(dg)
             If m_data Is Nothing Then Return
             For Each r As DataRow In m_data.Rows
                 If r.RowState <> DataRowState.Modified Then Continue For

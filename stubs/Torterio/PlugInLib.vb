@@ -185,6 +185,13 @@ Namespace TORTERIO.PlugInLib
             AddHandler cmdHelp.Click, Sub(s, e) RaiseEvent HelpClicked(Me, e)
             AddHandler CMDReserve.Click, Sub(s, e) RaiseEvent ReserveClicked(Me, e)
             AddHandler cmdReports.Click, Sub(s, e) RaiseEvent ReportClicked(Me, e)
+            ' The title fills the header: its right clicks and context menu are the header's.
+            AddHandler lblTitle.MouseUp, Sub(s, e) OnMouseUp(e)
+        End Sub
+
+        Protected Overrides Sub OnContextMenuStripChanged(e As EventArgs)
+            MyBase.OnContextMenuStripChanged(e)
+            lblTitle.ContextMenuStrip = ContextMenuStrip
         End Sub
 
         Public Property Title As String
