@@ -17,7 +17,7 @@ Public NotInheritable Class TestHost
                     TORTERIO.LogHandler.ShowMessages = False
                     TORTERIO.PropertyService.FilePath = Path.Combine(Path.GetTempPath(), "garlaren-test-properties.xml")
                     File.Delete(TORTERIO.PropertyService.FilePath)
-                    Dim cs = SqlServerStandIn.DatabaseSetup.ConnectionStringFor("garlaren_test")
+                    Dim cs = SqlServerStandIn.DatabaseSetup.ConnectionStringFor(If(Environment.GetEnvironmentVariable("GARLAREN_TEST_DB"), "garlaren_test"))
                     SqlServerStandIn.DatabaseSetup.CreateDatabase(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Database"), cs)
                     s_session = New Host.HostSession(cs)
                 End If
@@ -40,6 +40,17 @@ Public NotInheritable Class TestHost
     ''' <summary>The first value of a query with @p0, @p1 … bound to the values.</summary>
     Public Shared Function Scalar(sql As String, ParamArray values() As Object) As Object
         Return Db.GetValue(sql, values.Select(Function(v, i) Db.GetNewParameter("@p" & i, v)).ToArray())
+    End Function
+
+    ''' <summary>Creates a plug-in as the host does, in a shown window of its own (so its Load runs).</summary>
+    Public Shared Function ShowPlugIn(Of T As Control)(window As Form) As T
+        Dim plugIn = DirectCast(Session.CreatePlugIn(GetType(T), window, New MenuStrip()), T)
+        plugIn.Dock = DockStyle.Fill
+        window.Size = New Drawing.Size(1200, 800)
+        window.Controls.Add(plugIn)
+        window.Show()
+        Application.DoEvents()
+        Return plugIn
     End Function
 
     Public Shared Function Query(sql As String, ParamArray values() As Object) As DataTable
