@@ -56,11 +56,17 @@ Namespace TORTERIO.BLL.Report
 
         ''' <summary>
         ''' Display names by column name for the report data set dataSetName, which the callers put
-        ''' into the column captions. No store of display names exists in this database, so the
-        ''' result is empty and the captions stay as they are.
+        ''' into the column captions: the lookup rows (t_fms_lookup) whose module is the data set.
         ''' </summary>
         Public Shared Function GetColumnDisplayNames(ds As Object, kind As Integer, dataSetName As String) As Dictionary(Of String, String)
-            Return New Dictionary(Of String, String)
+            Dim result As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            Dim dt As DataTable = ds.RunQuery("SELECT name, display_name FROM t_fms_lookup WHERE modul = @modul AND display_name IS NOT NULL", ds.GetNewParameter("@modul", dataSetName))
+            If dt IsNot Nothing Then
+                For Each r As DataRow In dt.Rows
+                    result(CStr(r("name"))) = CStr(r("display_name"))
+                Next
+            End If
+            Return result
         End Function
 
     End Class
