@@ -158,6 +158,7 @@ Partial Public Class LiegBearbeitung
 
                 txtLIEGID.ReadOnly = True
                 txtLIEGID.BackColor = Theming.CurrentTheme.InfoColor
+                m_LiegId = txtLIEGID.Text
                 m_LiegMode = ModeEnum.Edit
             End If
             Me.Dirty = False

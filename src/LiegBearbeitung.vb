@@ -100,21 +100,21 @@ Partial Public Class LiegBearbeitung
     ''' An ErrorProvider keeps its icon beside a control until that control's error text is cleared
     ''' again.
     ''' </summary>
-    Dim m_errPro As System.Windows.Forms.ErrorProvider
+    Dim m_errPro As New System.Windows.Forms.ErrorProvider
     ''' <summary>
     ''' ArrayList stores its items as Object, so every read has to cast back to the element type. A
     ''' wrong element type only fails at run time, at the cast.
     ''' </summary>
     Dim m_plangroups As ArrayList
-    Dim m_PManager As TORTERIO.PlugInLib.PlugInManager
+    Dim m_PManager As TORTERIO.PlugInLib.PlugInManager = LIGMan.PManager
     ''' <summary>
     ''' On a Dictionary, Add throws ArgumentException for a key that is already present, and the
     ''' indexer throws KeyNotFoundException for a missing key. ContainsKey or TryGetValue avoid
     ''' both.
     ''' </summary>
-    Dim m_OldControlValues As Dictionary(Of String, String)
-    Private m_ControlParsers As Dictionary(Of String, IParser)
-    Dim m_RegisteredControls As Dictionary(Of String, ControlValueChanged)
+    Dim m_OldControlValues As New Dictionary(Of String, String)
+    Private m_ControlParsers As New Dictionary(Of String, IParser)
+    Dim m_RegisteredControls As New Dictionary(Of String, ControlValueChanged)
     ''' <summary>
     ''' RaiseEvent does nothing when no handler is attached, so raising this needs no null check.
     ''' Handlers run synchronously on the raising thread in the order they were attached, and an

@@ -24,6 +24,7 @@ Namespace Host
             PlugInManager.ReportsPath = Path.Combine(baseDir, "Reports")
             PlugInManager.AppDataPath = baseDir
             PlugInManager.HelpPath = Path.Combine(baseDir, "Help")
+            PlugInManager.FmsTreePath = Path.Combine(baseDir, "FMS")
 
             Dim plugInAssembly = GetType(GarlaRen.LIGMan).Assembly
             PlugInTypes.AddRange(plugInAssembly.GetTypes().Where(Function(t) t.GetCustomAttributes(GetType(PlugInInfoAttribute), False).Length > 0))

@@ -49,10 +49,12 @@ Namespace TORTERIO
         Public Property Theme As Theme
     End Class
 
-    ''' <summary>A text box that filters the rows of the grid it is bound to (all words must occur in a row).</summary>
+    ''' <summary>A text box that filters the rows of the grid it is bound to (all words must occur in a row);
+    ''' while it is empty and not focused it shows a prompt (SetFiltertext).</summary>
     Public Class DataGridFilterBox
         Inherits UserControl
         Private WithEvents txtFilter As New TextBox With {.Dock = DockStyle.Fill}
+        Private WithEvents lblPrompt As New Label With {.Dock = DockStyle.Fill, .ForeColor = SystemColors.GrayText, .BackColor = SystemColors.Window}
         Private WithEvents tmr As New Timer()
         Public Property Datagrid As DataGridView
         Public Property ExcludeColumns As String() = {}
@@ -64,7 +66,14 @@ Namespace TORTERIO
 
         Public Sub New()
             Controls.Add(txtFilter)
+            Controls.Add(lblPrompt)
+            lblPrompt.BringToFront()
             FilterDelay = 500
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then tmr.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
 
         Public Property FilterDelay As Integer
@@ -76,14 +85,27 @@ Namespace TORTERIO
             End Set
         End Property
 
+        ''' <summary>The prompt shown in the empty box (e.g. "Suchtext hier eingeben..."); it does not filter.</summary>
         Public Property SetFiltertext As String
             Get
-                Return txtFilter.Text
+                Return lblPrompt.Text
             End Get
             Set(value As String)
-                txtFilter.Text = value
+                lblPrompt.Text = value
             End Set
         End Property
+
+        Private Sub lblPrompt_Click(sender As Object, e As EventArgs) Handles lblPrompt.Click
+            txtFilter.Focus()
+        End Sub
+
+        Private Sub txtFilter_Enter(sender As Object, e As EventArgs) Handles txtFilter.Enter
+            lblPrompt.Visible = False
+        End Sub
+
+        Private Sub txtFilter_Leave(sender As Object, e As EventArgs) Handles txtFilter.Leave
+            lblPrompt.Visible = txtFilter.Text = ""
+        End Sub
 
         Private Sub txtFilter_TextChanged(sender As Object, e As EventArgs) Handles txtFilter.TextChanged
             tmr.Stop() : tmr.Start()
@@ -96,7 +118,7 @@ Namespace TORTERIO
 
         ''' <summary>Shows only the rows that contain every word of the filter text in one of their visible columns.</summary>
         Public Sub ApplyFilter()
-            If Datagrid Is Nothing Then Return
+            If Datagrid Is Nothing OrElse Datagrid.IsDisposed Then Return
             Dim words = txtFilter.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim cm = TryCast(Datagrid.BindingContext?(Datagrid.DataSource, Datagrid.DataMember), CurrencyManager)
             cm?.SuspendBinding()

@@ -115,6 +115,8 @@ Namespace TORTERIO.PlugInLib
         Public Shared Property ReportsPath As String = ""
         Public Shared Property AppDataPath As String = ""
         Public Shared Property HelpPath As String = ""
+        ''' <summary>Folder of the host's FMS tree: a folder "key_name" for each node (a property: "LIEGID_name").</summary>
+        Public Shared Property FmsTreePath As String = ""
         Public Shared Property OnlineHelpURL As String = ""
         Public Shared ReadOnly Property PluginSwitch As New PluginSwitcher()
         ''' <summary>Last help topic asked for (the host shows it).</summary>
@@ -140,6 +142,11 @@ Namespace TORTERIO.PlugInLib
         End Sub
 
         Public Function QueryInformation(key As Object, queried As String, sender As String) As Object
+            ' The FMS tree is the host's own plug-in: it answers with the folder of the key's node.
+            If queried = "FMS Baum" Then
+                If Not IO.Directory.Exists(FmsTreePath) Then Return Nothing
+                Return IO.Directory.GetDirectories(FmsTreePath, CStr(key) & "_*").OrderBy(Function(d) d).FirstOrDefault()
+            End If
             For Each p In PlugIns
                 Dim r = p.QueryInformation(CStr(key), queried, sender)
                 If r IsNot Nothing Then Return r

@@ -151,6 +151,7 @@ Namespace TORTERIO.Localization
                 If t Is Nothing Then Continue For
                 For Each c As Control In t.Controls
                     Dim r = t.GetRow(c)
+                    If r < 0 Then Continue For ' not in a row (e.g. Mono's error-icon windows)
                     If Not rows.ContainsKey(r) Then rows(r) = New List(Of Control)
                     If Not rows(r).Contains(c) Then rows(r).Add(c)
                 Next
