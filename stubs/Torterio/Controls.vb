@@ -16,9 +16,25 @@ Namespace TORTERIO
         Inherits DataGridViewLinkColumn
     End Class
 
+    ''' <summary>The themed list view; when the designer sets OwnerDraw it draws headers and items itself (here in the default look).</summary>
     Public Class TORTERIO_ListView
         Inherits ListView
         <DefaultValue(GetType(Theme), Nothing)> Public Property Theme As Theme
+
+        Protected Overrides Sub OnDrawColumnHeader(e As DrawListViewColumnHeaderEventArgs)
+            e.DrawDefault = True
+            MyBase.OnDrawColumnHeader(e)
+        End Sub
+
+        Protected Overrides Sub OnDrawItem(e As DrawListViewItemEventArgs)
+            e.DrawDefault = True
+            MyBase.OnDrawItem(e)
+        End Sub
+
+        Protected Overrides Sub OnDrawSubItem(e As DrawListViewSubItemEventArgs)
+            e.DrawDefault = True
+            MyBase.OnDrawSubItem(e)
+        End Sub
     End Class
 
     Public Class TORTERIO_TreeView
@@ -193,6 +209,15 @@ Namespace TORTERIO.ADGV
                 RaiseEvent SortStringChanged(Me, EventArgs.Empty)
             End Set
         End Property
+
+        ''' <summary>A right click asks for the cell's context menu, as the .NET grid does when it is bound (Mono's never asks).</summary>
+        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseDown(e)
+            If e.Button <> MouseButtons.Right OrElse DataSource Is Nothing Then Return
+            Dim args As New DataGridViewCellContextMenuStripNeededEventArgs(e.ColumnIndex, e.RowIndex) With {.ContextMenuStrip = ContextMenuStrip}
+            OnCellContextMenuStripNeeded(args)
+            If args.ContextMenuStrip IsNot Nothing AndAlso args.ContextMenuStrip IsNot ContextMenuStrip Then args.ContextMenuStrip.Show(Me, PointToClient(Cursor.Position))
+        End Sub
 
         Private Function BoundView() As DataView
             If TypeOf DataSource Is DataTable Then Return DirectCast(DataSource, DataTable).DefaultView
