@@ -2,7 +2,7 @@
 -- Written to run after it: tables only when missing, columns only when missing.
 
 -- States of the land register (FMLDB.SelectStaatList/InsertStaat); LDB_TABDL.STAATKZ refers to them.
-CREATE TABLE IF NOT EXISTS ldb_tastaat (staatkz integer PRIMARY KEY, staat citext);
+CREATE TABLE IF NOT EXISTS ldb_tastaat (staatkz citext PRIMARY KEY, staat citext);
 
 -- Remarks of Katastralgemeinden (FEditLDB, FAddEditKG).
 ALTER TABLE ldb_tblkg ADD COLUMN IF NOT EXISTS anmerkung citext;

@@ -121,7 +121,7 @@ Namespace TORTERIO.BLL
 
         ''' <summary>Adds a state under the next free number.</summary>
         Public Function InsertStaat(ds As TORTERIODataSource, staat As String) As Boolean
-            Return Exec(ds, "INSERT INTO LDB_TASTAAT (STAATKZ, STAAT) SELECT isnull(max(STAATKZ), 0) + 1, @s FROM LDB_TASTAAT", "@s", staat) > 0
+            Return Exec(ds, "INSERT INTO LDB_TASTAAT (STAATKZ, STAAT) SELECT isnull(max(CAST(STAATKZ AS int)), 0) + 1, @s FROM LDB_TASTAAT", "@s", staat) > 0
         End Function
 
         Public Function InsertBundesland(ds As TORTERIODataSource, staatKz As Integer, bdlName As String, bdlNr As String) As Boolean
