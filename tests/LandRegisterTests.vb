@@ -147,7 +147,7 @@ Public Class LandRegisterTests
                         f.tbKatname.Text = "Unterau"
                         f.cmdAddKG.PerformClick()
                         Assert.Equal({"74001"}, f.dgKG.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("colKG_KGNR").Value)).ToArray())
-                        f.dgKG.Rows(0).Selected = True
+                        f.dgKG.CurrentCell = f.dgKG.Rows(0).Cells("colKG_KGNR")
                         Dialogs.Handle(Sub() f.cmsBearbeitenKG.PerformClick(),
                                        Function(dlg)
                                            Dim kg = DirectCast(dlg, FAddEditKG)
@@ -165,7 +165,7 @@ Public Class LandRegisterTests
                         f.tbGbbez.Text = "Grundbuch Au"
                         f.cmdAddGB.PerformClick()
                         Dim row = f.dgGB.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("colGB_GBNR").Value) = "74101")
-                        row.Selected = True
+                        f.dgGB.CurrentCell = row.Cells("colGB_GBNR")
                         Dialogs.Handle(Sub() f.mnuEditGB.PerformClick(),
                                        Function(dlg)
                                            Dim gb = DirectCast(dlg, FAddEditGB)
@@ -177,6 +177,125 @@ Public Class LandRegisterTests
                     End Sub)
         Assert.Equal("Oberau", TestHost.Scalar("SELECT KGBEZ FROM LDB_TBLKG WHERE KGNR = '74001' AND BDLNR = '74' AND BEZNR = '741' AND GEMNR = '7411'"))
         Assert.Equal("Grundbuch Oberau", TestHost.Scalar("SELECT GBBEZ FROM LDB_TBLGB WHERE GBNR = '74101' AND KGNR = '74001' AND ANMERKUNG = 'neu'"))
+    End Sub
+
+    ''' <summary>A Katastralgemeinde key & "001" in the place of AddPlace(key) with its Grundbuch (numbered as the KG), and the use lookups.</summary>
+    Private Shared Sub AddKG(key As String)
+        AddPlace(key)
+        TestHost.Exec("INSERT INTO LDB_TBLKG (KGNR, KGBEZ, BDLNR, BEZNR, GEMNR) VALUES (@p0, @p1, @p2, @p3, @p4)", key & "001", "KG " & key, key, key & "1", key & "11")
+        TestHost.Exec("INSERT INTO LDB_TBLGB (GBNR, GBBEZ, KGNR) VALUES (@p0, @p1, @p0)", key & "001", "GB " & key)
+        If CLng(TestHost.Scalar("SELECT count(*) FROM LDB_TBLNUTZUNG")) = 0 Then
+            TestHost.Exec("INSERT INTO LDB_TBLNUTZUNG (NUNR, NUBEZ) VALUES ('1', 'Bauflächen'), ('2', 'Gärten')")
+            TestHost.Exec("INSERT INTO LDB_TBLBENUETZART (BENUETZARTNR, BENUETZARTBEZ) VALUES ('10', 'Gebäude'), ('20', 'Garten')")
+        End If
+    End Sub
+
+    Private Shared Function Section(dlg As FAddEditGRST, index As Integer) As ucGSTBenAbschn
+        Return DirectCast(dlg.tabBenAbschn.TabPages(index).Controls(0), ucGSTBenAbschn)
+    End Function
+
+    <Fact>
+    Public Sub Job22_AddsEditsAndDeletesParcelWithSections()
+        AddKG("75")
+        WithLdbForm(Sub(f)
+                        f.tabLDB.SelectedTab = f.tbGRST
+                        f.ucSelectLDB_GS.SelectedSTAATNR = "75"
+                        f.ucSelectLDB_GS.SelectedKGNR = "75001"
+                        Dim d = Dialogs.Handle(Sub() f.cmdGRSTAdd.PerformClick(),
+                                               Function(dlg)
+                                                   Dim g = DirectCast(dlg, FAddEditGRST)
+                                                   g.txtGSTNR.Text = "12/3"
+                                                   g.txtEZ.Text = "55"
+                                                   g.txtADR.Text = "Auweg 1"
+                                                   Section(g, 0).LDBFlaeche = "500"
+                                                   Section(g, 0).LDBNuNR = "1"
+                                                   Section(g, 0).LDBBenArtNr = "10"
+                                                   g.cmdAddBenAbschn.PerformClick()
+                                                   Section(g, 1).LDBFlaeche = "250"
+                                                   Section(g, 1).LDBNuNR = "2"
+                                                   Assert.Equal("Grundstück wurde erfolgreich angelegt.", Texts(Sub() g.cmdOK.PerformClick()))
+                                                   Return DialogResult.None
+                                               End Function)
+                        Assert.Equal("12/3", f.dgGRST.Rows(0).Cells("colGS_GSTNR").Value)
+                        f.dgGRST.CurrentCell = f.dgGRST.Rows(0).Cells("colGS_GSTNR")
+                        Assert.Equal(2, f.dgGRSTBen.Rows.Count)
+
+                        Dialogs.Handle(Sub() f.mnuEditGST.PerformClick(),
+                                       Function(dlg)
+                                           Dim g = DirectCast(dlg, FAddEditGRST)
+                                           Assert.Equal("250", Section(g, 1).LDBFlaeche)
+                                           g.tabBenAbschn.SelectedIndex = 1
+                                           Texts(Sub() g.mnuDeleteBenAbschn.PerformClick(), DialogResult.Yes, DialogResult.OK)
+                                           Section(g, 0).LDBFlaeche = "600"
+                                           g.txtADR.Text = "Auweg 2"
+                                           Texts(Sub() g.cmdOK.PerformClick())
+                                           Return DialogResult.None
+                                       End Function)
+                        Assert.Equal("Auweg 2", TestHost.Scalar("SELECT GSTADR FROM LDB_TBLGRUNDSTUECK WHERE KGNR = '75001' AND GSTNR = '12/3' AND EZNR = '55' AND GBNR = '75001'"))
+                        Assert.Equal(600D, TestHost.Scalar("SELECT sum(FLAECHE) FROM LDB_TBLBENUETZABSCHN WHERE KGNR = '75001' AND GSTNR = '12/3'"))
+                        Assert.Equal(1L, TestHost.Scalar("SELECT count(*) FROM LDB_TBLEZ WHERE GBNR = '75001' AND EZNR = '55'"))
+
+                        Texts(Sub() ClickCell(f.dgGRST, 0, "colGS_Delete"), DialogResult.Yes, DialogResult.OK)
+                        Assert.Equal(0, f.dgGRST.Rows.Count)
+                    End Sub)
+        Assert.Equal(0L, TestHost.Scalar("SELECT count(*) FROM LDB_TBLGRUNDSTUECK WHERE KGNR = '75001'"))
+        Assert.Equal(0L, TestHost.Scalar("SELECT count(*) FROM LDB_TBLBENUETZABSCHN WHERE KGNR = '75001'"))
+    End Sub
+
+    <Fact>
+    Public Sub KgAndGrundbuch_InUseAreKeptAndMissingFieldsRefused()
+        AddKG("77")
+        AddKG("78")
+        TestHost.Exec("INSERT INTO LDB_TBLEZ (GBNR, EZNR) VALUES ('77001', '3')")
+        WithLdbForm(Sub(f)
+                        f.tabLDB.SelectedTab = f.tpKG
+                        f.UcSelectLDB1.SelectedSTAATNR = "77"
+                        f.UcSelectLDB1.SelectedBDLNR = "77"
+                        f.UcSelectLDB1.SelectedBEZNR = "771"
+                        f.UcSelectLDB1.SelectedGEMNR = "7711"
+                        Assert.Equal(1, f.dgKG.Rows.Count)
+                        Assert.Equal("Daten werden noch verwendet ", Texts(Sub() ClickCell(f.dgKG, 0, "colKGDelete")))
+                        f.tabLDB.SelectedTab = f.tpGB
+                        Dim row = f.dgGB.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("colGB_GBNR").Value) = "77001").Index
+                        Assert.Equal("Daten werden noch verwendet!", Texts(Sub() ClickCell(f.dgGB, row, "colGBDelete")))
+                        row = f.dgGB.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("colGB_GBNR").Value) = "78001").Index
+                        Texts(Sub() ClickCell(f.dgGB, row, "colGBDelete"), DialogResult.Yes)
+                        f.tbgbnr.Text = "77002"
+                        Assert.Equal("Grundbuchbezeichnung, Grundbuchnummer und Katastralgemeinde müssen ausgefüllt werden", Texts(Sub() f.cmdAddGB.PerformClick()))
+                    End Sub)
+        Assert.Equal({"77001"}, TestHost.Query("SELECT GBNR FROM LDB_TBLGB WHERE GBNR IN ('77001', '78001', '77002')").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        Assert.Equal(1L, TestHost.Scalar("SELECT count(*) FROM LDB_TBLKG WHERE KGNR = '77001'"))
+    End Sub
+
+    <Fact>
+    Public Sub NewParcel_NeedsNumbersWholeAreaAndANewNumber()
+        AddKG("76")
+        TestHost.Exec("INSERT INTO LDB_TBLGRUNDSTUECK (KGNR, GSTNR, EZNR) VALUES ('76001', '1', '1')")
+        WithLdbForm(Sub(f)
+                        f.tabLDB.SelectedTab = f.tbGRST
+                        f.ucSelectLDB_GS.SelectedSTAATNR = "76"
+                        f.ucSelectLDB_GS.SelectedKGNR = "76001"
+                        Dialogs.Handle(Sub() f.cmdGRSTAdd.PerformClick(),
+                                       Function(dlg)
+                                           Dim g = DirectCast(dlg, FAddEditGRST)
+                                           ' Mono's ValidateChildren stops at the first field refused, so one mistake at a time.
+                                           g.txtEZ.Text = "1"
+                                           Section(g, 0).LDBFlaeche = "12"
+                                           g.cmdOK.PerformClick()
+                                           Assert.Equal("Grundstücksnummer muß ausgefüllt werden.", g.errProvider.GetError(g.txtGSTNR))
+                                           g.txtGSTNR.Text = "1"
+                                           Section(g, 0).LDBFlaeche = "12,5"
+                                           g.cmdOK.PerformClick()
+                                           Assert.Equal("Fläche muß eine Ganzzahl sein.", Section(g, 0).errProvider.GetError(Section(g, 0).txtFlaeche))
+                                           Section(g, 0).LDBFlaeche = "12"
+                                           g.cmdOK.PerformClick()
+                                           Assert.Equal("Grundstück ist bereits vorhanden.", g.errProvider.GetError(g.txtGSTNR))
+                                           Assert.Equal("Der Abschnitt kann leider nicht gelöscht werden, da mindestens ein Abschnitt vorhanden sein muß", Texts(Sub() g.mnuDeleteBenAbschn.PerformClick()))
+                                           Assert.True(g.Visible)
+                                           Return DialogResult.Cancel
+                                       End Function)
+                    End Sub)
+        Assert.Equal(0L, TestHost.Scalar("SELECT count(*) FROM LDB_TBLBENUETZABSCHN WHERE KGNR = '76001'"))
     End Sub
 
 End Class
