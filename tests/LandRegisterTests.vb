@@ -298,4 +298,259 @@ Public Class LandRegisterTests
         Assert.Equal(0L, TestHost.Scalar("SELECT count(*) FROM LDB_TBLBENUETZABSCHN WHERE KGNR = '76001'"))
     End Sub
 
+    ''' <summary>A Bezugsgröße of that type (Text or Boolean) in the area (both made when missing); its Autoid.</summary>
+    Private Shared Function AddBezugsgroesse(bereich As String, name As String, typ As String) As Integer
+        If TestHost.Scalar("SELECT ID FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP WHERE Typ = @p0", typ) Is Nothing Then
+            TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP (Typ) VALUES (@p0)", typ)
+        End If
+        If TestHost.Scalar("SELECT ID FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH WHERE Bereich = @p0", bereich) Is Nothing Then
+            TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH (Bereich) VALUES (@p0)", bereich)
+        End If
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN (Bezugsgroesse, TypID, BerID) SELECT @p0, t.ID, b.ID FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP t, T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH b WHERE t.Typ = @p1 AND b.Bereich = @p2", name, typ, bereich)
+        Return CInt(TestHost.Scalar("SELECT max(Autoid) FROM T_LIEGENSCHAFT_BEZUGSGROESSEN"))
+    End Function
+
+    Private Shared Sub AddPropertyWithObject(liegId As String, name As String)
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp) VALUES (@p0, @p1, 'Land', 'Amt')", liegId, name)
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES (@p0, '000', @p1)", liegId, name & " Gesamt")
+    End Sub
+
+    ''' <summary>Opens the Bezugsgrößen window with LIGMan's "Verwaltung" > "Bezugsgrößen".</summary>
+    Private Shared Function OpenMatrix(window As Form) As Bezugsgroessen
+        Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+        lig.ToolStripMenuItem1.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of Bezugsgroessen)().Last()
+    End Function
+
+    ''' <summary>Clicks the matrix cell of a property's row and a Bezugsgröße's column.</summary>
+    Private Shared Sub ClickMatrix(b As Bezugsgroessen, liegId As String, bezugId As Integer)
+        Dim row = b.dgMatrix.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colLiegID").Value) = liegId)
+        b.dgMatrix.CurrentCell = row.Cells("colBEZG_" & bezugId)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(b.dgMatrix, {New DataGridViewCellEventArgs(b.dgMatrix.CurrentCell.ColumnIndex, row.Index)})
+    End Sub
+
+    <Fact>
+    Public Sub Job23_AddsEditsAndDeletesValuesInTheMatrix()
+        Dim heizung = AddBezugsgroesse("Energie", "Heizart", "Text")
+        AddPropertyWithObject("230001", "Amtshaus Süd")
+        Using window As New Form()
+            Dim b = OpenMatrix(window)
+            Dim year = Date.Today.Year
+            ClickMatrix(b, "230001", heizung)
+            b.tbEingabewert.Text = "Gas"
+            b.dtpGueltigVon.Value = New Date(year, 1, 1)
+            b.btnAddBezugEingabe.PerformClick()
+            ClickMatrix(b, "230001", heizung)
+            b.tbEingabewert.Text = "Fernwärme"
+            b.dtpGueltigVon.Value = New Date(year, 7, 1)
+            b.btnAddBezugEingabe.PerformClick()
+            Assert.Equal("**VARIIERT**", b.dgMatrix.CurrentCell.Value)
+            Assert.Equal(2, b.dgBezugDaten.Rows.Count)
+            Dim rows = TestHost.Query("SELECT Eingabewert, DateTo FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE WHERE LIEGID = '230001' AND OBJID = '000' AND BezugsRefID = @p0 ORDER BY DateFrom", heizung)
+            Assert.Equal(New Date(year, 6, 30), CDate(rows.Rows(0)("DateTo")).Date)
+            Assert.True(IsDBNull(rows.Rows(1)("DateTo")))
+
+            EditCell(b.dgBezugDaten, 1, "colAnmerkung", "Umstellung")
+            Assert.Equal("Änderungen wurden erfolgreich gespeichert!", Texts(Sub() b.cmdSave.PerformClick()))
+            Assert.Equal("Umstellung", TestHost.Scalar("SELECT Anmerkung FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE WHERE Eingabewert = 'Gas' AND LIEGID = '230001'"))
+
+            ClickMatrix(b, "230001", heizung)
+            Texts(Sub() ClickCell(b.dgBezugDaten, 0, "colDelete"), DialogResult.Yes)
+            Assert.Equal("Gas", b.dgMatrix.CurrentCell.Value)
+            b.Close()
+        End Using
+        Assert.Equal(1L, TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE WHERE LIEGID = '230001'"))
+    End Sub
+
+    Private Shared Function MatrixIds(b As Bezugsgroessen) As List(Of String)
+        Return b.dgMatrix.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("colLiegID").Value)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub Matrix_AreaPeriodAndBooleanFilter()
+        Dim solar = AddBezugsgroesse("Ausstattung", "Solaranlage", "Boolean")
+        Dim dach = AddBezugsgroesse("Ausstattung", "Dachart", "Text")
+        AddPropertyWithObject("230002", "Amtshaus West")
+        AddPropertyWithObject("230003", "Amtshaus Ost")
+        Using window As New Form()
+            Dim b = OpenMatrix(window)
+            b.cmbBereich.SelectedIndex = b.cmbBereich.FindStringExact("Ausstattung")
+            Assert.Equal({"colBEZG_" & dach, "colBEZG_" & solar}, b.dgMatrix.Columns.Cast(Of DataGridViewColumn)().Skip(7).Select(Function(c) c.Name).OrderBy(Function(n) n <> "colBEZG_" & dach).ToArray())
+
+            ClickMatrix(b, "230002", dach)
+            Assert.Equal("Eingabewert kann bei der Zuweisung nicht leer sein!", Texts(Sub() b.btnAddBezugEingabe.PerformClick()))
+            ClickMatrix(b, "230002", solar)
+            Assert.True(b.chkEingabewert.Visible)
+            b.chkEingabewert.Checked = True
+            b.dtpGueltigVon.Value = Date.Today
+            b.btnAddBezugEingabe.PerformClick()
+            Assert.Equal("True", TestHost.Scalar("SELECT Eingabewert FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE WHERE LIEGID = '230002' AND BezugsRefID = @p0", solar))
+
+            b.cbBooleanColumns.SelectedValue = solar
+            b.chkBolleanFilter.Checked = True
+            Assert.Contains("230002", MatrixIds(b))
+            Assert.DoesNotContain("230003", MatrixIds(b))
+            b.rbOnlyWithoutValues.Checked = True
+            Assert.Contains("230003", MatrixIds(b))
+            Assert.DoesNotContain("230002", MatrixIds(b))
+
+            b.chkBolleanFilter.Checked = False
+            b.btnPrevYear.PerformClick()
+            Assert.Equal(Date.Today.Year - 1, b.dtpMatrixVon.Value.Year)
+            ClickMatrix(b, "230002", solar)
+            Assert.Equal(False, b.dgMatrix.CurrentCell.Value)
+            b.btnCurrentYear.PerformClick()
+            ClickMatrix(b, "230002", solar)
+            Assert.Equal(True, b.dgMatrix.CurrentCell.Value)
+            b.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Opens a modal dialog with a click and works it; the dialog is closed after.</summary>
+    Private Shared Sub WithDialog(Of T As Form)(click As Action, work As Action(Of T))
+        Dim failure As Exception = Nothing
+        Dialogs.Handle(click, Function(f)
+                                  Try
+                                      work(DirectCast(f, T))
+                                  Catch ex As Exception
+                                      failure = ex
+                                  End Try
+                                  Return DialogResult.Cancel
+                              End Function)
+        If failure IsNot Nothing Then Throw New Exception("in " & GetType(T).Name, failure)
+    End Sub
+
+    Private Shared Function RowOf(grid As DataGridView, column As String, value As String) As Integer
+        Return grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(column).Value) = value).Index
+    End Function
+
+    <Fact>
+    Public Sub Job24_DefinesAreasQuantitiesAndKeywords()
+        Dim used = AddBezugsgroesse("Reinigung", "Putzfläche", "Text")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom) VALUES ('120', @p0, '240001', '000', '2020-01-01')", used)
+        AddBezugsgroesse("Reinigung", "Fenster", "Text")
+        AddBezugsgroesse("Sicherheit", "Brandmelder", "Boolean")
+        Using window As New Form()
+            Dim b = OpenMatrix(window)
+            WithDialog(Of EditBereich)(Sub() b.cmnuEditBereich.PerformClick(),
+                Sub(f)
+                    f.tbBereich.Text = "Wasser"
+                    f.cmdAddBereich.PerformClick()
+                    EditCell(f.dgBereiche, RowOf(f.dgBereiche, "colBereich", "Wasser"), "colBereich", "Abwasser")
+                    Assert.Equal("Speichern erfolgreich", Texts(Sub() f.cmdSave.PerformClick()))
+                    Assert.Equal("Wollen Sie die Daten der Zeile wirklich löschen? |Der Bereich konnte nicht gelöscht werden da es zu jenem Zuweisungen gibt!",
+                                 Texts(Sub() ClickCell(f.dgBereiche, RowOf(f.dgBereiche, "colBereich", "Reinigung"), "colDelete"), DialogResult.Yes))
+                    f.tbBereich.Text = "Abwasser"
+                    Assert.Equal("Der Bereich existiert bereits!", Texts(Sub() f.cmdAddBereich.PerformClick()))
+                End Sub)
+            Assert.True(b.cmbBereich.FindStringExact("Abwasser") >= 0)
+
+            WithDialog(Of EditBezugsgroessen)(Sub() b.cmnuBezugsgroessenBearbeiten.PerformClick(),
+                Sub(f)
+                    f.cmbBereich.SelectedIndex = f.cmbBereich.FindStringExact("Reinigung")
+                    f.tbBezugsgroessen.Text = "Bodenart"
+                    f.cmbTyp.SelectedIndex = f.cmbTyp.FindStringExact("Text")
+                    f.cmdAddBezugsgroesseToBereich.PerformClick()
+                    EditCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Bodenart"), "colBezugsgroesse", "Bodenbelag")
+                    Dim boolId = TestHost.Scalar("SELECT ID FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP WHERE Typ = 'Boolean'")
+                    f.dgBezugsgroessen.Rows(RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Putzfläche")).Cells("colTyp").Value = boolId
+                    f.dgBezugsgroessen.BindingContext(f.dgBezugsgroessen.DataSource).EndCurrentEdit()
+                    Assert.Equal("Putzfläche - der Typ konnte nicht verändert werden, da schon Zuweisungen existieren", Texts(Sub() f.cmdSave.PerformClick()))
+                    WithDialog(Of TORTERIO.BLL.LROOE.FDocAddSchlagwort)(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Bodenbelag"), "colEditFunktion"),
+                        Sub(k)
+                            k.Controls.Find("txtWord", True)(0).Text = "m²"
+                            DirectCast(k.Controls.Find("cmdOK", True)(0), Button).PerformClick()
+                        End Sub)
+                    Texts(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Fenster"), "colDelete"), DialogResult.Yes, DialogResult.OK)
+                End Sub)
+
+            WithDialog(Of TORTERIO.BLL.LROOE.FEintragAdd)(Sub() b.cmnuSchlagwoerterDefinieren.PerformClick(),
+                Sub(f)
+                    Dim dg = DirectCast(f.Controls.Find("dg", True)(0), DataGridView)
+                    EditCell(dg, dg.NewRowIndex, "colSchlagwort", "Kehrfläche")
+                    DirectCast(f.Controls.Find("cmdSave", True)(0), Button).PerformClick()
+                End Sub)
+            b.Close()
+        End Using
+        Assert.Equal(1L, TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH WHERE Bereich = 'Abwasser'"))
+        Assert.Equal("m²", TestHost.Scalar("SELECT Funktion FROM T_LIEGENSCHAFT_BEZUGSGROESSEN WHERE Bezugsgroesse = 'Bodenbelag'"))
+        Assert.Equal("Text", TestHost.Scalar("SELECT t.Typ FROM T_LIEGENSCHAFT_BEZUGSGROESSEN g JOIN T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP t ON t.ID = g.TypID WHERE g.Autoid = @p0", used))
+        Assert.Equal(0L, TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT_BEZUGSGROESSEN WHERE Bezugsgroesse = 'Fenster'"))
+        Assert.Equal("Bezugsgroesse", TestHost.Scalar("SELECT Unterscheidung FROM t_doc_schlagwort WHERE Schlagwort = 'Kehrfläche'"))
+    End Sub
+
+    <Fact>
+    Public Sub Job25_ReportsTheMarkedRows()
+        Dim flaeche = AddBezugsgroesse("Bericht", "Nutzfläche", "Text")
+        AddPropertyWithObject("250001", "Amtshaus Nord")
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('250002', '001', 'Halle')")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper) VALUES ('250002', 'Bauhof')")
+        For Each id In {"250001|000|800", "250002|001|300"}
+            Dim v = id.Split("|"c)
+            TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom) VALUES (@p0, @p1, @p2, @p3, '2020-01-01')", v(2), flaeche, v(0), v(1))
+        Next
+        Using window As New Form()
+            Dim b = OpenMatrix(window)
+            Assert.Equal("Es wurde kein Bezug festgelegt", Texts(Sub() b.cmdReport.PerformClick()))
+            For Each r In b.dgMatrix.Rows.Cast(Of DataGridViewRow)().Where(Function(x) {"250001", "250002"}.Contains(CStr(x.Cells("colLiegID").Value)))
+                r.Cells("colSelectReport").Value = True
+            Next
+            b.dgMatrix.BindingContext(b.dgMatrix.DataSource).EndCurrentEdit()
+            b.cmdReport.PerformClick()
+            Dim report = Application.OpenForms.OfType(Of TORTERIO.BLL.LROOE.FReports)().Last()
+            Assert.Equal("'250001'", report.SQLParameters("@bezugliegid"))
+            Assert.Equal("'250002-001'", report.SQLParameters("@bezugobjid"))
+            DirectCast(report.Controls.Find("cmdShow", True)(0), Button).PerformClick()
+            Dim viewer = DirectCast(report.Controls.Find("ReportViewer", True)(0), Microsoft.Reporting.WinForms.ReportViewer)
+            Dim rows = DirectCast(viewer.LocalReport.DataSources.Single().Value, DataTable).Rows.Cast(Of DataRow)()
+            Assert.Equal({"800", "300"}, rows.Select(Function(r) CStr(r("EINGABEWERT"))).ToArray())
+            report.Close()
+            b.Close()
+        End Using
+    End Sub
+
+    ''' <summary>Opens the property editor as a click on the property's id in LIGMan's list does.</summary>
+    Private Shared Function OpenProperty(window As Form, liegId As String) As LiegBearbeitung
+        Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+        ClickCell(lig.dgLIG, RowOf(lig.dgLIG, "colLigID", liegId), "colLigID")
+        Application.DoEvents()
+        Return Descendants(lig).OfType(Of LiegBearbeitung)().Single()
+    End Function
+
+    Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
+    End Function
+
+    <Fact>
+    Public Sub Job26_ShowsTheQuantitiesOfTheProperty()
+        Dim flaeche = AddBezugsgroesse("Anzeige", "Grünfläche", "Text")
+        AddPropertyWithObject("260001", "Amtshaus Mitte")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom) VALUES ('450', @p0, '260001', '000', '2020-01-01')", flaeche)
+        Using window As New Form()
+            Dim editor = OpenProperty(window, "260001")
+            Assert.True(editor.lblBezugsgroessen.Visible)
+            Dim values As String() = Nothing
+            WithDialog(Of TORTERIO.BLL.FBezugsgroessenAnzeige)(
+                Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                          Invoke(editor.lblBezugsgroessen, {New LinkLabelLinkClickedEventArgs(editor.lblBezugsgroessen.Links(0))}),
+                Sub(f) values = DirectCast(f.Controls.Find("dg", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Wert").Value)).ToArray())
+            Assert.Equal({"450"}, values)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Quantities_LinkHiddenWithoutTheRight()
+        AddPropertyWithObject("260002", "Amtshaus Rand")
+        TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies("LiegenschaftsmanagementBezugsgroesse") = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 9999)
+        Try
+            Using window As New Form()
+                Assert.False(OpenProperty(window, "260002").lblBezugsgroessen.Visible)
+            End Using
+        Finally
+            TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies.Remove("LiegenschaftsmanagementBezugsgroesse")
+        End Try
+    End Sub
+
 End Class
