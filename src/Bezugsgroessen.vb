@@ -282,7 +282,7 @@ Public Class Bezugsgroessen
 
     End Sub
 
-    Private Sub cmdVerwaltung_Click(sender As Object, e As MouseEventArgs) Handles btnVerwaltung.Click
+    Private Sub cmdVerwaltung_Click(sender As Object, e As EventArgs) Handles btnVerwaltung.Click
         cmsVerwaltung.Show(sender, 10, 10)
     End Sub
 

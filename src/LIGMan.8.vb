@@ -179,7 +179,7 @@ Partial Public Class LIGMan
 
     End Sub
 
-    Private Sub cmdVerwaltung_Click(sender As Object, e As MouseEventArgs) Handles cmdVerwaltung.Click
+    Private Sub cmdVerwaltung_Click(sender As Object, e As EventArgs) Handles cmdVerwaltung.Click
         ' Opens the menu at a 10 by 10 pixel offset relative to the clicked button.
         cmsVerwaltung.Show(sender, 10, 10)
     End Sub

@@ -318,7 +318,9 @@ Public Class LandRegisterTests
     ''' <summary>Opens the Bezugsgrößen window with LIGMan's "Verwaltung" > "Bezugsgrößen".</summary>
     Private Shared Function OpenMatrix(window As Form) As Bezugsgroessen
         Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+        lig.cmdVerwaltung.PerformClick()
         lig.ToolStripMenuItem1.PerformClick()
+        lig.cmsVerwaltung.Close()
         Application.DoEvents()
         Return Application.OpenForms.OfType(Of Bezugsgroessen)().Last()
     End Function
@@ -434,6 +436,7 @@ Public Class LandRegisterTests
         AddBezugsgroesse("Sicherheit", "Brandmelder", "Boolean")
         Using window As New Form()
             Dim b = OpenMatrix(window)
+            b.btnVerwaltung.PerformClick()
             WithDialog(Of EditBereich)(Sub() b.cmnuEditBereich.PerformClick(),
                 Sub(f)
                     f.tbBereich.Text = "Wasser"
