@@ -526,20 +526,38 @@ Public Class LandRegisterTests
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Descendants(x)))
     End Function
 
+    ''' <summary>The values a FBezugsgroessenAnzeige opened by clicking the link lists.</summary>
+    Private Shared Function ShownQuantities(link As LinkLabel) As String()
+        Dim values As String() = Nothing
+        WithDialog(Of TORTERIO.BLL.FBezugsgroessenAnzeige)(
+            Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                      Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))}),
+            Sub(f) values = DirectCast(f.Controls.Find("dg", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Wert").Value)).ToArray())
+        Return values
+    End Function
+
     <Fact>
-    Public Sub Job26_ShowsTheQuantitiesOfTheProperty()
+    Public Sub Job26_ShowsTheQuantitiesOfThePropertyAndOfOneObject()
         Dim flaeche = AddBezugsgroesse("Anzeige", "Grünfläche", "Text")
         AddPropertyWithObject("260001", "Amtshaus Mitte")
-        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom) VALUES ('450', @p0, '260001', '000', '2020-01-01')", flaeche)
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('260001', '001', 'Nebengebäude')")
+        For Each v In {"000|450", "001|120"}
+            TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom) VALUES (@p0, @p1, '260001', @p2, '2020-01-01')", v.Split("|"c)(1), flaeche, v.Split("|"c)(0))
+        Next
         Using window As New Form()
             Dim editor = OpenProperty(window, "260001")
             Assert.True(editor.lblBezugsgroessen.Visible)
-            Dim values As String() = Nothing
-            WithDialog(Of TORTERIO.BLL.FBezugsgroessenAnzeige)(
-                Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                          Invoke(editor.lblBezugsgroessen, {New LinkLabelLinkClickedEventArgs(editor.lblBezugsgroessen.Links(0))}),
-                Sub(f) values = DirectCast(f.Controls.Find("dg", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Wert").Value)).ToArray())
-            Assert.Equal({"450"}, values)
+            Assert.Equal({"450", "120"}, ShownQuantities(editor.lblBezugsgroessen).OrderByDescending(Function(v) v).ToArray())
+        End Using
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            obj.dgLIGObj.ClearSelection()
+            obj.dgLIGObj.Rows(RowOf(obj.dgLIGObj, "colLigID", "260001")).Selected = True
+            Application.DoEvents()
+            GetType(OBJMan).GetMethod("dgOBJ_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(obj, {obj.dgOBJ, New DataGridViewCellEventArgs(obj.colEdit.Index, RowOf(obj.dgOBJ, "colObjID", "001"))})
+            Dim objEditor = Descendants(obj).OfType(Of ObjektEdit)().Single()
+            Assert.Equal({"120"}, ShownQuantities(DirectCast(objEditor.Controls.Find("lblBezugsgroessen", True).Single(), LinkLabel)))
         End Using
     End Sub
 
