@@ -68,6 +68,7 @@ Public Class LandRegisterTests
                       f.tbBundeslandNr.Text = "91"
                       Texts(Sub() f.cmdAdd.PerformClick(), DialogResult.OK)
                       f.tabLDB.SelectedTab = f.tpBezirk
+                      Assert.Equal(f.cmbStaatsKz.SelectedValue, f.cmbStaatBez.SelectedValue)
                       f.cmbBundesland.SelectedValue = "91"
                       f.tbBezirknr.Text = "911"
                       f.tbBezirkname.Text = "Nordbezirk"
