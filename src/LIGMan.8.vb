@@ -262,6 +262,7 @@ Partial Public Class LIGMan
 
         Finally
             dgLIG.ResumeLayout()
+            CalcArea()
         End Try
 
     End Sub
@@ -281,6 +282,7 @@ Partial Public Class LIGMan
 
         Finally
             dgLIG.ResumeLayout()
+            CalcArea()
         End Try
 
     End Sub

@@ -1,14 +1,34 @@
+Imports System.Reflection
 Imports GarlaRen
+Imports TORTERIO.BLL.LROOE
 
 ''' <summary>Jobs 1–19: the property list of LIGMan.</summary>
 Public Class LIGManTests
 
-    Private Shared Sub AddProperty(liegId As String, wirtschaftseinheit As String, eigentuemer As String)
-        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp, Strasse, Hausnr, PLZ, Ort) VALUES (@p0, @p1, @p2, 'Amt', 'Hauptstraße', '1', '4020', 'Linz')", liegId, wirtschaftseinheit, eigentuemer)
+    Private Shared Sub AddProperty(liegId As String, wirtschaftseinheit As String, eigentuemer As String, Optional gstfl As Object = Nothing)
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp, Strasse, Hausnr, PLZ, Ort, gstfl) VALUES (@p0, @p1, @p2, 'Amt', 'Hauptstraße', '1', '4020', 'Linz', @p3)", liegId, wirtschaftseinheit, eigentuemer, If(gstfl, DBNull.Value))
     End Sub
 
     Private Shared Function ListedIds(lig As LIGMan) As List(Of String)
         Return lig.dgLIG.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("colLigID").Value)).ToList()
+    End Function
+
+    Private Shared Function RowOf(lig As LIGMan, liegId As String) As DataGridViewRow
+        Return lig.dgLIG.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colLigID").Value) = liegId)
+    End Function
+
+    ''' <summary>Calls a (private) handler of the plug-in as its event would.</summary>
+    Private Shared Sub Raise(target As Object, handler As String, ParamArray args() As Object)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
+    End Sub
+
+    ''' <summary>Clicks a cell of the property list (CellContentClick as the grid raises it).</summary>
+    Private Shared Sub ClickCell(lig As LIGMan, liegId As String, column As DataGridViewColumn)
+        Raise(lig, "dgLIG_CellContentClick", lig.dgLIG, New DataGridViewCellEventArgs(column.Index, RowOf(lig, liegId).Index))
+    End Sub
+
+    Private Shared Function Field(Of T)(target As Object, name As String) As T
+        Return CType(target.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(target), T)
     End Function
 
     <Fact>
@@ -20,6 +40,147 @@ Public Class LIGManTests
             Dim ids = ListedIds(lig)
             Assert.Contains("100001", ids)
             Assert.DoesNotContain("100002", ids)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Filter_ByLiegIdThenNegatedThenOff()
+        AddProperty("200001", "Filterhaus A", "Land")
+        AddProperty("200002", "Filterhaus B", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.cmbWEinheit.Text = "Filterhaus*"
+            lig.cmbLiegID.Text = "200001"
+            Raise(lig, "cmbLiegID_KeyDown", lig.cmbLiegID, New KeyEventArgs(Keys.Enter))
+            Assert.Equal({"200001"}, ListedIds(lig))
+
+            lig.chkFilLiegID.Checked = True
+            lig.cmdRefreshFilter.PerformClick()
+            Assert.Equal({"200002"}, ListedIds(lig))
+
+            lig.chkFilter.Checked = False
+            Assert.Contains("200001", ListedIds(lig))
+            Assert.Contains("200002", ListedIds(lig))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Open_LinkOpensEditorAndFinalizeReloadsList()
+        AddProperty("300001", "Editierhaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            ClickCell(lig, "300001", lig.colLigID)
+            Dim editor = Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung")
+            Assert.True(editor.Visible)
+            Assert.Contains(editor, lig.panMain.Controls.Cast(Of Control)())
+            Assert.False(lig.panLiegList.Visible)
+
+            TestHost.Exec("UPDATE T_LIEGENSCHAFT SET Wirtschaftskoerper = 'Editierhaus neu' WHERE LIEGID = '300001'")
+            editor.cmdCancelLieg.PerformClick()
+            Assert.True(lig.panLiegList.Visible)
+            Assert.DoesNotContain(editor, lig.panMain.Controls.Cast(Of Control)())
+            Assert.Equal("Editierhaus neu", CStr(RowOf(lig, "300001").Cells("colWIEinheit").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Create_NeuOpensEditorInAddMode()
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Raise(lig, "cmnuLieg_ItemClicked", lig.cmnuLieg, New ToolStripItemClickedEventArgs(lig.mnuAddLieg))
+            Dim editor = Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung")
+            Assert.True(editor.Visible)
+            Assert.Equal(ModeEnum.Add, Field(Of ModeEnum)(editor, "m_LiegMode"))
+            editor.cmdCancelLieg.PerformClick()
+            Assert.True(lig.panLiegList.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Delete_ConfirmedRemovesPropertyWithItsObjects()
+        AddProperty("500001", "Abbruchhaus", "Land")
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('500001', '001', 'Trakt A')")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.dgLIG.ClearSelection()
+            RowOf(lig, "500001").Selected = True
+            Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnuLieg_ItemClicked", lig.cmnuLieg, New ToolStripItemClickedEventArgs(lig.mnuDelLieg)), DialogResult.Yes)
+            Assert.Single(d.Texts)
+            Assert.DoesNotContain("500001", ListedIds(lig))
+            Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT WHERE LIEGID = '500001'")))
+            Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_OBJEKT WHERE LIEGID = '500001'")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MarkRows_SumsAreasOfMarkedRows()
+        AddProperty("600001", "Flächenhaus A", "Land")
+        AddProperty("600002", "Flächenhaus B", "Land")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('600001', '45001', '10', '100/1')")
+        TestHost.Exec("INSERT INTO LDB_TBLBenuetzAbschn (KGNR, EZNR, GSTNR, ABSCHNNR, FLAECHE) VALUES ('45001', '10', '100/1', '1', 1200)")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST_MANUELL (LIEGID, KGNR, EZNR, GSTNR, SumFLAECHE) VALUES ('600002', '45002', '11', '7', 300)")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.cmbWEinheit.Text = "Flächenhaus*"
+            lig.cmdRefreshFilter.PerformClick()
+            ClickCell(lig, "600001", lig.colAreaSum)
+            Assert.Equal(Format(1200.0, "N0") & " m²", lig.txtAreaSum.Text)
+            Assert.Equal("1 ausgewählte Liegenschaften", lig.lblAreaSumCount.Text)
+
+            lig.mnuAlleAuswaehlen.PerformClick()
+            Assert.Equal(Format(1500.0, "N0") & " m²", lig.txtAreaSum.Text)
+            Raise(lig, "cmnuAreaSel_ItemClicked", lig.cmnuAreaSel, New ToolStripItemClickedEventArgs(lig.mnuDeselectAll))
+            Assert.Equal("0 ausgewählte Liegenschaften", lig.lblAreaSumCount.Text)
+        End Using
+    End Sub
+
+    Private Shared Sub AddLandRegister(kgnr As String, ParamArray gstnrs() As String)
+        TestHost.Exec("INSERT INTO LDB_TABDL (BDLNR, BDLNAME, STAATKZ) VALUES ('4', 'Oberösterreich', 'A')")
+        TestHost.Exec("INSERT INTO LDB_TABEZ (BDLNR, BEZNR, BEZNAME) VALUES ('4', '01', 'Linz')")
+        TestHost.Exec("INSERT INTO LDB_TAGEM (BDLNR, BEZNR, GEMNR, GEMNAME) VALUES ('4', '01', '40101', 'Linz')")
+        TestHost.Exec("INSERT INTO LDB_TBLKG (KGNR, KGBEZ, BDLNR, BEZNR, GEMNR) VALUES (@p0, 'Waldegg', '4', '01', '40101')", kgnr)
+        For Each g In gstnrs
+            TestHost.Exec("INSERT INTO LDB_TBLGRUNDSTUECK (KGNR, GSTNR, EZNR, GBNR) VALUES (@p0, @p1, '55', @p0)", kgnr, g)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AssignedParcels_SaleManualRowAndNewAssignmentAreSaved()
+        AddProperty("800001", "Grundhaus", "Land")
+        AddLandRegister("45801", "800/1", "800/2")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('800001', '45801', '55', '800/1')")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim counts As New List(Of Integer)
+            Dim saved As Dialogs = Nothing
+            Dim d = Dialogs.Handle(Sub() ClickCell(lig, "800001", lig.colGRST),
+                Function(f)
+                    Dim frm = DirectCast(f, FGrstZuw)
+                    Raise(frm, "dgGrst_CellContentClick", frm.dgGrst, New DataGridViewCellEventArgs(frm.colInVerkauf.Index, 0))
+                    Dim manual = DirectCast(frm.dgGrst.DataSource, DataTable).NewRow()
+                    manual("manuell") = True
+                    manual("LIEGID") = "800001"
+                    manual("KGNR") = "45899"
+                    manual("GSTNR") = "12"
+                    manual("SumFLAECHE") = 250.0
+                    manual.Table.Rows.Add(manual)
+                    saved = Dialogs.Answer(Sub() frm.btnSave.PerformClick(), DialogResult.OK)
+
+                    Raise(frm, "lnklblZuwGRST_LinkClicked", frm.lnklblZuwGRST, Nothing)
+                    Dim zuw = Field(Of ZuwGRST)(frm, "m_ZuwGRST")
+                    Dim row = zuw.dgGRST.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colGSTNR").Value) = "800/2")
+                    Raise(zuw, "dgGRST_CellContentClick", zuw.dgGRST, New DataGridViewCellEventArgs(zuw.colAddGRST.Index, row.Index))
+                    counts.Add(zuw.dgZugwGRST.Rows.Count)
+                    zuw.cmdBack.PerformClick()
+                    counts.Add(frm.dgGrst.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                    Return DialogResult.Cancel
+                End Function)
+            Assert.Equal({"Das Speichern der Daten war erfolgreich!"}, saved.Texts)
+            Assert.Equal({2, 3}, counts)
+            Assert.Equal(Format(Now, "yyyyMMdd") & "0000", CStr(TestHost.Scalar("SELECT INVERKAUF FROM T_LIEG_ZUW_GRST WHERE GSTNR = '800/1'")))
+            Assert.Equal(250.0, CDbl(TestHost.Scalar("SELECT SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800001'")))
+            Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE LIEGID = '800001' AND GSTNR = '800/2'")))
+            Assert.Equal("3", CStr(RowOf(lig, "800001").Cells("colGRST").Value))
         End Using
     End Sub
 

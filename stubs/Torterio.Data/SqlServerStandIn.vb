@@ -312,7 +312,12 @@ Namespace SqlServerStandIn
             For i = firstNew To table.Columns.Count - 1
                 Dim c = table.Columns(i)
                 Dim written As String = Nothing
-                If names.TryGetValue(c.ColumnName, written) AndAlso written <> c.ColumnName Then c.ColumnName = written
+                If names.TryGetValue(c.ColumnName, written) AndAlso written <> c.ColumnName Then
+                    ' A rename in case only leaves the table's name index at the old name (Merge then adds the
+                    ' column twice), so the column goes through a name of its own first.
+                    c.ColumnName = Guid.NewGuid().ToString()
+                    c.ColumnName = written
+                End If
             Next
         End Sub
     End Class

@@ -12,8 +12,62 @@ Namespace TORTERIO
         <DefaultValue(GetType(Theme), Nothing)> Public Property Theme As Theme
     End Class
 
+    ''' <summary>The link column. Mono's link-column setters change the cell template, then walk the rows of the
+    ''' column's grid, which a column in no grid lacks: the designer code of some forms sets up columns it never adds.</summary>
     Public Class TORTERIO_LinkColumn
         Inherits DataGridViewLinkColumn
+
+        Private Sub Apply(setter As Action)
+            Try
+                setter()
+            Catch ex As NullReferenceException When DataGridView Is Nothing
+            End Try
+        End Sub
+
+        Public Shadows Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                Apply(Sub() MyBase.Text = value)
+            End Set
+        End Property
+
+        Public Shadows Property UseColumnTextForLinkValue As Boolean
+            Get
+                Return MyBase.UseColumnTextForLinkValue
+            End Get
+            Set(value As Boolean)
+                Apply(Sub() MyBase.UseColumnTextForLinkValue = value)
+            End Set
+        End Property
+
+        Public Shadows Property LinkBehavior As LinkBehavior
+            Get
+                Return MyBase.LinkBehavior
+            End Get
+            Set(value As LinkBehavior)
+                Apply(Sub() MyBase.LinkBehavior = value)
+            End Set
+        End Property
+
+        Public Shadows Property ActiveLinkColor As Color
+            Get
+                Return MyBase.ActiveLinkColor
+            End Get
+            Set(value As Color)
+                Apply(Sub() MyBase.ActiveLinkColor = value)
+            End Set
+        End Property
+
+        Public Shadows Property VisitedLinkColor As Color
+            Get
+                Return MyBase.VisitedLinkColor
+            End Get
+            Set(value As Color)
+                Apply(Sub() MyBase.VisitedLinkColor = value)
+            End Set
+        End Property
     End Class
 
     Public Class TORTERIO_ListView
