@@ -397,9 +397,14 @@ Partial Public Class LIGMan
 
 #Region "Eventhandler"
     Private Sub LiegAnVerkaufEditFinalized(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' The property list is only reloaded when the edit was not cancelled.
+        ' The property list is only reloaded when the edit was not cancelled; with the filter on, the
+        ' filtered list is loaded, so the row index in the abort link's tag still names the same row.
         If Not m_LiegAnVerkauf.Cancled Then
-            FillLigList(True)
+            If chkFilter.Checked Then
+                FillLiegListFilter()
+            Else
+                FillLigList(True)
+            End If
         End If
         panMain.Controls.Remove(sender)
         m_LiegAnVerkauf.Dispose()

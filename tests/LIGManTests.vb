@@ -184,4 +184,112 @@ Public Class LIGManTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Sales_EditCreateDeleteAndBack()
+        AddProperty("900001", "Verkaufshaus", "Land")
+        Dim lid = CInt(TestHost.Scalar("SELECT ID FROM T_LIEGENSCHAFT WHERE LIEGID = '900001'"))
+        TestHost.Exec("INSERT INTO T_LIEG_AN_VERKAUF (LID, LIEGID, ART, MAPPEN_NR, WIRTSCHAFTSEINHEIT, VERTRAGS_NR, VERTRAGS_ART, DATUM_1, DATUM_2, DATUM_3, NAME_1, NAME_2, NAME_3, ADRESSE_1, ADRESSE_2, ADRESSE_3, ANMERKUNG, GRUNDBUCH, BEZIRKSGERICHT, EINLAGEZAHL, FLAECHE_M2, KAUFVERKAUFWERT) " &
+                      "VALUES (@p0, '900001', 'Ankauf', '', 'Verkaufshaus', 'V-1', 'Kaufvertrag', '202401150000', '', '', 'Huber', '', '', '', '', '', '', '45801', 'Linz', '55', 900, 1000)", lid)
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.dgLIG.ClearSelection()
+            RowOf(lig, "900001").Selected = True
+            ClickCell(lig, "900001", lig.colAnVerkauf)
+            Assert.True(lig.panLiegAnVerAusw.Visible)
+            Assert.Equal(1, lig.dgLiegAnVerAusw.Rows.Count)
+
+            Raise(lig, "dgLiegAnVerAusw_CellContentClick", lig.dgLiegAnVerAusw, New DataGridViewCellEventArgs(lig.colEditAnVerkauf.Index, 0))
+            Dim edit = Field(Of LiegAnVerkauf)(lig, "m_LiegAnVerkauf")
+            Assert.Equal("V-1", edit.txtVertragsNr.Text)
+            edit.txtVWert.Text = "2500"
+            edit.cmdSaveAnVer.PerformClick()
+            edit.cmdFinalizeAnVer.PerformClick()
+            Assert.Equal(2500.0, CDbl(TestHost.Scalar("SELECT KAUFVERKAUFWERT FROM T_LIEG_AN_VERKAUF WHERE LIEGID = '900001'")))
+            Assert.True(lig.panLiegAnVerAusw.Visible)
+
+            Raise(lig, "lnklblNewLiegAnVerkauf_LinkClicked", lig.lnklblNewLiegAnVerkauf, Nothing)
+            Dim add = Field(Of LiegAnVerkauf)(lig, "m_LiegAnVerkauf")
+            add.cmbAnVerArt.Text = "Verkauf"
+            add.cmbVertragsArt.Text = "Kaufvertrag"
+            add.txtVertragsNr.Text = "V-2"
+            add.txtBName1.Text = "Maier"
+            add.txtGrundbuchAnVer.Text = "45801"
+            add.txtGerichtAnVer.Text = "Linz"
+            add.txtEZAnVer.Text = "56"
+            add.txtFlaecheAnVer.Text = "120"
+            Dim created = Dialogs.Answer(Sub() add.cmdSaveAnVer.PerformClick(), DialogResult.OK)
+            Assert.Equal({"Anlegen des Liegenschafts An-Verkauf erfolgreich!"}, created.Texts)
+            add.cmdFinalizeAnVer.PerformClick()
+            Assert.Equal(2, lig.dgLiegAnVerAusw.Rows.Count)
+            Assert.Equal(lid, CInt(TestHost.Scalar("SELECT LID FROM T_LIEG_AN_VERKAUF WHERE VERTRAGS_NR = 'V-2'")))
+
+            Dim row = lig.dgLiegAnVerAusw.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colVertrags_Nr").Value) = "V-1")
+            Dialogs.Answer(Sub() Raise(lig, "dgLiegAnVerAusw_CellContentClick", lig.dgLiegAnVerAusw, New DataGridViewCellEventArgs(lig.colDel.Index, row.Index)), DialogResult.Yes)
+            Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_AN_VERKAUF WHERE LIEGID = '900001'")))
+
+            Raise(lig, "lnkAbortLiegAnVer_LinkClicked", lig.lnkAbortLiegAnVer, Nothing)
+            Assert.True(lig.panLiegList.Visible)
+            Assert.Equal("(1)", CStr(RowOf(lig, "900001").Cells("colAnVerkauf").Value))
+        End Using
+    End Sub
+
+    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
+        Return DirectCast(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    <Fact>
+    Public Sub Reports_DatenblattShowsAreasAndWordExportIsWritten()
+        AddProperty("120001", "Datenblatthaus", "Land")
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ, CAFM_BETR) VALUES ('120001', '001', 'Haupthaus', '7;')")
+        TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT) VALUES ('7', 'Berger Eva')")
+        TestHost.Exec("INSERT INTO T_ITEMS_AREA (RKV_ID, GEWERK_ID, ATTRIBUTES) VALUES ('120001-001-001', 49, 'FLAECHE: 80'), ('120001-001-002', 49, 'FLAECHE: 20'), ('120001-001', 61, 'FLAECHE: 130')")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            ClickCell(lig, "120001", lig.colAreaSum)
+            lig.cmdReports.PerformClick()
+            Dim rep = Field(Of Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports))(lig, "m_ReportWindows").Values.Single()
+            Try
+                Find(Of ComboBox)(rep, "cmbReports").Text = "Liegenschaftsdatenblatt"
+                Find(Of Button)(rep, "cmdShow").PerformClick()
+                Dim sources = Find(Of Microsoft.Reporting.WinForms.ReportViewer)(rep, "ReportViewer").LocalReport.DataSources
+                Dim info = DirectCast(sources.First(Function(x) x.Name = "FM_LIEG_T_LIEG_Liegblatt1_Grundinfo").Value, DataTable).Rows(0)
+                Assert.Equal(100.0, CDbl(info("nettoflaeche")))
+                Assert.Equal(130.0, CDbl(info("bruttoflaeche")))
+                Assert.Equal("Berger Eva", CStr(info("cafm_betr")))
+
+                Dim docs = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+                Dim before = IO.Directory.GetFiles(docs, "Liegenschaftsdatenblatt_*.docx")
+                Dim d = Dialogs.Answer(Sub() Find(Of Button)(rep, "cmdWord").PerformClick(), DialogResult.No)
+                Dim written = IO.Directory.GetFiles(docs, "Liegenschaftsdatenblatt_*.docx").Except(before).Single()
+                IO.File.Delete(written)
+                Assert.Equal({"Möchten Sie den Bericht öffnen?"}, d.Texts)
+            Finally
+                rep.Close()
+            End Try
+            Assert.Empty(Field(Of Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports))(lig, "m_ReportWindows"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Layout_SavedLayoutIsAppliedAndResetDropsIt()
+        AddProperty("140001", "Ansichtshaus", "Land")
+        Using window As New Form(), second As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.colObjekttyp.Width = 222
+            lig.colBezirk.Visible = False
+            Dim saved = Dialogs.Answer(Sub() lig.cmdSaveLIGAnsicht.PerformClick(), DialogResult.OK)
+            Assert.Equal({"Speichern der Ansichtseinstellungen erfolgreich"}, saved.Texts)
+
+            Dim lig2 = TestHost.ShowPlugIn(Of LIGMan)(second)
+            Assert.Equal(222, lig2.colObjekttyp.Width)
+            Assert.False(lig2.colBezirk.Visible)
+
+            Dim reset = Dialogs.Answer(Sub() lig2.LGAnsichtZurücksetzen.PerformClick(), DialogResult.OK)
+            Assert.Equal({"Ansicht zurücksetzen wurde erfolgreich durchgesetzt"}, reset.Texts)
+            Assert.True(lig2.colBezirk.Visible)
+            Assert.NotEmpty(ListedIds(lig2))
+            Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_ADGV_LISTENANSICHT WHERE PLUGIN = 'Liegenschaftsmanagement'")))
+        End Using
+    End Sub
+
 End Class
