@@ -17,6 +17,13 @@ Public Class LIGManTests
         Return lig.dgLIG.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colLigID").Value) = liegId)
     End Function
 
+    ''' <summary>Clicks a row of the property list (it becomes the current and only selected row).</summary>
+    Private Shared Sub SelectRow(lig As LIGMan, liegId As String)
+        lig.dgLIG.CurrentCell = RowOf(lig, liegId).Cells("colObjekttyp")
+        lig.dgLIG.ClearSelection()
+        lig.dgLIG.CurrentRow.Selected = True
+    End Sub
+
     ''' <summary>Calls a (private) handler of the plug-in as its event would.</summary>
     Private Shared Sub Raise(target As Object, handler As String, ParamArray args() As Object)
         target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(target, args)
@@ -102,10 +109,11 @@ Public Class LIGManTests
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('500001', '001', 'Trakt A')")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
-            lig.dgLIG.ClearSelection()
-            RowOf(lig, "500001").Selected = True
+            SelectRow(lig, "500001")
             Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnuLieg_ItemClicked", lig.cmnuLieg, New ToolStripItemClickedEventArgs(lig.mnuDelLieg)), DialogResult.Yes)
             Assert.Single(d.Texts)
+            ' Mono's grid drops a bound row from the display only (its table keeps the row): the list is read again.
+            lig.cmdRefreshFilter.PerformClick()
             Assert.DoesNotContain("500001", ListedIds(lig))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT WHERE LIEGID = '500001'")))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_OBJEKT WHERE LIEGID = '500001'")))
@@ -192,8 +200,7 @@ Public Class LIGManTests
                       "VALUES (@p0, '900001', 'Ankauf', '', 'Verkaufshaus', 'V-1', 'Kaufvertrag', '202401150000', '', '', 'Huber', '', '', '', '', '', '', '45801', 'Linz', '55', 900, 1000)", lid)
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
-            lig.dgLIG.ClearSelection()
-            RowOf(lig, "900001").Selected = True
+            SelectRow(lig, "900001")
             ClickCell(lig, "900001", lig.colAnVerkauf)
             Assert.True(lig.panLiegAnVerAusw.Visible)
             Assert.Equal(1, lig.dgLiegAnVerAusw.Rows.Count)
@@ -289,6 +296,110 @@ Public Class LIGManTests
             Assert.True(lig2.colBezirk.Visible)
             Assert.NotEmpty(ListedIds(lig2))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_ADGV_LISTENANSICHT WHERE PLUGIN = 'Liegenschaftsmanagement'")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Zoom_ZoomsToAndSelectsTheFirstAssignedParcel()
+        AddProperty("700001", "Zoomhaus", "Land")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('700001', '45701', '70', '700/1')")
+        Dim doc = TestHost.Session.Document.GraphDoc
+        Dim other = doc.Add(New TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects.TORTERIOGBase With {.Node = New TORTERIO.XMLStructure.TORTERIOGraphNode()})
+        Dim parcel = doc.Add(New TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects.TORTERIOGBase With {.Node = New TORTERIO.XMLStructure.TORTERIOGraphNode()})
+        other.Node.ThemeFieldValColl("KG") = "45701" : other.Node.ThemeFieldValColl("GNR") = "700/2"
+        parcel.Node.ThemeFieldValColl("KG") = "45701" : parcel.Node.ThemeFieldValColl("GNR") = "700/1"
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            SelectRow(lig, "700001")
+            Raise(lig, "cmnuZoomToLiegenschaft_Click", lig.cmnuZoomToLiegenschaft, EventArgs.Empty)
+            Assert.Same(parcel, doc.ZoomedElement)
+            Assert.Equal({parcel}, doc.SelectedObjects.Cast(Of Object))
+        End Using
+        doc.GraphObjects.Remove(other) : doc.GraphObjects.Remove(parcel) : doc.SelectedObjects.Clear()
+    End Sub
+
+    <Fact>
+    Public Sub WebLink_OpensTheStoredLinkInTheBrowser()
+        AddProperty("101001", "Linkhaus", "Land")
+        TestHost.Exec("UPDATE T_LIEGENSCHAFT SET DORIS_LINK = 'http://karte.example/101001' WHERE LIEGID = '101001'")
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), "lig-browser")
+        Dim opened = IO.Path.Combine(bin, "opened.txt")
+        IO.Directory.CreateDirectory(bin)
+        IO.File.Delete(opened)
+        IO.File.WriteAllText(IO.Path.Combine(bin, "iexplore"), "#!/bin/sh" & vbLf & "echo ""$1"" > '" & opened & "'" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "iexplore")).WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & IO.Path.PathSeparator & path)
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                ClickCell(lig, "101001", lig.colDorisLnk)
+            End Using
+            Dim waited = 0
+            While Not IO.File.Exists(opened) AndAlso waited < 5000
+                Threading.Thread.Sleep(100) : waited += 100
+            End While
+            Assert.Equal("http://karte.example/101001", IO.File.ReadAllText(opened).Trim())
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Zusatzdaten_ShowsTheAdditionalDataReadOnly()
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_ZUSATZDATEN (HAUPTGRUPPE, DETAIL, MENGE, EINHEIT) VALUES ('Heizung', 'Kessel', '2', 'Stk')")
+        AddProperty("110001", "Zusatzhaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim shown As DataTable = Nothing
+            Dim d = Dialogs.Handle(Sub() ClickCell(lig, "110001", lig.colLiegZusatzDaten),
+                Function(f)
+                    shown = DirectCast(Find(Of DataGridView)(f, "dgLIGZusatz").DataSource, DataTable)
+                    Find(Of Button)(f, "cmdClose").PerformClick()
+                    Return DialogResult.None
+                End Function)
+            Assert.Equal({"Liegenschafts- Zusatzdaten"}, d.Texts)
+            Assert.Contains("Kessel", shown.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("DETAIL"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Kurzbericht_ShowsTheMarkedProperties()
+        AddProperty("130001", "Kurzhaus A", "Land")
+        AddProperty("130002", "Kurzhaus B", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            ClickCell(lig, "130002", lig.colAreaSum)
+            Dim shown As DataTable = Nothing
+            Dim d = Dialogs.Handle(Sub() Raise(lig, "cmdLiegInfoRep_Click", lig.cmdLiegInfoRep, EventArgs.Empty),
+                Function(f)
+                    Dim viewer = f.Controls.OfType(Of Microsoft.Reporting.WinForms.ReportViewer).Single()
+                    shown = DirectCast(viewer.LocalReport.DataSources.Single(Function(x) x.Name = "LROOE_T_LIEGENSCHAFT").Value, DataTable)
+                    Return DialogResult.OK
+                End Function)
+            Assert.Equal({"Liegenschaftskurzinfo..."}, d.Texts)
+            Assert.Equal({"130002"}, shown.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("LIEGID"))))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Help_HeaderHelpShowsTheListTopic()
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            TORTERIO.PlugInLib.PlugInManager.LastHelpTopic = Nothing
+            ' Mono's help viewer (chmsee) is missing here: it says so in a message box.
+            Dialogs.Answer(Sub() Find(Of Button)(lig.panTop, "cmdHelp").PerformClick(), DialogResult.OK)
+            Assert.EndsWith("#LiegUeberschrift", TORTERIO.PlugInLib.PlugInManager.LastHelpTopic)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SortDocuments_OpensTheSortingDialog()
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Assert.True(lig.cmnuDokumenteSortieren.Enabled)
+            Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnuObjektSortieren_Click", lig.cmnuDokumenteSortieren, EventArgs.Empty), DialogResult.Cancel)
+            Assert.Equal({"Dokumente sortieren"}, d.Texts)
         End Using
     End Sub
 
