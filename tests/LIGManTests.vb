@@ -143,9 +143,9 @@ Public Class LIGManTests
     End Sub
 
     Private Shared Sub AddLandRegister(kgnr As String, ParamArray gstnrs() As String)
-        TestHost.Exec("INSERT INTO LDB_TABDL (BDLNR, BDLNAME, STAATKZ) VALUES ('4', 'Oberösterreich', 'A')")
-        TestHost.Exec("INSERT INTO LDB_TABEZ (BDLNR, BEZNR, BEZNAME) VALUES ('4', '01', 'Linz')")
-        TestHost.Exec("INSERT INTO LDB_TAGEM (BDLNR, BEZNR, GEMNR, GEMNAME) VALUES ('4', '01', '40101', 'Linz')")
+        TestHost.Exec("INSERT INTO LDB_TABDL (BDLNR, BDLNAME, STAATKZ) SELECT '4', 'Oberösterreich', 'A' WHERE NOT EXISTS (SELECT 1 FROM LDB_TABDL WHERE BDLNR = '4')")
+        TestHost.Exec("INSERT INTO LDB_TABEZ (BDLNR, BEZNR, BEZNAME) SELECT '4', '01', 'Linz' WHERE NOT EXISTS (SELECT 1 FROM LDB_TABEZ WHERE BDLNR = '4' AND BEZNR = '01')")
+        TestHost.Exec("INSERT INTO LDB_TAGEM (BDLNR, BEZNR, GEMNR, GEMNAME) SELECT '4', '01', '40101', 'Linz' WHERE NOT EXISTS (SELECT 1 FROM LDB_TAGEM WHERE GEMNR = '40101')")
         TestHost.Exec("INSERT INTO LDB_TBLKG (KGNR, KGBEZ, BDLNR, BEZNR, GEMNR) VALUES (@p0, 'Waldegg', '4', '01', '40101')", kgnr)
         For Each g In gstnrs
             TestHost.Exec("INSERT INTO LDB_TBLGRUNDSTUECK (KGNR, GSTNR, EZNR, GBNR) VALUES (@p0, @p1, '55', @p0)", kgnr, g)
@@ -400,6 +400,132 @@ Public Class LIGManTests
             Assert.True(lig.cmnuDokumenteSortieren.Enabled)
             Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnuObjektSortieren_Click", lig.cmnuDokumenteSortieren, EventArgs.Empty), DialogResult.Cancel)
             Assert.Equal({"Dokumente sortieren"}, d.Texts)
+        End Using
+    End Sub
+
+    ''' <summary>Writes an .xlsx (first sheet) at the path the import opens; rows(0) is the header row.</summary>
+    Private Shared Sub WriteWorkbook(path As String, ParamArray rows()() As Object)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(path))
+        Using wb As New ClosedXML.Excel.XLWorkbook()
+            Dim ws = wb.Worksheets.Add("Liste")
+            For r = 0 To rows.Length - 1
+                For c = 0 To rows(r).Length - 1
+                    ws.Cell(r + 1, c + 1).Value = ClosedXML.Excel.XLCellValue.FromObject(rows(r)(c))
+                Next
+            Next
+            wb.SaveAs(path)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LorvatoImport_ReadsTheWorkbookIntoPropertiesProjectsAndObjects()
+        Dim file = "C:\temp\RKV-listeV5.xlsx"
+        WriteWorkbook(file, {"Kunde", "Liegenschaft", "Adresse", "Gebäude 1", "Adresse 1"},
+                            {"Lorvato Bau", "Importhaus", "Importweg 5", "Trakt Nord", "Nordweg 1"})
+        If CLng(TestHost.Scalar("SELECT count(*) FROM fmsproject WHERE parentid = 0")) = 0 Then TestHost.Exec("INSERT INTO fmsproject (parentid, classid, name) VALUES (0, 1, 'Wurzel')")
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnLiegLorvatoImport_Click", lig.cmnLiegLorvatoImport, EventArgs.Empty), DialogResult.Yes, DialogResult.OK)
+                Assert.Equal("import erfolgreich", d.Texts.Last())
+            End Using
+        Finally
+            IO.File.Delete(file)
+        End Try
+        Dim lieg = TestHost.Query("SELECT LIEGID, STRASSE, HAUSNR, ORT FROM T_LIEGENSCHAFT WHERE Wirtschaftskoerper = 'Importhaus'").Rows(0)
+        Assert.Equal({"Importweg", "5", "Lorvato"}, {lieg("STRASSE"), lieg("HAUSNR"), lieg("ORT")})
+        Assert.Equal("Trakt Nord", CStr(TestHost.Scalar("SELECT BEZ FROM T_OBJEKT WHERE LIEGID = @p0 AND OBJID = '001'", lieg("LIEGID"))))
+        Assert.Equal(2L, CLng(TestHost.Scalar("SELECT count(*) FROM fmsproject WHERE rkv_key LIKE @p0", lieg("LIEGID") & "%")))
+        Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM fmsproject WHERE classid = 30 AND name = 'Lorvato Bau'")))
+    End Sub
+
+    <Fact>
+    Public Sub ImsImport_ReadsPropertiesWithTheirWholeObjectAndOfficerCodes()
+        Dim file = "D:\temp\Objektliste.xlsx"
+        WriteWorkbook(file, {"LiegID", "WE", "Straße", "Nr", "PLZ", "Ort", "Typ", "Eigentum", "Brandschutz", "Vertretung"},
+                            {"171001", "IMS-Haus", "Ringstraße", "3", 4020.0, "Linz", "Büro", "Land", "Max Mustermann", "Probe Paul;Demo Daniel"})
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnLiegimportIMS_Click", lig.cmnLiegimportIMS, EventArgs.Empty), DialogResult.Yes, DialogResult.OK)
+                Assert.Equal("import erfolgreich", d.Texts.Last())
+            End Using
+        Finally
+            IO.File.Delete(file)
+        End Try
+        Assert.Equal("IMS-Haus", CStr(TestHost.Scalar("SELECT Wirtschaftskoerper FROM T_LIEGENSCHAFT WHERE LIEGID = '171001' AND PLZ = '4020'")))
+        Dim obj = TestHost.Query("SELECT BEZ, BRAND_BEAUF, BRAND_VERTRET FROM T_OBJEKT WHERE LIEGID = '171001' AND OBJID = '000'").Rows(0)
+        Assert.Equal({"Alle Objekte", "0000001;", "0000003;;0000005;"}, {obj("BEZ"), obj("BRAND_BEAUF"), obj("BRAND_VERTRET")})
+    End Sub
+
+    <Fact>
+    Public Sub GroupsAndUserAssignment_LinkProjectsAndUsersToPropertyGroups()
+        AddProperty("172001", "Gruppenhaus", "Land")
+        TestHost.Exec("INSERT INTO fmsproject (parentid, classid, name, rkv_key) VALUES (1, 2, 'Gruppenhaus', '172001')")
+        Dim projectId = CInt(TestHost.Scalar("SELECT id FROM fmsproject WHERE rkv_key = '172001'"))
+        Dim file = "C:\Users\jdoe\Desktop\Firma\IMS\Objektimport\Objektliste.xlsx"
+        WriteWorkbook(file, {"LiegID", "", "", "", "", "", "", "", "AK", "ZET"},
+                            {"172001", "Gruppenhaus", "", "", "", "", "", "", "Anna Muster", "Fiktiv Emil"})
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                Dim groups = Dialogs.Answer(Sub() Raise(lig, "cmnuLiegenschaftsgruppeIMS_Click", lig.cmnuLiegenschaftsgruppeIMS, EventArgs.Empty), DialogResult.Yes, DialogResult.OK)
+                Dim users = Dialogs.Answer(Sub() Raise(lig, "LiegenschaftszuweisungUserliegToolStripMenuItem_Click", lig.LiegenschaftszuweisungUserliegToolStripMenuItem, EventArgs.Empty), DialogResult.Yes, DialogResult.OK)
+                Assert.Equal({"Wollen Sie die Liegenschaftsgruppen anlegen?", "durch"}, groups.Texts)
+                Assert.Equal("durch", users.Texts.Last())
+            End Using
+        Finally
+            IO.File.Delete(file)
+        End Try
+        Dim groupId = CInt(TestHost.Scalar("SELECT id FROM ixgroup WHERE name = 'LG Gruppenhaus' AND remark = 'Liegenschaftsgruppe-172001'"))
+        Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM ixxtab WHERE xid = 4 AND id1 = @p0 AND id2 = @p1", projectId, groupId)))
+        Assert.Equal({5, 7}, TestHost.Query("SELECT id1 FROM ixxtab WHERE xid = 1 AND id2 = @p0 ORDER BY id1", groupId).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub CreateParcels_ImportsTheMarkedDrawingParcelAndAssignsIt()
+        AddProperty("180001", "Planhaus", "Land")
+        AddLandRegister("45181")
+        TestHost.Exec("INSERT INTO LDB_TBLGB (GBNR, GBBEZ, KGNR) VALUES ('45181', 'Feldkirchen', '45181')")
+        TestHost.Exec("INSERT INTO T_ITEMS_AREA (RKV_ID, GEWERK_ID, DWG_NAME, ATTRIBUTES) VALUES ('180001', 88, 'plan180.dwg', ''), " &
+                      "('180001-001', 206, 'plan180.dwg', 'KATASTRALGEMEINDENUMMER:45181\nGRUNDSTUECKSNUMMER:181/1\nGRUNDSTUECKSFLAECHE:640.5\nEINLAGEZAHL:18\nGRUNDSTUECKSADRESSE:Feldweg 2')")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Raise(lig, "GKOOEAnlegenGrundstückeToolStripMenuItem_Click", lig.GKOOEAnlegenGrundstückeToolStripMenuItem, EventArgs.Empty)
+            Using frm = Application.OpenForms.OfType(Of FGrundstueckeAnlegen)().Single()
+                Application.DoEvents()
+                Dim row = frm.dgStammdaten.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("colGRSNummer").Value) = "181/1")
+                Assert.Equal("180001", CStr(row.Cells("colrkvid").Value))
+                row.Cells("colCHK").Value = True
+                Dim d = Dialogs.Answer(Sub() frm.cmdImport.PerformClick(), DialogResult.Yes, DialogResult.OK)
+                Assert.Equal({"Wollen Sie den Import starten", "Import erfolgreich"}, d.Texts)
+                frm.cmdClose.PerformClick()
+            End Using
+        End Using
+        Assert.Equal("Feldweg 2", CStr(TestHost.Scalar("SELECT GSTADR FROM LDB_TBLGRUNDSTUECK WHERE KGNR = '45181' AND GSTNR = '181/1' AND EZNR = '18'")))
+        Assert.Equal(640.0, CDbl(TestHost.Scalar("SELECT FLAECHE FROM LDB_TBLBENUETZABSCHN WHERE KGNR = '45181' AND GSTNR = '181/1' AND ABSCHNNR = '00001'")))
+        Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE LIEGID = '180001' AND KGNR = '45181' AND GSTNR = '181/1'")))
+    End Sub
+
+    <Fact>
+    Public Sub PlanGroups_AddedGroupIsStoredAndReadBack()
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Raise(lig, "mnuConfig_Click", lig.mnuConfig, EventArgs.Empty)
+            Dim cfg = Field(Of LiegtMgmt.ucConfig)(lig, "m_Config")
+            Assert.True(cfg.Visible)
+            Assert.False(lig.panLiegList.Visible)
+            Assert.Equal(3, cfg.trvPGroups.Nodes.Count)
+            cfg.txtPGrp.Text = "Detailpläne"
+            cfg.cmdAddPGrp.PerformClick()
+            Try
+                cfg.cmdOK.PerformClick()
+                Assert.True(lig.panLiegList.Visible)
+                Assert.Contains("Detailpläne", Field(Of ArrayList)(lig, "m_PlanGroups").Cast(Of LiegtMgmt.PlanGroup).Select(Function(g) g.GrpName))
+                Assert.Contains("Detailpläne", TORTERIO.PropertyService.Get(LIGMan.DrawingGroupsSetting))
+            Finally
+                TORTERIO.PropertyService.Set(LIGMan.DrawingGroupsSetting, GarlaRen.My.Resources.Resources.defaultPlanGroups)
+            End Try
         End Using
     End Sub
 
