@@ -4,6 +4,20 @@ Imports TORTERIO.BLL.LROOE
 
 ''' <summary>Jobs 1–19: the property list of LIGMan.</summary>
 Public Class LIGManTests
+    Implements IDisposable
+
+    ''' <summary>Errors the UI thread raised while a window was made (Mono would otherwise close every window).</summary>
+    Private ReadOnly m_uiErrors As New List(Of Exception)
+    Private ReadOnly m_onUiError As Threading.ThreadExceptionEventHandler = Sub(o, e) m_uiErrors.Add(e.Exception)
+
+    Public Sub New()
+        AddHandler Application.ThreadException, m_onUiError
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, m_onUiError
+        Assert.Empty(m_uiErrors)
+    End Sub
 
     Private Shared Sub AddProperty(liegId As String, wirtschaftseinheit As String, eigentuemer As String, Optional gstfl As Object = Nothing)
         TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp, Strasse, Hausnr, PLZ, Ort, gstfl) VALUES (@p0, @p1, @p2, 'Amt', 'Hauptstraße', '1', '4020', 'Linz', @p3)", liegId, wirtschaftseinheit, eigentuemer, If(gstfl, DBNull.Value))
@@ -160,7 +174,7 @@ Public Class LIGManTests
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
             Dim counts As New List(Of Integer)
-            Dim saved As Dialogs = Nothing
+            Dim saved As Dialogs = Nothing, twice As Dialogs = Nothing
             Dim d = Dialogs.Handle(Sub() ClickCell(lig, "800001", lig.colGRST),
                 Function(f)
                     Dim frm = DirectCast(f, FGrstZuw)
@@ -179,11 +193,13 @@ Public Class LIGManTests
                     Dim row = zuw.dgGRST.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colGSTNR").Value) = "800/2")
                     Raise(zuw, "dgGRST_CellContentClick", zuw.dgGRST, New DataGridViewCellEventArgs(zuw.colAddGRST.Index, row.Index))
                     counts.Add(zuw.dgZugwGRST.Rows.Count)
+                    twice = Dialogs.Answer(Sub() Raise(zuw, "dgGRST_CellContentClick", zuw.dgGRST, New DataGridViewCellEventArgs(zuw.colAddGRST.Index, row.Index)), DialogResult.OK)
                     zuw.cmdBack.PerformClick()
                     counts.Add(frm.dgGrst.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                     Return DialogResult.Cancel
                 End Function)
             Assert.Equal({"Das Speichern der Daten war erfolgreich!"}, saved.Texts)
+            Assert.Equal({"Grundstück bereits zugewiesen!"}, twice.Texts)
             Assert.Equal({2, 3}, counts)
             Assert.Equal(Format(Now, "yyyyMMdd") & "0000", CStr(TestHost.Scalar("SELECT INVERKAUF FROM T_LIEG_ZUW_GRST WHERE GSTNR = '800/1'")))
             Assert.Equal(250.0, CDbl(TestHost.Scalar("SELECT SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800001'")))
@@ -216,9 +232,11 @@ Public Class LIGManTests
 
             Raise(lig, "lnklblNewLiegAnVerkauf_LinkClicked", lig.lnklblNewLiegAnVerkauf, Nothing)
             Dim add = Field(Of LiegAnVerkauf)(lig, "m_LiegAnVerkauf")
+            add.txtVertragsNr.Text = "V-2"
+            Dim refused = Dialogs.Answer(Sub() add.cmdSaveAnVer.PerformClick(), DialogResult.OK)
+            Assert.Equal({"Im Formular wurden noch Eingabefehler oder Fehlende Eingaben gefunden!"}, refused.Texts)
             add.cmbAnVerArt.Text = "Verkauf"
             add.cmbVertragsArt.Text = "Kaufvertrag"
-            add.txtVertragsNr.Text = "V-2"
             add.txtBName1.Text = "Maier"
             add.txtGrundbuchAnVer.Text = "45801"
             add.txtGerichtAnVer.Text = "Linz"
@@ -252,6 +270,8 @@ Public Class LIGManTests
         TestHost.Exec("INSERT INTO T_ITEMS_AREA (RKV_ID, GEWERK_ID, ATTRIBUTES) VALUES ('120001-001-001', 49, 'FLAECHE: 80'), ('120001-001-002', 49, 'FLAECHE: 20'), ('120001-001', 61, 'FLAECHE: 130')")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim unmarked = Dialogs.Answer(Sub() lig.cmdReports.PerformClick(), DialogResult.OK)
+            Assert.Equal({"Bitte wählen Sie zuerst die Liegenschaften aus, über welche Sie Informationen erhalten wollen!"}, unmarked.Texts)
             ClickCell(lig, "120001", lig.colAreaSum)
             lig.cmdReports.PerformClick()
             Dim rep = Field(Of Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports))(lig, "m_ReportWindows").Values.Single()
@@ -369,6 +389,8 @@ Public Class LIGManTests
         AddProperty("130002", "Kurzhaus B", "Land")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim unmarked = Dialogs.Answer(Sub() Raise(lig, "cmdLiegInfoRep_Click", lig.cmdLiegInfoRep, EventArgs.Empty), DialogResult.OK)
+            Assert.Equal({"Bitte wählen sie zuerst die Liegenschaften aus, über welche Sie Informationen erhalen wollen!"}, unmarked.Texts)
             ClickCell(lig, "130002", lig.colAreaSum)
             Dim shown As DataTable = Nothing
             Dim d = Dialogs.Handle(Sub() Raise(lig, "cmdLiegInfoRep_Click", lig.cmdLiegInfoRep, EventArgs.Empty),
@@ -516,6 +538,8 @@ Public Class LIGManTests
             Assert.True(cfg.Visible)
             Assert.False(lig.panLiegList.Visible)
             Assert.Equal(3, cfg.trvPGroups.Nodes.Count)
+            Dim unselected = Dialogs.Answer(Sub() Raise(cfg, "cmdRemPGrp_Click", cfg.cmdRemPGrp, EventArgs.Empty), DialogResult.OK)
+            Assert.Equal({"Bitte zuerst eine Plangruppe auswählen!"}, unselected.Texts)
             cfg.txtPGrp.Text = "Detailpläne"
             cfg.cmdAddPGrp.PerformClick()
             Try
@@ -526,6 +550,109 @@ Public Class LIGManTests
             Finally
                 TORTERIO.PropertyService.Set(LIGMan.DrawingGroupsSetting, GarlaRen.My.Resources.Resources.defaultPlanGroups)
             End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LowRights_HideUnreadablePropertiesAndRefuseSalesAndChanges()
+        AddProperty("190001", "Rechtehaus offen", "Land")
+        AddProperty("190002", "Rechtehaus gesperrt", "Land")
+        LROOESecurityProvider.Policies("Liegenschaftsmanagement") = New LROOESecurityPolicy(True, False, 300)
+        LROOESecurityProvider.Policies("Liegenschaftsmanagement|190001") = New LROOESecurityPolicy(True, False, 300)
+        LROOESecurityProvider.Policies("Liegenschaftsmanagement|190002") = New LROOESecurityPolicy(False, False, 300)
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                Assert.Contains("190001", ListedIds(lig))
+                Assert.DoesNotContain("190002", ListedIds(lig))
+                Assert.False(lig.cmnuDokumenteSortieren.Enabled)
+
+                Raise(lig, "dgLIG_CellContextMenuStripNeeded", lig.dgLIG, New DataGridViewCellContextMenuStripNeededEventArgs(0, RowOf(lig, "190001").Index))
+                Assert.False(lig.mnuAddLieg.Enabled)
+                Assert.False(lig.mnuDelLieg.Enabled)
+
+                Dim sales = Dialogs.Answer(Sub() ClickCell(lig, "190001", lig.colAnVerkauf), DialogResult.OK)
+                Assert.Equal({"Ihre Berechtigungen reichen für diese Aktion nicht aus!"}, sales.Texts)
+                Assert.True(lig.panLiegList.Visible)
+
+                Dim assign As Dialogs = Nothing
+                Dialogs.Handle(Sub() ClickCell(lig, "190001", lig.colGRST),
+                    Function(f)
+                        assign = Dialogs.Answer(Sub() Raise(f, "lnklblZuwGRST_LinkClicked", Nothing, Nothing), DialogResult.OK)
+                        Return DialogResult.Cancel
+                    End Function)
+                Assert.Equal({"Ihre Berechtigungen reichen für diese Aktion nicht aus!"}, assign.Texts)
+            End Using
+        Finally
+            LROOESecurityProvider.Policies.Clear()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DrawingSelection_OpensOnlyPropertyIdsAndKeepsAnEditorWithChanges()
+        AddProperty("310001", "Auswahlhaus A", "Land")
+        AddProperty("310002", "Auswahlhaus B", "Land")
+        Dim doc = TestHost.Session.Document.GraphDoc
+        Dim pick = Sub(rkvId As String)
+                       doc.SelectedObjects.Clear()
+                       doc.SelectedObjects.Add(New TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects.TORTERIOGBase With {.RKVId = rkvId})
+                   End Sub
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                pick("310001-001")
+                lig.SelectedGraphElementsChanged(doc.SelectedObjects)
+                Assert.Null(Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung"))
+
+                pick("310001")
+                lig.SelectedGraphElementsChanged(doc.SelectedObjects)
+                Dim editor = Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung")
+                Assert.Equal("310001", editor.LiegId)
+                Assert.True(editor.Visible)
+
+                editor.Dirty = True
+                pick("310002")
+                lig.SelectedGraphElementsChanged(doc.SelectedObjects)
+                Assert.Same(editor, Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung"))
+            End Using
+        Finally
+            doc.SelectedObjects.Clear()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReportChooser_PlanChangesReportAsksForTheLastDay()
+        AddProperty("121001", "Planänderungshaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            ClickCell(lig, "121001", lig.colAreaSum)
+            lig.cmdReports.PerformClick()
+            Dim rep = Field(Of Dictionary(Of Guid, TORTERIO.BLL.LROOE.FReports))(lig, "m_ReportWindows").Values.Last()
+            Try
+                Dim chooser = Find(Of ComboBox)(rep, "cmbReports")
+                chooser.Text = "CAD_Planänderungen"
+                Dim von = Find(Of DateTimePicker)(rep, "dtVon")
+                Assert.True(von.Visible)
+                Assert.InRange(Find(Of DateTimePicker)(rep, "dtBis").Value - von.Value, TimeSpan.FromHours(23.9), TimeSpan.FromHours(24.1))
+                chooser.Text = "Liegenschaftsdatenblatt"
+                Assert.False(von.Visible)
+            Finally
+                rep.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Filter_ParcelFieldMatchesParcelEzOrKgNumber()
+        AddProperty("210001", "Parzellenhaus", "Land")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('210001', '45210', '2101', '210/9')")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            For Each value In {"210/9", "2101", "45210"}
+                lig.cmbGRSTNr.Text = value
+                lig.cmdRefreshFilter.PerformClick()
+                Assert.Equal({"210001"}, ListedIds(lig))
+            Next
         End Using
     End Sub
 
