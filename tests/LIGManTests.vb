@@ -656,4 +656,17 @@ Public Class LIGManTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Load_UnfilteredListShowsAufgelasseneInRed()
+        AddProperty("100003", "Ehemaliges Amt", "AUFGELASSEN")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.chkFilter.Checked = False
+            Dim row = RowOf(lig, "100003")
+            ' Reading the shown value formats the row as painting does.
+            Dim shown = row.Cells("colLigID").FormattedValue
+            Assert.Equal(Drawing.Color.FromArgb(255, 128, 128), row.DefaultCellStyle.BackColor)
+        End Using
+    End Sub
+
 End Class
