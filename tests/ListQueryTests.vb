@@ -9,15 +9,15 @@ Public Class ListQueryTests
     Private Shared ReadOnly s_rows As Boolean = MakeRows()
 
     Private Shared Function MakeRows() As Boolean
-        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp, Strasse, Hausnr, PLZ, Ort, GSTFL) VALUES ('200001', 'Schule Süd', 'Land', 'Schule', 'Ring', '2', '4020', 'Linz', 99), ('200002', 'Leerer Grund', 'Land', 'Wiese', 'Au', '1', '4020', 'Linz', 75)")
-        TestHost.Exec("INSERT INTO LDB_TABEZ (BDLNR, BEZNR, BEZNAME) VALUES ('4', '41', 'Linz-Stadt')")
-        TestHost.Exec("INSERT INTO LDB_TAGEM (BDLNR, BEZNR, GEMNR, GEMNAME) VALUES ('4', '41', '40101', 'Linz')")
-        TestHost.Exec("INSERT INTO LDB_TBLKG (KGNR, KGBEZ, BDLNR, BEZNR, GEMNR) VALUES ('45203', 'Waldegg', '4', '41', '40101')")
-        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR, INVERKAUF) VALUES ('200001', '45203', '7', '12/1', ''), ('200001', '45203', '7', '12/2', '')")
-        TestHost.Exec("INSERT INTO LDB_TBLBenuetzAbschn (KGNR, GSTNR, EZNR, ABSCHNNR, FLAECHE) VALUES ('45203', '12/1', '7', '1', 400), ('45203', '12/1', '7', '2', 100), ('45203', '12/2', '7', '1', 150)")
-        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST_MANUELL (LIEGID, KGNR, EZNR, GSTNR, SUMFLAECHE) VALUES ('200001', '45203', '8', '13', 50.5)")
-        TestHost.Exec("INSERT INTO T_LIEG_AN_VERKAUF (LIEGID, ART) VALUES ('200001', 'Kauf')")
-        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, NUTZ, STRASSE, HAUSNR) VALUES ('200001', '001', 'Büro', 'Ring', '2'), ('200001', '002', 'Lager', 'Ring', '4'), ('200001', '003', 'büro', 'Ring', '6')")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp, Strasse, Hausnr, PLZ, Ort, GSTFL) VALUES ('Q20001', 'Schule Süd', 'Land', 'Schule', 'Ring', '2', '4020', 'Linz', 99), ('Q20002', 'Leerer Grund', 'Land', 'Wiese', 'Au', '1', '4020', 'Linz', 75)")
+        TestHost.Exec("INSERT INTO LDB_TABEZ (BDLNR, BEZNR, BEZNAME) VALUES ('9', '91', 'Linz-Stadt')")
+        TestHost.Exec("INSERT INTO LDB_TAGEM (BDLNR, BEZNR, GEMNR, GEMNAME) VALUES ('9', '91', '90101', 'Linz')")
+        TestHost.Exec("INSERT INTO LDB_TBLKG (KGNR, KGBEZ, BDLNR, BEZNR, GEMNR) VALUES ('99203', 'Waldegg', '9', '91', '90101')")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR, INVERKAUF) VALUES ('Q20001', '99203', '7', '12/1', ''), ('Q20001', '99203', '7', '12/2', '')")
+        TestHost.Exec("INSERT INTO LDB_TBLBenuetzAbschn (KGNR, GSTNR, EZNR, ABSCHNNR, FLAECHE) VALUES ('99203', '12/1', '7', '1', 400), ('99203', '12/1', '7', '2', 100), ('99203', '12/2', '7', '1', 150)")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST_MANUELL (LIEGID, KGNR, EZNR, GSTNR, SUMFLAECHE) VALUES ('Q20001', '99203', '8', '13', 50.5)")
+        TestHost.Exec("INSERT INTO T_LIEG_AN_VERKAUF (LIEGID, ART) VALUES ('Q20001', 'Kauf')")
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, NUTZ, STRASSE, HAUSNR) VALUES ('Q20001', '001', 'Büro', 'Ring', '2'), ('Q20001', '002', 'Lager', 'Ring', '4'), ('Q20001', '003', 'büro', 'Ring', '6')")
         Return True
     End Function
 
@@ -29,7 +29,7 @@ Public Class ListQueryTests
     Public Sub PropertyList_CountsParcelsSalesAndSumsSections()
         Assert.True(s_rows)
         Dim dt = TestHost.Db.RunQuery(DBLayer.GETSqlLiegList_SS())
-        Dim r = Row(dt, "200001")
+        Dim r = Row(dt, "Q20001")
         Assert.Equal(2, CInt(r("liegcnt")))
         Assert.Equal("(1)", CStr(r("liegvercntform")))
         Assert.Equal(650.0, CDbl(r("SumFlaeche")))
@@ -37,7 +37,7 @@ Public Class ListQueryTests
         ' DISTINCT on a case-insensitive column keeps one of "Büro"/"büro".
         Assert.Equal(2, CStr(r("objektnutzung")).Split({","c}, StringSplitOptions.RemoveEmptyEntries).Length)
         ' Without usage sections the parcel area of the property itself is shown.
-        Assert.Equal(75.0, CDbl(Row(dt, "200002")("SumFlaeche")))
+        Assert.Equal(75.0, CDbl(Row(dt, "Q20002")("SumFlaeche")))
     End Sub
 
     <Fact>
@@ -45,15 +45,15 @@ Public Class ListQueryTests
         Assert.True(s_rows)
         For i = 1 To 2
             Dim cmd = TestHost.Db.Connection.CreateCommand()
-            cmd.CommandText = DBLayer.GetsqlLiegListFilter_SS().Replace("@liegid", "'2%'").Replace("@weinheit", "'%süd%'").Replace("@adr", "'%'").Replace("@objtyp", "'%'").Replace("@eig", "'%'").Replace("@grstnr", "'%'").Replace("@eznr", "'%'").Replace("@kgnr", "'%'")
+            cmd.CommandText = DBLayer.GetsqlLiegListFilter_SS().Replace("@liegid", "'Q2%'").Replace("@weinheit", "'%süd%'").Replace("@adr", "'%'").Replace("@objtyp", "'%'").Replace("@eig", "'%'").Replace("@grstnr", "'%'").Replace("@eznr", "'%'").Replace("@kgnr", "'%'")
             Dim ds As New DataSet
             TestHost.Db.OpenConnection()
             TestHost.Db.GetDataAdapter(cmd).Fill(ds)
-            Dim r = Row(ds.Tables(0), "200001")
+            Dim r = Row(ds.Tables(0), "Q20001")
             Assert.Equal(3, CInt(r("liegcnt")))
             Assert.Equal("Schule Süd", CStr(r("wirtschaftskoerper")))
             Assert.Equal(3L, CLng(r("ObjCount")))
-            Assert.Empty(ds.Tables(0).Select("LIEGID = '200002'"))
+            Assert.Empty(ds.Tables(0).Select("LIEGID = 'Q20002'"))
         Next
         TestHost.Db.CloseConnection()
     End Sub
@@ -61,7 +61,7 @@ Public Class ListQueryTests
     <Fact>
     Public Sub AssignedParcels_GroupSectionsPerParcel()
         Assert.True(s_rows)
-        Dim dt = TestHost.Db.RunQuery(DBLayer.GetLiegSQL("200001"), TestHost.Db.GetNewParameter("@liegid", "200001"))
+        Dim dt = TestHost.Db.RunQuery(DBLayer.GetLiegSQL("Q20001"), TestHost.Db.GetNewParameter("@liegid", "Q20001"))
         Assert.Equal({"12/1", "12/2"}, dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("GSTNR"))).ToArray())
         Assert.Equal(2, CInt(dt.Rows(0)("AbschnittAnz")))
         Assert.Equal(500.0, CDbl(dt.Rows(0)("SumFLAECHE")))
