@@ -7,9 +7,103 @@ Imports TORTERIO.TORTERIO_Theming
 
 Namespace TORTERIO
 
+    ''' <summary>
+    ''' The themed grid. It gives the grid the row behaviour of the .NET DataGridView the vendor grid derives
+    ''' from, which Mono's DataGridView lacks: the dirty state of the current cell and row, DefaultValuesNeeded
+    ''' when the user enters the new row, the user staying in the new row while he fills its cells, and, only
+    ''' when the current row changes, RowLeave, then RowValidating (which can keep the user in the row) and
+    ''' RowValidated.
+    ''' </summary>
     Public Class TORTERIO_DataGridView
         Inherits DataGridView
         <DefaultValue(GetType(Theme), Nothing)> Public Property Theme As Theme
+        Private m_cellDirty As Boolean
+        Private m_rowDirty As Boolean
+        Private m_newRowCellCommitted As Boolean
+        Private m_leavingRow As Boolean
+        Private m_rebound As Boolean
+
+        Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
+            Get
+                Return m_cellDirty
+            End Get
+        End Property
+
+        Public Shadows ReadOnly Property IsCurrentRowDirty As Boolean
+            Get
+                Return m_cellDirty OrElse m_rowDirty
+            End Get
+        End Property
+
+        Public Overrides Sub NotifyCurrentCellDirty(dirty As Boolean)
+            m_cellDirty = dirty
+            MyBase.NotifyCurrentCellDirty(dirty)
+        End Sub
+
+        Protected Overrides Sub OnEditingControlShowing(e As DataGridViewEditingControlShowingEventArgs)
+            RemoveHandler e.Control.TextChanged, AddressOf EditingControlTextChanged
+            AddHandler e.Control.TextChanged, AddressOf EditingControlTextChanged
+            MyBase.OnEditingControlShowing(e)
+        End Sub
+
+        Private Sub EditingControlTextChanged(sender As Object, e As EventArgs)
+            If IsCurrentCellInEditMode AndAlso DirectCast(sender, Control).Text <> Convert.ToString(CurrentCell.FormattedValue) Then NotifyCurrentCellDirty(True)
+        End Sub
+
+        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+            MyBase.OnUserAddedRow(e)
+            If CurrentRow IsNot Nothing Then OnDefaultValuesNeeded(New DataGridViewRowEventArgs(CurrentRow))
+        End Sub
+
+        Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
+            m_rowDirty = m_rowDirty OrElse m_cellDirty
+            m_cellDirty = False
+            ' Mono moves on to a fresh new row once a cell of the new row is committed.
+            m_newRowCellCommitted = (e.RowIndex = NewRowIndex)
+            MyBase.OnCellEndEdit(e)
+        End Sub
+
+        Protected Overrides Sub OnDataBindingComplete(e As DataGridViewBindingCompleteEventArgs)
+            m_rebound = True
+            m_rowDirty = False
+            MyBase.OnDataBindingComplete(e)
+        End Sub
+
+        Protected Overrides Sub OnRowLeave(e As DataGridViewCellEventArgs)
+            If m_leavingRow Then MyBase.OnRowLeave(e)
+        End Sub
+
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            If m_newRowCellCommitted Then
+                m_newRowCellCommitted = False
+                Return False
+            End If
+            If m_leavingRow OrElse CurrentCell Is Nothing OrElse rowIndex = CurrentCell.RowIndex Then
+                Return MoveTo(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            End If
+            If IsCurrentCellInEditMode AndAlso Not EndEdit() Then Return False
+            m_newRowCellCommitted = False
+            Dim e As New DataGridViewCellCancelEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex)
+            m_leavingRow = True
+            m_rebound = False
+            Try
+                ' A handler may bind the grid anew; the position asked for is then gone.
+                OnRowLeave(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+                If m_rebound Then Return False
+                OnRowValidating(e)
+                If e.Cancel OrElse m_rebound Then Return False
+                OnRowValidated(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+                m_rowDirty = False
+                Return MoveTo(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                m_leavingRow = False
+            End Try
+        End Function
+
+        Private Function MoveTo(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            ' Mono may bind the rows anew while it adds the new row; the position asked for can be gone then.
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick) AndAlso rowIndex < Rows.Count
+        End Function
     End Class
 
     Public Class TORTERIO_LinkColumn
