@@ -20,9 +20,9 @@ Public Class ObjektEditTests
         Return DirectCast(parent.Controls.Find(name, True).Single(), T)
     End Function
 
-    ''' <summary>A private field (menu items, columns) by its name.</summary>
+    ''' <summary>A private WithEvents member (menu items) by its name.</summary>
     Private Shared Function F(Of T)(target As Object, name As String) As T
-        Return DirectCast(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
+        Return DirectCast(target.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
     End Function
 
     ''' <summary>Shows OBJMan, selects the property and clicks the edit icon of the object, as a user would.</summary>
@@ -45,6 +45,14 @@ Public Class ObjektEditTests
                    Dim row = dg.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("PNR").Value).Trim() = pnr)
                    row.Cells("Auswahl").Value = True
                    DirectCast(f.Controls.Find("cmdOK", True).Single(), Button).PerformClick()
+                   Return DialogResult.None
+               End Function
+    End Function
+
+    ''' <summary>Works a dialog after the answering tick is over, so the message boxes it opens are answered too; the work closes the dialog.</summary>
+    Private Shared Function Later(work As Action(Of Form)) As Func(Of Form, DialogResult)
+        Return Function(f)
+                   f.BeginInvoke(New Action(Sub() work(f)))
                    Return DialogResult.None
                End Function
     End Function
@@ -116,14 +124,206 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
-    Public Sub Explore()
-        AddObject("300001", "001", "Hauptgebäude")
-        Dim before = TORTERIO.LogHandler.Entries.Count
+    Public Sub Nebenadressen_AddAndDelete()
+        AddObject("300046", "001", "Schule")
         Using window As New Form()
-            Dim ed = OpenEditor(window, "300001", "001")
-            Assert.Equal("Hauptgebäude", ed.txtBez.Text)
+            Dim ed = OpenEditor(window, "300046", "001")
+            C(Of TextBox)(ed, "txtNAdrStrasse").Text = "Seitengasse"
+            C(Of TextBox)(ed, "txtNAdrHausNr").Text = "3a"
+            C(Of TextBox)(ed, "tbBezeichnung").Text = "Turnsaal"
+            C(Of Button)(ed, "cmdAddAdr").PerformClick()
+            Assert.Equal("Turnsaal", TestHost.Scalar("SELECT Bezeichnung FROM T_OBJEKT_ADR WHERE LIEGID = '300046' AND OBJID = '001' AND STRASSE = 'Seitengasse' AND HAUSNR = '3a'"))
+            Dim grid = C(Of DataGridView)(ed, "dgNebenadressen")
+            Assert.Equal(1, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            Dim d = Dialogs.Answer(Sub() Run(ed, "dgNebenadressen_CellContentClick", grid, New DataGridViewCellEventArgs(grid.Columns("colDelete").Index, 0)), DialogResult.Yes)
+            Assert.StartsWith("Wollen Sie die Nebenadresse wirklich löschen?", d.Texts.Single())
+            Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_ADR WHERE LIEGID = '300046'"))
+            Assert.Equal(0, grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
         End Using
-        IO.File.WriteAllText("/tmp/objedit_log.txt", String.Join(vbLf, TORTERIO.LogHandler.Entries.Skip(before)))
+    End Sub
+
+    <Fact>
+    Public Sub Nebenadressen_EmptyStreetIsMarkedAndNothingAdded()
+        AddObject("300146", "001", "Schule")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300146", "001")
+            C(Of TextBox)(ed, "txtNAdrHausNr").Text = "3"
+            C(Of Button)(ed, "cmdAddAdr").PerformClick()
+            Assert.Equal("Strasse muss ausgefüllt werden!", ed.errPro.GetError(C(Of TextBox)(ed, "txtNAdrStrasse")))
+            Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_ADR WHERE LIEGID = '300146'"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Huellflaechen_AddFassadeAndDach_SumAndDelete()
+        AddObject("300047", "001", "Halle")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HUELLFLAECHEN (rkvid, unterscheidung, bezeichnung, m2) VALUES ('300047-001', 'Fassaden', 'Nord', '10'), ('300047-001', 'Fassaden', 'Süd', '5')")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300047", "001")
+            Assert.Equal("15", C(Of Label)(ed, "lbSummeFassade").Text)
+            F(Of ToolStripMenuItem)(ed, "FassadeHinzufügenToolStripMenuItem").PerformClick()
+            F(Of ToolStripMenuItem)(ed, "DachHinzufügenToolStripMenuItem").PerformClick()
+            Assert.Equal(3L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300047-001' AND unterscheidung = 'Fassaden'"))
+            Assert.Equal(1L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300047-001' AND unterscheidung = 'Dach'"))
+            Dim fassaden = C(Of DataGridView)(ed, "dgFassaden")
+            Assert.Equal(3, fassaden.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            Assert.Equal(1, C(Of DataGridView)(ed, "dgDach").Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            Dim nord = fassaden.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colBez").Value) = "Nord")
+            Dialogs.Answer(Sub() Run(ed, "dgFassaden_CellContentClick", fassaden, New DataGridViewCellEventArgs(fassaden.Columns("colDelete").Index, nord.Index)), DialogResult.Yes)
+            Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300047-001' AND bezeichnung = 'Nord'"))
+            Assert.Equal("5", C(Of Label)(ed, "lbSummeFassade").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Dokumente_ListCountsAndOpenFDoc()
+        AddObject("300048", "001", "Amtsgebäude")
+        TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (48, 'Pläne', 1)")
+        TestHost.Exec("INSERT INTO T_DOC_WORDTOCAT (CategoryId, WID, Word, Sortierung) VALUES (48, 1, 'Grundriss', 1), (48, 2, 'Schnitt', 2)")
+        TestHost.Exec("INSERT INTO ixDoc (Name, Path, Ext) VALUES ('eg', 'x', 'pdf')")
+        Dim docId = TestHost.Scalar("SELECT max(ID) FROM ixDoc")
+        TestHost.Exec("INSERT INTO T_DOC_EXT (CategoryId, WID, RKV_ID, DocId, Bezeichnung) VALUES (48, 1, '300048-001', @p0, 'Erdgeschoss')", docId)
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300048", "001")
+            Dim docs = C(Of ListView)(ed, "lstDocs")
+            ' Unused keywords are hidden until "Nicht verwendete Kategorien ausblenden" is cleared.
+            Assert.Equal("1", docs.Items("48-Grundriss").SubItems(1).Text)
+            Assert.False(docs.Items.ContainsKey("48-Schnitt"))
+            C(Of CheckBox)(ed, "cb_dok_ausblenden").Checked = False
+            Assert.Equal("0", docs.Items("48-Schnitt").SubItems(1).Text)
+            docs.Items("48-Grundriss").Selected = True
+            Dim rows = -1
+            Dim d = Dialogs.Handle(Sub() Run(ed, "lstDocs_DoubleClick", docs, EventArgs.Empty),
+                                   Function(f)
+                                       rows = DirectCast(f.Controls.Find("dgDoc", True).Single(), DataGridView).Rows.Count
+                                       Return DialogResult.Cancel
+                                   End Function)
+            Assert.Equal("Dokumente - Pläne / Grundriss (300048-001)", d.Texts.Single())
+            Assert.Equal(1, rows)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Dokumente_IxfmsDocumentIsAssignedToACategory()
+        AddObject("300148", "001", "Amtsgebäude")
+        TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (148, 'Verträge', 1)")
+        TestHost.Exec("INSERT INTO T_DOC_WORDTOCAT (CategoryId, WID, Word, Sortierung) VALUES (148, 1, 'Miete', 1)")
+        TestHost.Exec("INSERT INTO ixconfig (name, value) VALUES ('PATH_ixDMS', 'dms')")
+        TestHost.Exec("INSERT INTO ixDoc (RKV, RKVID, Name, Label, Categories, Words, Path, Ext) VALUES ('LIEG', '148', 'vertrag', 'Mietvertrag', '', '', 'alt', 'pdf')")
+        Dim docId = TestHost.Scalar("SELECT ID FROM ixDoc WHERE RKVID = '148'")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300148", "001")
+            ' Nothing in the editor makes the group "grpixfms"; the item is put there as that branch expects.
+            Dim docs = C(Of ListView)(ed, "lstDocs")
+            Dim item = docs.Items.Add("ixfms", "ixFMS", "")
+            item.Tag = 148
+            item.Group = docs.Groups.Add("grpixfms", "ixFMS")
+            item.Selected = True
+            Dim emptyDesc As String = Nothing
+            Dim d = Dialogs.Handle(Sub() Run(ed, "lstDocs_DoubleClick", docs, EventArgs.Empty),
+                                   Later(Sub(f)
+                                       Dim fx = DirectCast(f, FDocixfms)
+                                       fx.lstixDocs.Items(0).Selected = True
+                                       fx.cmdAttach.PerformClick()
+                                       emptyDesc = fx.errPro.GetError(fx.txtDesc)
+                                       fx.cmbCat.SelectedValue = 148
+                                       fx.cmbWord.SelectedValue = 1
+                                       fx.txtDesc.Text = "Mietvertrag 2020"
+                                       fx.cmdAttach.PerformClick()
+                                       fx.cmdClose.PerformClick()
+                                   End Sub),
+                                   Function(f) DialogResult.OK)
+            Assert.Equal("Bezeichnung muss ausgefüllt werden!", emptyDesc)
+            Assert.Equal("Dokument erfolgreich zugewiesen!", d.Texts(1))
+        End Using
+        Dim ext = TestHost.Query("SELECT * FROM T_DOC_EXT WHERE DocId = @p0", docId).Rows(0)
+        Assert.Equal("300148-001", ext("rkv_id"))
+        Assert.Equal(148, ext("categoryid"))
+        Assert.Equal("Mietvertrag 2020", ext("bezeichnung"))
+        Dim doc = TestHost.Query("SELECT * FROM ixDoc WHERE ID = @p0", docId).Rows(0)
+        Assert.Equal("dms", doc("path"))
+        Assert.Equal("Verträge", doc("categories"))
+        Assert.Equal("Miete", doc("words"))
+    End Sub
+
+    <Fact>
+    Public Sub Verantwortliche_AddCategoryPersonAndPropertyGroup()
+        AddObject("300049", "001", "Heizhaus")
+        TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT) VALUES ('4901', 'Maier Max')")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300049", "001")
+            Dim d = Dialogs.Handle(Sub() ed.cmdVerantwortliche.PerformClick(),
+                                   Later(Sub(f)
+                                       Dim fv = DirectCast(f, FVerantwortlicher)
+                                       fv.cmdAdd.PerformClick()
+                                       fv.cmbKategorie.Text = "Heizung"
+                                       fv.tbModul.Text = "Wartung Heizung"
+                                       fv.cmdAdd.PerformClick()
+                                       Dim row = fv.dgStammdaten.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colKategorie").Value) = "Heizung")
+                                       Run(fv, "dgStammdaten_CellContentClick", fv.dgStammdaten, New DataGridViewCellEventArgs(fv.dgStammdaten.Columns("colZuw").Index, row.Index))
+                                       fv.cmdSave.PerformClick()
+                                       Run(fv, "dgStammdaten_CellContentClick", fv.dgStammdaten, New DataGridViewCellEventArgs(fv.dgStammdaten.Columns("colVirLieg").Index, row.Index))
+                                       fv.cmdClose.PerformClick()
+                                   End Sub),
+                                   Function(f) DialogResult.OK, Function(f) DialogResult.OK, PickPerson("4901"), Function(f) DialogResult.OK)
+            Assert.Equal({"Kategorie und Modul müssen eingegeben bzw. ausgewählt werden", "Einfügen erfolgreich", "Person auswählen (höchstens 10)", "Speichern erfolgreich"}, d.Texts.Skip(1).ToArray())
+            Dim persons = C(Of DataGridView)(ed, "dgZusaetzlichePersonen")
+            Assert.Equal("Maier Max", persons.Rows(0).Cells("colIdent").Value)
+        End Using
+        Dim v = TestHost.Query("SELECT * FROM T_OBJEKT_VERANTWORTLICHE WHERE RKVID = '300049-001'").Rows(0)
+        Assert.Equal("Heizung", v("kategorie"))
+        Assert.Equal("Wartung Heizung", v("beschreibung"))
+        Assert.Equal("4901;", v("pnr"))
+        Dim groupPnr = TestHost.Scalar("SELECT RefPNR FROM T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE WHERE Kategorie = 'Heizung' AND Unterscheidung = 'Elemente' AND LIEG_ID = '300049' AND OBJ_ID IS NULL")
+        Assert.Equal(1L, TestHost.Scalar("SELECT COUNT(*) FROM T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE WHERE Kategorie = 'Heizung' AND Unterscheidung = 'Kategorie'"))
+        Assert.Equal("4901", TestHost.Scalar("SELECT ZuwPNR FROM T_FMS_PERSON_VIRTUELLE WHERE RefPNR = @p0", groupPnr))
+        Assert.Equal("WK 300049 - Objektverantwortlicher Kategorie(Heizung) - Maier Max", CStr(TestHost.Scalar("SELECT IDENT FROM T_FMS_PERSON WHERE PNR = @p0", groupPnr)).Trim())
+        Assert.Equal("300049", TestHost.Scalar("SELECT DORT FROM T_FMS_PERSON WHERE PNR = @p0", groupPnr))
+    End Sub
+
+    <Fact>
+    Public Sub Verantwortliche_CopiedToOtherObjectsByTheProcedure()
+        AddObject("300050", "001", "Haus A")
+        AddObject("300050", "002", "Haus B")
+        TestHost.Exec("INSERT INTO T_OBJEKT_VERANTWORTLICHE (RKVID, Kategorie, Beschreibung, PNR) VALUES ('300050-001', 'Lift', 'Aufzugswart', '5001;'), ('300050-001', 'Dach', 'Dachdecker', '5002;')")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300050", "001")
+            C(Of Button)(ed, "btnObjektverantwortlicheUbertragen").PerformClick()
+            Using copy = Application.OpenForms.OfType(Of TORTERIO.BLL.LROOE.GenericDataGridView)().Single()
+                Dim dg = DirectCast(copy.Controls.Find("dg", True).Single(), DataGridView)
+                Assert.Equal(2, dg.Rows.Count)
+                dg.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Kategorie").Value) = "Lift").Cells("check").Value = True
+                Dim d = Dialogs.Handle(Sub() copy.SaveButton.PerformClick(),
+                                       Function(f)
+                                           Dim sel = DirectCast(f.Controls.Find("dg", True).Single(), DataGridView)
+                                           sel.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("RKVID").Value) = "300050-002").Cells("check").Value = True
+                                           Return DialogResult.OK
+                                       End Function,
+                                       Function(f) DialogResult.Yes, Function(f) DialogResult.OK)
+                Assert.Equal("Die ausgewählten Verantwortlichen wurden den Objekten zugewiesen.", d.Texts(2))
+                Assert.False(copy.SaveButton.Enabled)
+            End Using
+        End Using
+        Dim copied = TestHost.Query("SELECT Kategorie, Beschreibung, PNR FROM T_OBJEKT_VERANTWORTLICHE WHERE RKVID = '300050-002'")
+        Assert.Equal(1, copied.Rows.Count)
+        Assert.Equal({"Lift", "Aufzugswart", "5001;"}, copied.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Inventar_OpensInventoryOfTheObject()
+        AddObject("300051", "001", "Lager")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_INVENTARISIERUNG (LIEGID) VALUES ('300051-001'), ('300051-002')")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300051", "001")
+            Dim rows = -1
+            Dim d = Dialogs.Handle(Sub() Run(ed, "cmdLiegInventar_Click", Nothing, EventArgs.Empty),
+                                   Function(f)
+                                       rows = DirectCast(f.Controls.Find("dg", True).Single(), DataGridView).Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)
+                                       Return DialogResult.Cancel
+                                   End Function)
+            Assert.StartsWith("Inventar 300051-001 (", d.Texts.Single())
+            Assert.Equal(1, rows)
+        End Using
     End Sub
 
 End Class

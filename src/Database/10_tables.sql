@@ -163,7 +163,7 @@ CREATE TABLE ldb_tblnutzung (nunr citext, nubez citext);
 
 -- CAFM platform
 CREATE TABLE t_fms_person (
-  pnr citext, ident character(50), vnam citext, fnam citext, dort citext, perstype integer
+  pnr citext, ident character(255), vnam citext, fnam citext, dort citext, perstype integer
 );
 CREATE TABLE t_fms_person_virtuelle (refpnr citext, zuwpnr citext);
 CREATE TABLE t_fms_person_virtuelle_automatische_anlage (

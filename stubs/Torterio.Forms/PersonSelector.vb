@@ -115,8 +115,10 @@ Namespace TORTERIO.BLL.Persons
                 r("Auswahl") = m_chosen.Contains(Convert.ToString(r("PNR")))
             Next
             m_data.Columns("Auswahl").SetOrdinal(0)
+            ' Sorted once: a view kept sorted would move a row away under the click that checks it.
             m_data.DefaultView.Sort = "Auswahl DESC, Name"
-            dg.DataSource = m_data.DefaultView
+            m_data = m_data.DefaultView.ToTable()
+            dg.DataSource = m_data
             For Each c As DataGridViewColumn In dg.Columns
                 c.ReadOnly = (c.Name <> "Auswahl")
             Next
