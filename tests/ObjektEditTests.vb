@@ -26,8 +26,9 @@ Public Class ObjektEditTests
     End Function
 
     ''' <summary>Shows OBJMan, selects the property and clicks the edit icon of the object, as a user would.</summary>
-    Private Shared Function OpenEditor(window As Form, liegId As String, objId As String) As ObjektEdit
+    Private Shared Function OpenEditor(window As Form, liegId As String, objId As String, Optional ByRef objMan As OBJMan = Nothing) As ObjektEdit
         Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+        objMan = obj
         Dim ligRow = obj.dgLIGObj.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(obj.colLigID.Name).Value) = liegId)
         obj.dgLIGObj.ClearSelection()
         ligRow.Selected = True
@@ -101,6 +102,110 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub Save_EmptyBezeichnungAndBadAreaAreRefused()
+        AddObject("300144", "001", "Alt")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300144", "001")
+            ed.txtNutz.Text = "Büro"
+            ed.txtBez.Text = ""
+            Dim d = Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.OK)
+            Assert.Equal("Objektbezeichnung muss ausgefüllt werden", d.Texts.Single())
+            ed.txtBez.Text = "Neu"
+            C(Of TextBox)(ed, "txtReinFlaeche").Text = "viel"
+            d = Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.OK)
+            Assert.StartsWith("Bitte prüfuen Sie ob die Fläche der Reinigung", d.Texts.Single())
+        End Using
+        Assert.Equal("Alt", TestHost.Scalar("SELECT BEZ FROM T_OBJEKT WHERE LIEGID = '300144'"))
+        Assert.Equal(DBNull.Value, TestHost.Scalar("SELECT NUTZ FROM T_OBJEKT WHERE LIEGID = '300144'"))
+    End Sub
+
+    <Fact>
+    Public Sub Save_AufgelassenPromptOnlyWhenAllObjectsAreAndNoKeepsProperty()
+        AddObject("300244", "001", "Haus")
+        AddObject("300244", "002", "Garage")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300244", "001")
+            C(Of CheckBox)(ed, "chkAufgelassen").Checked = True
+            Dim d = Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.OK)
+            Assert.Equal("Daten wurden erfolgreich gespeichert!", d.Texts.Single())
+        End Using
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300244", "002")
+            C(Of CheckBox)(ed, "chkAufgelassen").Checked = True
+            Dim d = Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.No, DialogResult.OK)
+            Assert.StartsWith("Alle Objekte sind als AUFGELASSEN gesetzt.", d.Texts(0))
+            Assert.Equal("Land", TestHost.Scalar("SELECT Eigentuemer FROM T_LIEGENSCHAFT WHERE LIEGID = '300244'"))
+            ' Clearing the box clears owner and date again.
+            C(Of CheckBox)(ed, "chkAufgelassen").Checked = False
+            d = Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.OK)
+            Assert.Equal("Daten wurden erfolgreich gespeichert!", d.Texts.Single())
+        End Using
+        Dim o = TestHost.Query("SELECT Eigentuemer, AufgelassenDatum FROM T_OBJEKT WHERE LIEGID = '300244' AND OBJID = '002'").Rows(0)
+        Assert.Equal("", o("eigentuemer"))
+        Assert.Equal(DBNull.Value, o("aufgelassendatum"))
+    End Sub
+
+    <Fact>
+    Public Sub FinalizeSavesAndCancelDoesNot_BothReturnToTheList()
+        AddObject("300344", "001", "Haus")
+        Dim obj As OBJMan = Nothing
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300344", "001", obj)
+            ed.txtNutz.Text = "Schule"
+            Dialogs.Answer(Sub() ed.cmdFinalize.PerformClick(), DialogResult.OK)
+            Assert.True(ed.IsDisposed)
+            Assert.True(obj.splDatagrids.Visible)
+        End Using
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300344", "001")
+            Assert.Equal("Schule", ed.txtNutz.Text)
+            ed.txtNutz.Text = "Kindergarten"
+            ed.cmdCancel.PerformClick()
+            Assert.True(ed.IsDisposed)
+        End Using
+        Assert.Equal("Schule", TestHost.Scalar("SELECT NUTZ FROM T_OBJEKT WHERE LIEGID = '300344'"))
+    End Sub
+
+    <Fact>
+    Public Sub Load_LegacyFireSafetyAndPropertyPersonsAreMarked()
+        AddObject("300444", "001", "Haus")
+        TestHost.Exec("INSERT INTO T_BRANDSCHUTZ (LIEGID, OBJEKT_ID, BS_Beauf, BS_Beauf_STV, BS_BMA_auto, BS_naechste_FW) VALUES ('300444', '001', 'Feuer Franz', '', true, 'FF Linz')")
+        TestHost.Exec("UPDATE T_LIEGENSCHAFT SET bauleiter_hochbau = 'Bau Berta' WHERE LIEGID = '300444'")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300444", "001")
+            Dim brand = C(Of TextBox)(ed, "txtBrandBeauf")
+            Assert.Equal("Feuer Franz", brand.Text)
+            Assert.Equal(Drawing.Color.LightSalmon, brand.BackColor)
+            Assert.Equal("FF Linz", C(Of TextBox)(ed, "txtBrandAlarm").Text)
+            Assert.True(C(Of CheckBox)(ed, "chkTUS").Checked)
+            Assert.Equal("Bau Berta", C(Of TextBox)(ed, "txtBauHoch").Text)
+            Assert.Equal(Drawing.Color.LightSalmon, C(Of TextBox)(ed, "txtBauHoch").BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Load_ReadOnlyUserCanOnlyClose()
+        AddObject("300544", "001", "Haus")
+        TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies("Objektmanagement") = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 500)
+        TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies("ObjektmanagementObjektverantwortlicheUbertragung") = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 9999)
+        Try
+            Using window As New Form()
+                Dim ed = OpenEditor(window, "300544", "001")
+                Assert.False(ed.cmdSave.Visible)
+                Assert.False(ed.cmdFinalize.Visible)
+                Assert.Equal("Schließen", ed.cmdCancel.Text)
+                Assert.True(C(Of DataGridView)(ed, "dgBT").ReadOnly)
+                Assert.False(C(Of Button)(ed, "cmdAddAdr").Enabled)
+                Assert.False(ed.cmbEnBer.Enabled)
+                Assert.False(C(Of Button)(ed, "btnObjektverantwortlicheUbertragen").Visible)
+            End Using
+        Finally
+            TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies.Remove("Objektmanagement")
+            TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies.Remove("ObjektmanagementObjektverantwortlicheUbertragung")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Bauteile_NewRowIsInsertedAndEditedRowUpdated()
         AddObject("300045", "001", "Werkstatt")
         Using window As New Form()
@@ -121,6 +226,27 @@ Public Class ObjektEditTests
             bt.CurrentCell = bt.Rows(bt.NewRowIndex).Cells("colBTNR")
             Assert.Equal("Flachdach", TestHost.Scalar("SELECT BESCHR FROM T_OBJEKT_BT WHERE LIEGID = '300045' AND OBJID = '001'"))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Bauteile_BadBaujahrAndMissingBeschreibungKeepTheUserInTheRow()
+        AddObject("300145", "001", "Werkstatt")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300145", "001")
+            Dim bt = C(Of DataGridView)(ed, "dgBT")
+            bt.CurrentCell = bt.Rows(bt.NewRowIndex).Cells("colBTNR")
+            Dim row = bt.CurrentRow
+            TypeInto(bt, "colBTNR", "1")
+            TypeInto(bt, "colBAUJAHR", "85")
+            bt.CurrentCell = row.Cells("colBESCHR")
+            Assert.Equal("Kein gültiges Baujahr!", row.Cells("colBAUJAHR").ErrorText)
+            Assert.Equal("colBAUJAHR", bt.CurrentCell.OwningColumn.Name)
+            bt.EditingControl.Text = "1990"
+            bt.CurrentCell = bt.Rows(bt.NewRowIndex).Cells("colBTNR")
+            Assert.StartsWith("Achtung es muss die Bauteilnummer und die Beschreibung ausgefüllt werden!", row.ErrorText)
+            Assert.Same(row, bt.CurrentRow)
+        End Using
+        Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_BT WHERE LIEGID = '300145'"))
     End Sub
 
     <Fact>
