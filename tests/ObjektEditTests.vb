@@ -50,6 +50,14 @@ Public Class ObjektEditTests
                End Function
     End Function
 
+    ''' <summary>Types a value into a cell of the grid's current row as a user would.</summary>
+    Private Shared Sub TypeInto(dg As DataGridView, column As String, value As String)
+        dg.CurrentCell = dg.CurrentRow.Cells(column)
+        dg.BeginEdit(True)
+        dg.EditingControl.Text = value
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Works a dialog after the answering tick is over, so the message boxes it opens are answered too; the work closes the dialog.</summary>
     Private Shared Function Later(work As Action(Of Form)) As Func(Of Form, DialogResult)
         Return Function(f)
@@ -91,14 +99,6 @@ Public Class ObjektEditTests
         Assert.Equal("12", TestHost.Scalar("SELECT m2 FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300044-001'"))
         Assert.Equal("Hofgasse", TestHost.Scalar("SELECT STRASSE FROM T_OBJEKT_ADR WHERE LIEGID = '300044'"))
         Assert.Equal("AUFGELASSEN", TestHost.Scalar("SELECT Eigentuemer FROM T_LIEGENSCHAFT WHERE LIEGID = '300044'"))
-    End Sub
-
-    ''' <summary>Types the values into a cell of the grid's current row as a user would.</summary>
-    Private Shared Sub TypeInto(dg As DataGridView, column As String, value As String)
-        dg.CurrentCell = dg.CurrentRow.Cells(column)
-        dg.BeginEdit(True)
-        dg.EditingControl.Text = value
-        Application.DoEvents()
     End Sub
 
     <Fact>
