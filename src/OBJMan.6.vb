@@ -343,8 +343,9 @@ Partial Public Class OBJMan
         Try
             Dim objSC As New Collections.Specialized.StringCollection
             For Each r As DataGridViewRow In Me.dgLIGObj.Rows
-                ' Only properties whose report checkbox is ticked are passed to the print dialog.
-                If r.Cells(Me.colRepLiegObj.Name).Value = True Then objSC.Add(r.Cells(Me.colLigID.Name).Value)
+                ' Only properties whose report checkbox is ticked are passed to the print dialog;
+                ' a box never clicked holds DBNull.
+                If Not IsDBNull(r.Cells(Me.colRepLiegObj.Name).Value) AndAlso r.Cells(Me.colRepLiegObj.Name).Value = True Then objSC.Add(r.Cells(Me.colLigID.Name).Value)
             Next
             Dim f As New FPrintGDB(Me.m_dataSource, objSC)
             f.StartPosition = FormStartPosition.CenterParent

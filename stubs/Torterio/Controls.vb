@@ -12,8 +12,23 @@ Namespace TORTERIO
         <DefaultValue(GetType(Theme), Nothing)> Public Property Theme As Theme
     End Class
 
+    ''' <summary>A link column whose cells show the column's Text when UseColumnTextForLinkValue is set.</summary>
     Public Class TORTERIO_LinkColumn
         Inherits DataGridViewLinkColumn
+
+        Public Sub New()
+            CellTemplate = New LinkCell()
+        End Sub
+
+        ''' <summary>Keeps UseColumnTextForLinkValue on the copies made for new rows (Mono's link cell drops it).</summary>
+        Private Class LinkCell
+            Inherits DataGridViewLinkCell
+            Public Overrides Function Clone() As Object
+                Dim c = DirectCast(MyBase.Clone(), DataGridViewLinkCell)
+                c.UseColumnTextForLinkValue = UseColumnTextForLinkValue
+                Return c
+            End Function
+        End Class
     End Class
 
     Public Class TORTERIO_ListView
@@ -178,6 +193,19 @@ Namespace TORTERIO.ADGV
             If TypeOf DataSource Is BindingSource Then Return TryCast(DirectCast(DataSource, BindingSource).List, DataView)
             Return Nothing
         End Function
+
+        ''' <summary>Check box columns get cells that format an empty (DBNull) value as False, as .NET's do.</summary>
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            If e.Column.CellTemplate IsNot Nothing AndAlso e.Column.CellTemplate.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New CheckBoxCell()
+            MyBase.OnColumnAdded(e)
+        End Sub
+
+        Private Class CheckBoxCell
+            Inherits DataGridViewCheckBoxCell
+            Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
+                Return MyBase.GetFormattedValue(If(IsDBNull(value), Nothing, value), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+            End Function
+        End Class
 
         ''' <summary>Binds the table and applies the current filter and sort to it.</summary>
         Public Sub Fill(table As DataTable)

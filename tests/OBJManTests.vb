@@ -1,0 +1,178 @@
+Imports System.Reflection
+Imports GarlaRen
+
+''' <summary>Jobs 35–43: OBJMan, properties with their objects.</summary>
+Public Class OBJManTests
+
+    Private Shared Sub AddProperty(liegId As String, name As String, Optional eigentuemer As String = "Land")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer, Objekttyp, Strasse, Hausnr, PLZ, Ort) VALUES (@p0, @p1, @p2, 'Amt', 'Hauptstraße', '1', '4020', 'Linz')", liegId, name, eigentuemer)
+    End Sub
+
+    Private Shared Sub AddObject(liegId As String, objId As String, bez As String, Optional eigentuemer As String = "Land")
+        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ, NUTZ, EIGENTUEMER) VALUES (@p0, @p1, @p2, 'Büro', @p3)", liegId, objId, bez, eigentuemer)
+    End Sub
+
+    Private Shared Function Ids(grid As DataGridView, column As String) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value)).ToList()
+    End Function
+
+    Private Shared Function RowOf(grid As DataGridView, column As String, value As String) As Integer
+        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = value).Index
+    End Function
+
+    ''' <summary>Selects the property row as a click would (the object grid follows).</summary>
+    Private Shared Sub SelectProperty(obj As OBJMan, liegId As String)
+        obj.dgLIGObj.CurrentCell = obj.dgLIGObj.Rows(RowOf(obj.dgLIGObj, "colLigID", liegId)).Cells("colLigID")
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>A left click on the content of a grid cell (link, image or check box).</summary>
+    Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
+        Dim cell = grid.Rows(row).Cells(column)
+        Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
+        Dim c = cell.ContentBounds
+        Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + c.X + Math.Max(1, c.Width \ 2), r.Y + c.Y + Math.Max(1, c.Height \ 2), 0)
+        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick", "OnClick"}
+            GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {If(name = "OnClick", EventArgs.Empty, args)})
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Runs an action on a dialog after it has shown (so its own message boxes are answered in turn).</summary>
+    Private Shared Function Later(action As Action(Of Form)) As Func(Of Form, DialogResult)
+        Return Function(f)
+                   f.BeginInvoke(Sub() action(f))
+                   Return DialogResult.None
+               End Function
+    End Function
+
+    Private Shared Function Ok(f As Form) As DialogResult
+        Return DialogResult.OK
+    End Function
+
+    Private Shared Function Yes(f As Form) As DialogResult
+        Return DialogResult.Yes
+    End Function
+
+    Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
+        Return DirectCast(parent.Controls.Find(name, True).First(), T)
+    End Function
+
+    <Fact>
+    Public Sub Load_ListsPropertiesAndFilterNarrowsThem()
+        AddProperty("350001", "Amtshaus Süd")
+        AddProperty("350002", "Bauhof West")
+        AddProperty("350003", "Altes Depot", "AUFGELASSEN")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            Dim listed = Ids(obj.dgLIGObj, "colLigID")
+            Assert.Contains("350001", listed)
+            Assert.Contains("350002", listed)
+            Assert.DoesNotContain("350003", listed)
+
+            obj.cmbLiegID.Text = "35000*"
+            obj.cmdRefreshFilter.PerformClick()
+            Assert.Equal({"350001", "350002"}, Ids(obj.dgLIGObj, "colLigID").OrderBy(Function(x) x).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SelectProperty_ShowsItsObjects_AufgelasseneOnRequest()
+        AddProperty("360001", "Amtshaus Nord")
+        AddObject("360001", "001", "Hauptgebäude")
+        AddObject("360001", "002", "Schuppen", "AUFGELASSEN")
+        TestHost.Exec("UPDATE T_OBJEKT SET AUFGELASSENDATUM = '2020-05-01' WHERE LIEGID = '360001' AND OBJID = '002'")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            SelectProperty(obj, "360001")
+            Assert.Equal({"001"}, Ids(obj.dgOBJ, "colObjID"))
+
+            obj.chkShowAufgelasseneObjekte.Checked = True
+            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID"))
+            Assert.Equal("Schuppen (AUFGELASSEN 01-05-2020)", CStr(obj.dgOBJ.Rows(1).Cells("colOBJBEZ").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditLink_OpensTheObjectEditor()
+        AddProperty("370001", "Amtshaus Ost")
+        AddObject("370001", "001", "Hauptgebäude")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            SelectProperty(obj, "370001")
+            ClickCell(obj.dgOBJ, "colEdit", 0)
+            Dim editor = obj.panMain.Controls.OfType(Of ObjektEdit)().Single()
+            Assert.True(editor.Visible)
+            Assert.False(obj.splDatagrids.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddObject_InsertsTheNextObjectId()
+        AddProperty("380001", "Amtshaus West")
+        AddObject("380001", "001", "Hauptgebäude")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            SelectProperty(obj, "380001")
+            Dim d = Dialogs.Handle(Sub() obj.ObjektHinzufügenToolStripMenuItem.PerformClick(),
+                                   Later(Sub(f)
+                                             Assert.Equal("002", Find(Of TextBox)(f, "tbObjID").Text)
+                                             Find(Of TextBox)(f, "tbBezeichnung").Text = "Garage"
+                                             Find(Of Button)(f, "cmdAnlegen").PerformClick()
+                                         End Sub), AddressOf Ok)
+            Assert.Equal("Objekt erfolgreich angelegt.", d.Texts(1))
+            Assert.Equal("Garage", TestHost.Scalar("SELECT BEZ FROM T_OBJEKT WHERE LIEGID = '380001' AND OBJID = '002'"))
+            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DeleteIcon_RemovesTheObjectAndItsRows()
+        AddProperty("390001", "Amtshaus Mitte")
+        AddObject("390001", "001", "Hauptgebäude")
+        AddObject("390001", "002", "Garage")
+        TestHost.Exec("INSERT INTO T_OBJEKT_ADR (LIEGID, OBJID, STRASSE) VALUES ('390001', '002', 'Nebengasse')")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HISTORIE (LIEGID, OBJID, EREIGNIS) VALUES ('390001', '002', 'Umbau')")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HUELLFLAECHEN (RKVID, BEZEICHNUNG) VALUES ('390001-002', 'Dach')")
+        TestHost.Exec("INSERT INTO T_OBJEKT_VERANTWORTLICHE (RKVID, KATEGORIE) VALUES ('390001-002', 'Hausmeister')")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            SelectProperty(obj, "390001")
+            Dim d = Dialogs.Answer(Sub() ClickCell(obj.dgOBJ, "colDelete", RowOf(obj.dgOBJ, "colObjID", "002")), DialogResult.Yes, DialogResult.OK)
+            Assert.Equal("Das Löschen der Objektdaten war erfolgreich", d.Texts(1))
+            Assert.Equal({"001"}, Ids(obj.dgOBJ, "colObjID"))
+            For Each query In {"SELECT COUNT(*) FROM T_OBJEKT WHERE LIEGID = '390001' AND OBJID = '002'",
+                             "SELECT COUNT(*) FROM T_OBJEKT_ADR WHERE LIEGID = '390001'",
+                             "SELECT COUNT(*) FROM T_OBJEKT_HISTORIE WHERE LIEGID = '390001'",
+                             "SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE RKVID = '390001-002'",
+                             "SELECT COUNT(*) FROM T_OBJEKT_VERANTWORTLICHE WHERE RKVID = '390001-002'"}
+                Assert.Equal(0L, CLng(TestHost.Scalar(query)))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckBoxes_ChoosePropertiesAndObjectsForReports()
+        AddProperty("400001", "Amtshaus Nord 2")
+        AddObject("400001", "001", "Hauptgebäude")
+        AddObject("400001", "002", "Garage")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            Dim liegRow = RowOf(obj.dgLIGObj, "colLigID", "400001")
+            ClickCell(obj.dgLIGObj, "colRepLiegObj", liegRow)
+            Assert.True(CBool(obj.dgLIGObj.Rows(liegRow).Cells("colRepLiegObj").Value))
+
+            SelectProperty(obj, "400001")
+            ClickCell(obj.dgOBJ, "colRepObj", 1)
+            Assert.Equal("002,", obj.dgLIGObj.Rows(liegRow).Cells("colSelObj").FormattedValue)
+
+            obj.mnuLiegDeselectAll.PerformClick()
+            Assert.False(CBool(obj.dgLIGObj.Rows(liegRow).Cells("colRepLiegObj").Value))
+            obj.mnuLiegSelectAll.PerformClick()
+            Assert.All(obj.dgLIGObj.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.True(CBool(r.Cells("colRepLiegObj").Value)))
+            obj.cmnuDelSelObjekte.PerformClick()
+            Assert.Equal("", obj.dgLIGObj.Rows(liegRow).Cells("colSelObj").FormattedValue)
+        End Using
+    End Sub
+
+End Class
