@@ -63,8 +63,8 @@ Public Class FPrintGDB
             If chkGDH.Checked = True Then liIntCount = liIntCount + m_dtGDH.Rows.Count
             If chkGDL.Checked = True Then liIntCount = liIntCount + m_dtGDL.Rows.Count
             If chkGDS.Checked = True Then liIntCount = liIntCount + m_dtGDS.Rows.Count
-            If chkGDW.Checked = True Then liIntCount = liIntCount + m_dtGDW.Rows.Count
-            If chkGDWA.Checked = True Then liIntCount = liIntCount + m_dtGDWA.Rows.Count
+            If chkGDW.Checked = True Then liIntCount = liIntCount + m_dtGDWA.Rows.Count
+            If chkGDWA.Checked = True Then liIntCount = liIntCount + m_dtGDW.Rows.Count
 
             ' The count sums sheet rows across all areas; for example 3 envelope rows plus 2
             ' heating rows gives "Es wurde(n) 5 Energiebereiche gefunden".
@@ -195,7 +195,7 @@ Public Class FPrintGDB
                 End If
 
                 If chkGDW.Checked = True Then
-                    Dim dv As DataView = New DataView(m_dtGDW, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
+                    Dim dv As DataView = New DataView(m_dtGDWA, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
                     If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdh As New uc_GDWA(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
@@ -211,7 +211,7 @@ Public Class FPrintGDB
                 End If
 
                 If chkGDWA.Checked = True Then
-                    Dim dv As DataView = New DataView(m_dtGDWA, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
+                    Dim dv As DataView = New DataView(m_dtGDW, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
                     If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdw As New uc_GDW(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)

@@ -175,4 +175,97 @@ Public Class OBJManTests
         End Using
     End Sub
 
+    ''' <summary>Runs the chosen report of the report window with one of its buttons.</summary>
+    Private Shared Sub RunReport(rp As TORTERIO.BLL.LROOE.FReports, report As String, button As String)
+        Find(Of ComboBox)(rp, "cmbReports").SelectedItem = report
+        Find(Of Button)(rp, button).PerformClick()
+    End Sub
+
+    Private Shared Function ReportTable(rp As TORTERIO.BLL.LROOE.FReports) As DataTable
+        Return DirectCast(Find(Of Microsoft.Reporting.WinForms.ReportViewer)(rp, "ReportViewer").LocalReport.DataSources(0).Value, DataTable)
+    End Function
+
+    <Fact>
+    Public Sub Reports_ForMarkedProperty_ShowPersonsAndWriteWordAndExcel()
+        AddProperty("410001", "Amtshaus Süd 2")
+        AddObject("410001", "001", "Hauptgebäude")
+        AddObject("410001", "002", "Garage")
+        TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT, VNAM, FNAM) VALUES ('4101', 'Maria Huber', 'Maria', 'Huber'), ('4102', 'Karl Berger', 'Karl', 'Berger')")
+        TestHost.Exec("UPDATE T_OBJEKT SET MANAGEMENT_INT = '4101;4102' WHERE LIEGID = '410001' AND OBJID = '001'")
+        TestHost.Exec("INSERT INTO T_OBJEKT_VERANTWORTLICHE (RKVID, KATEGORIE, BESCHREIBUNG, PNR) VALUES ('410001-000', 'Hausmeister', 'Haupt', '4101'), ('410001-001', 'Hausmeister', 'Haupt', '4102')")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            ClickCell(obj.dgLIGObj, "colRepLiegObj", RowOf(obj.dgLIGObj, "colLigID", "410001"))
+            Find(Of Button)(obj.panTop, "cmdReports").PerformClick()
+            Using rp = Application.OpenForms.OfType(Of TORTERIO.BLL.LROOE.FReports)().Single()
+                Assert.Equal({"410001-001", "410001-002"}, rp.ObjectList.OrderBy(Function(x) x).ToArray())
+
+                RunReport(rp, "Verantwortliche Personen", "cmdShow")
+                ' The property's entry stands for each object without one of its own, and before each object's own.
+                Assert.Equal({"410001-002", "410001-001", "410001-001"}, ReportTable(rp).Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("rkvid"))).ToArray())
+
+                RunReport(rp, "Objekt Kurzinformation", "cmdShow")
+                Assert.Equal("Maria Huber, Karl Berger", ReportTable(rp).Rows(0)("MANAGEMENT_INT"))
+
+                For Each kind In {"cmdWord", "cmdExcel"}
+                    Dim before = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Objekt Kurzinformation_*")
+                    Dim d = Dialogs.Answer(Sub() RunReport(rp, "Objekt Kurzinformation", kind), DialogResult.No)
+                    Assert.Equal({"Möchten Sie den Bericht öffnen?"}, d.Texts)
+                    Dim written = IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Objekt Kurzinformation_*").Except(before).Single()
+                    IO.File.Delete(written)
+                Next
+                rp.Close()
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrintGDB_ForMarkedProperty_PrintsEverySheet()
+        AddProperty("420001", "Amtshaus Nord 3")
+        AddObject("420001", "001", "Hauptgebäude")
+        TestHost.Exec("UPDATE T_OBJEKT SET ENBEREICHID = 42 WHERE LIEGID = '420001'")
+        TestHost.Exec("INSERT INTO T_UENERGIEBEREICH (ENBEREICHID, UENBEREICHID, UENBEREICH_BENENNUNG) VALUES (42, 'A', 'Altbau')")
+        For Each table In {"T_GD_B", "T_GD_H", "T_GD_L", "T_GD_S", "T_GD_W", "T_GD_WA"}
+            TestHost.Exec("INSERT INTO " & table & " (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (42, 'A', '1')")
+        Next
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "garlaren-test-print")
+        FormPrinting.FormPrinting.OutputFolder = folder
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            ClickCell(obj.dgLIGObj, "colRepLiegObj", RowOf(obj.dgLIGObj, "colLigID", "420001"))
+            obj.cmnuLiegList.Show(obj.dgLIGObj, New Drawing.Point(10, 10))
+            Assert.True(obj.mnuPrintGDB.Enabled)
+            obj.cmnuLiegList.Close()
+            Dim d = Dialogs.Handle(Sub() obj.mnuPrintGDB.PerformClick(),
+                                   Later(Sub(f)
+                                             Assert.Equal("Es wurde(n) 6 Energiebereiche gefunden", Find(Of Label)(f, "lblCount").Text)
+                                             Find(Of Button)(f, "cmdPrint").PerformClick()
+                                             f.Close()
+                                         End Sub), AddressOf Ok)
+        End Using
+        ' Title and overview, then per sheet type the page before once more (as the code does) and the sheet.
+        Assert.Equal(14, IO.Directory.GetFiles(folder, "*.png").Length)
+    End Sub
+
+    <Fact>
+    Public Sub PrintGDB_CountsEachSheetTypeUnderItsOwnBox()
+        AddProperty("420002", "Amtshaus Nord 4")
+        AddObject("420002", "001", "Hauptgebäude")
+        TestHost.Exec("UPDATE T_OBJEKT SET ENBEREICHID = 43 WHERE LIEGID = '420002'")
+        TestHost.Exec("INSERT INTO T_GD_W (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (43, 'A', '1')")
+        Dim ids As New Specialized.StringCollection From {"420002"}
+        Using f As New FPrintGDB(TestHost.Db, ids)
+            For Each box In {f.chkGDB, f.chkGDH, f.chkGDL, f.chkGDS, f.chkGDW, f.chkGDBUE}
+                box.Checked = False
+            Next
+            Assert.Equal("Es wurde(n) 1 Energiebereiche gefunden", f.lblCount.Text)
+            Assert.True(f.cmdPrint.Enabled)
+            f.chkGDWA.Checked = False
+            f.chkGDW.Checked = True
+            Assert.Equal("Es wurde(n) keine Energiebereiche gefunden", f.lblCount.Text)
+            Assert.False(f.cmdPrint.Enabled)
+        End Using
+    End Sub
+
 End Class

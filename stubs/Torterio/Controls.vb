@@ -284,7 +284,7 @@ Namespace FormPrinting
                 Using g = Graphics.FromImage(bmp)
                     g.Clear(Color.White)
                 End Using
-                m_control.DrawToBitmap(bmp, New Rectangle(0, 0, size.Width, size.Height))
+                Draw(m_control, bmp, New Rectangle(0, 0, size.Width, size.Height))
                 If PageNumbering Then
                     Using g = Graphics.FromImage(bmp)
                         g.DrawString(String.Format(PageNumberingFormat, s_pageNumber), SystemFonts.DefaultFont, Brushes.Black, 0, size.Height + 5)
@@ -308,6 +308,15 @@ Namespace FormPrinting
                     RemoveHandler doc.PrintPage, handler
                 End Try
             End Using
+        End Sub
+
+        ''' <summary>Draws the control and over it its visible children (Mono's DrawToBitmap draws the control alone).</summary>
+        Private Shared Sub Draw(ctl As Control, bmp As Bitmap, bounds As Rectangle)
+            ctl.DrawToBitmap(bmp, bounds)
+            For i = ctl.Controls.Count - 1 To 0 Step -1
+                Dim c = ctl.Controls(i)
+                If c.Visible Then Draw(c, bmp, New Rectangle(bounds.X + c.Left, bounds.Y + c.Top, c.Width, c.Height))
+            Next
         End Sub
     End Class
 
