@@ -67,11 +67,11 @@ Public Class ObjHistImport
                             objId = objId.ToString.Replace(";", ",")
                             liegId_s = objId.Split(",")
                             For Each obj As String In liegId_s
-                                Me.CreateRow(t, liegId, prnr, von, bis, obj, ereignis)
+                                Me.CreateRow(t, liegId, obj, von, bis, ereignis, prnr)
                             Next
                         Else
                             'Eine Zeile erzeugen, wenn keine ObjektID erfasst ist (Aus Note: Basis für die Objektbeziehung, wenn leer, dann kein Anbieter)
-                            Me.CreateRow(t, liegId, prnr, von, bis, String.Empty, ereignis)
+                            Me.CreateRow(t, liegId, String.Empty, von, bis, ereignis, prnr)
                         End If
 
                         intRowStart += 1

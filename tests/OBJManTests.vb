@@ -268,4 +268,143 @@ Public Class OBJManTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub History_OfAProperty_AddEditDelete()
+        AddProperty("430001", "Amtshaus Süd 3")
+        AddObject("430001", "001", "Hauptgebäude")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HISTORIE (LIEGID, OBJID, IM, BIS, EREIGNIS) VALUES ('430001', '001', '2001', '2002', 'Dachsanierung')")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            Dim listed As List(Of String) = Nothing
+            Dim d = Dialogs.Handle(Sub() ClickCell(obj.dgLIGObj, "colHistorie", RowOf(obj.dgLIGObj, "colLigID", "430001")),
+                                   Later(Sub(f)
+                                             Dim h = DirectCast(f, FObjHistorie).obhObjHistorie
+                                             listed = Ids(h.dgObjHistorie, "colEreignis")
+                                             h.cmdAdd.PerformClick()
+                                             ClickCell(h.dgObjHistorie, "colEdit", RowOf(h.dgObjHistorie, "colEreignis", "Fassade"))
+                                             ClickCell(h.dgObjHistorie, "colDelete", RowOf(h.dgObjHistorie, "colEreignis", "Dachsanierung"))
+                                             f.Close()
+                                         End Sub),
+                                   Later(Sub(f)
+                                             Dim e = DirectCast(f, FEditObjHistorie)
+                                             e.cmbObjID.SelectedValue = "001"
+                                             e.mtbVonJahr.Text = "2010"
+                                             e.tbEreignis.Text = "Fassade"
+                                             e.bSave.PerformClick()
+                                         End Sub),
+                                   Later(Sub(f)
+                                             Dim e = DirectCast(f, FEditObjHistorie)
+                                             Assert.False(e.cmbLiegId.Enabled)
+                                             e.tbEreignis.Text = "Fassade neu"
+                                             e.bSave.PerformClick()
+                                         End Sub),
+                                   AddressOf Yes)
+            Assert.Equal("Objekthistorie 430001 - Amtshaus Süd 3 (Amt)", d.Texts(0))
+            Assert.Equal({"Dachsanierung"}, listed)
+            Dim rows = TestHost.Query("SELECT OBJID, IM, EREIGNIS FROM T_OBJEKT_HISTORIE WHERE LIEGID = '430001'")
+            Assert.Equal(1, rows.Rows.Count)
+            Assert.Equal({"001", "2010", "Fassade neu"}, rows.Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+        End Using
+    End Sub
+
+    ''' <summary>An .xlsx with sheet "Erhebung": header row, then per row columns C, E and AP (empty text: blank cell).</summary>
+    Private Shared Function SurveyFile(ParamArray rows()() As String) As String
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "garlaren-test-erhebung.xlsx")
+        Using wb As New ClosedXML.Excel.XLWorkbook()
+            Dim ws = wb.Worksheets.Add("Erhebung")
+            ws.Cell(1, "C").Value = "Liegenschaft" : ws.Cell(1, "E").Value = "Projekt" : ws.Cell(1, "AP").Value = "Objekte"
+            For i = 0 To rows.Length - 1
+                For c = 0 To 2
+                    If rows(i)(c) <> "" Then ws.Cell(i + 2, {"C", "E", "AP"}(c)).Value = rows(i)(c)
+                Next
+            Next
+            wb.SaveAs(file)
+        End Using
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub HistoryImport_ReadsTheSurveyUpToTheBulkCopy()
+        Dim file = SurveyFile({"430101", "P-7", "001;002"}, {"430101", "P-8", ""})
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            Dim d = Dialogs.Handle(Sub() obj.ObjekthistorieImportierenToolStripMenuItem.PerformClick(),
+                                   Later(Sub(f)
+                                             f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                             f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                                         End Sub), AddressOf Ok)
+            ' SqlBulkCopy needs SQL Server: this step can't run here.
+            Assert.StartsWith("Fehler beim Bulkinsert!", d.Texts(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub HistoryImport_ReportsAMissingFileAndAnEmptyProjectCell()
+        Dim d = Dialogs.Answer(Sub() Call New ObjHistImport(TestHost.Db).Import(IO.Path.Combine(IO.Path.GetTempPath(), "keine-erhebung.xlsx")), DialogResult.OK)
+        Assert.Contains("existiert nicht!", d.Texts(0))
+        Dim file = SurveyFile({"430102", "", "001"})
+        d = Dialogs.Answer(Sub() Call New ObjHistImport(TestHost.Db).Import(file), DialogResult.OK)
+        Assert.StartsWith("Fehler beim Import!", d.Texts(0))
+    End Sub
+
+    <Fact>
+    Public Sub History_OfAnObjectAndOfAll_ButtonOnlyUpToGroupLevel100()
+        AddProperty("430201", "Amtshaus Süd 4")
+        AddObject("430201", "001", "Hauptgebäude")
+        AddObject("430201", "002", "Garage")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HISTORIE (LIEGID, OBJID, IM, EREIGNIS) VALUES ('430201', '001', '2001', 'Umbau'), ('430201', '002', '2003', 'Abbruch')")
+        Dim listed As New List(Of List(Of String))
+        Dim read = Later(Sub(f)
+                             ' Past the search box's delay: its hint text does not filter the list.
+                             Dim opened = Date.Now
+                             While (Date.Now - opened).TotalMilliseconds < 700
+                                 Application.DoEvents()
+                             End While
+                             listed.Add(Ids(DirectCast(f, FObjHistorie).obhObjHistorie.dgObjHistorie, "colEreignis"))
+                             f.Close()
+                         End Sub)
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            SelectProperty(obj, "430201")
+            Dim d = Dialogs.Handle(Sub() ClickCell(obj.dgOBJ, "colHistorieObjekt", RowOf(obj.dgOBJ, "colObjID", "002")), read)
+            Assert.Equal("Objekthistorie 430201-002 - Amtshaus Süd 4 (Amt)", d.Texts(0))
+            Assert.True(obj.bObjHistorie.Visible)
+            Dialogs.Handle(Sub() obj.bObjHistorie.PerformClick(), read)
+        End Using
+        Assert.Equal({"Abbruch"}, listed(0))
+        Assert.Contains("Umbau", listed(1))
+        Assert.Contains("Abbruch", listed(1))
+
+        TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies(OBJMan.ProvidedName) = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, True, 200)
+        Try
+            Using window As New Form()
+                Assert.False(TestHost.ShowPlugIn(Of OBJMan)(window).bObjHistorie.Visible)
+            End Using
+        Finally
+            TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies.Remove(OBJMan.ProvidedName)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HeaderRightClick_Konfiguration_OpensAndClosesThePlanGroupConfiguration()
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            Dim header = obj.panTop.Controls.OfType(Of TORTERIO.PlugInLib.ucHeader)().Single()
+            GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(header, {New MouseEventArgs(MouseButtons.Right, 1, 20, 10, 0)})
+            ' Mono keeps every tool strip in ToolStripManager's list: the menu on screen is the visible one.
+            Dim strips = DirectCast(GetType(ToolStripManager).GetField("toolstrips", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), List(Of WeakReference))
+            Dim menu = strips.Select(Function(w) TryCast(w.Target, ContextMenuStrip)).Last(Function(m) m IsNot Nothing AndAlso m.Visible)
+            Dim item = menu.Items.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Konfiguration")
+            GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu, {New ToolStripItemClickedEventArgs(item)})
+            Application.DoEvents()
+            Dim config = obj.panMain.Controls.OfType(Of ObjektMgmt.ucConfig)().Single()
+            Assert.True(config.Visible)
+            Assert.False(obj.splDatagrids.Visible)
+
+            config.cmdOK.PerformClick()
+            Assert.True(obj.splDatagrids.Visible)
+            Assert.Contains("PlanGroup", TORTERIO.PropertyService.Get(Of String)(OBJMan.DrawingGroupsSetting, ""))
+        End Using
+    End Sub
+
 End Class

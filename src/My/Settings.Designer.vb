@@ -79,6 +79,30 @@ Namespace My
                 Me("FRepLoc") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property PlanRootNode() As String
+            Get
+                Return CType(Me("PlanRootNode"),String)
+            End Get
+            Set
+                Me("PlanRootNode") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property PlannRootDir() As String
+            Get
+                Return CType(Me("PlannRootDir"),String)
+            End Get
+            Set
+                Me("PlannRootDir") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

@@ -69,6 +69,7 @@ Namespace TORTERIO
         Inherits UserControl
         Private WithEvents txtFilter As New TextBox With {.Dock = DockStyle.Fill}
         Private WithEvents tmr As New Timer()
+        Private m_hint As String = ""
         Public Property Datagrid As DataGridView
         Public Property ExcludeColumns As String() = {}
         Public Property FilterLabel As Label
@@ -91,17 +92,24 @@ Namespace TORTERIO
             End Set
         End Property
 
+        ''' <summary>The hint the box shows until it is entered (e.g. "Suchtext hier eingeben..."); it does not filter.</summary>
         Public Property SetFiltertext As String
             Get
-                Return txtFilter.Text
+                Return m_hint
             End Get
             Set(value As String)
+                m_hint = value
                 txtFilter.Text = value
+                tmr.Stop()
             End Set
         End Property
 
         Private Sub txtFilter_TextChanged(sender As Object, e As EventArgs) Handles txtFilter.TextChanged
             tmr.Stop() : tmr.Start()
+        End Sub
+
+        Private Sub txtFilter_Enter(sender As Object, e As EventArgs) Handles txtFilter.Enter
+            If txtFilter.Text = m_hint Then txtFilter.Text = ""
         End Sub
 
         Private Sub tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick
@@ -112,7 +120,7 @@ Namespace TORTERIO
         ''' <summary>Shows only the rows that contain every word of the filter text in one of their visible columns.</summary>
         Public Sub ApplyFilter()
             If Datagrid Is Nothing Then Return
-            Dim words = txtFilter.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
+            Dim words = If(txtFilter.Text = m_hint, "", txtFilter.Text).Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim cm = TryCast(Datagrid.BindingContext?(Datagrid.DataSource, Datagrid.DataMember), CurrencyManager)
             cm?.SuspendBinding()
             Dim shown = 0
