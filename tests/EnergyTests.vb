@@ -104,8 +104,26 @@ Public Class EnergyTests
     End Function
 
     <Fact>
+    Public Sub EditorEnergyLink_OpensTheAreaOrAsksForOne()
+        AddArea(523, "523001")
+        Using window As New Form()
+            Dim editor = OpenEditor(window, "523001")
+            Dim subAreas As Integer
+            Dialogs.Handle(Sub() ClickLink(editor.lnkEn), Later(Sub(f)
+                                                            subAreas = Only(Of EnBereiche)(f).cmbUEnBer.Items.Count
+                                                            f.Close()
+                                                        End Sub))
+            Assert.Equal(2, subAreas)
+            editor.cmbEnBer.SelectedValue = -1
+            Dim d = Dialogs.Answer(Sub() ClickLink(editor.lnkEn), DialogResult.OK)
+            Assert.Equal({"Bitte zuerst einen Energiebereich wählen!"}, d.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ManageEnergyAreas_AddsAndRenames()
-        AddArea(521, "521001")
+        ' The highest area id of these tests, so the id proposed for the new area (highest + 1) is free.
+        AddArea(5290, "521001")
         Dim proposedId As String = Nothing
         Using window As New Form()
             Dim editor = OpenEditor(window, "521001")
@@ -126,7 +144,7 @@ Public Class EnergyTests
             Assert.Equal({"Energiebereiche", "Energiebereich erfolgreich angelegt!", "Achtung, ein Energiebereich mit dieser ID oder Bezeichnung ist bereits vorhanden!"}, d.Texts)
         End Using
         Assert.Equal("Rathaus Energie", TestHost.Scalar("SELECT ENBEREICHBEZ FROM T_ENERGIEBEREICH WHERE ENBEREICHID = @p0", CInt(proposedId)))
-        Assert.Equal("Energie Amtshaus", TestHost.Scalar("SELECT ENBEREICHBEZ FROM T_ENERGIEBEREICH WHERE ENBEREICHID = 521"))
+        Assert.Equal("Energie Amtshaus", TestHost.Scalar("SELECT ENBEREICHBEZ FROM T_ENERGIEBEREICH WHERE ENBEREICHID = 5290"))
     End Sub
 
     <Fact>
@@ -152,6 +170,169 @@ Public Class EnergyTests
         End Using
         Assert.Equal(150D, CDec(TestHost.Scalar("SELECT UENBEREICH_BEH_FLAECHE FROM T_UENERGIEBEREICH WHERE ENBEREICHID = 522 AND UENBEREICHID = 'C'")))
         Assert.Equal("Altbau", TestHost.Scalar("SELECT UENBEREICH_BENENNUNG FROM T_UENERGIEBEREICH WHERE ENBEREICHID = 522 AND UENBEREICHID = 'A'"))
+    End Sub
+
+    ''' <summary>The sheet control on a tab of the view (tab page, panel, sheet).</summary>
+    Private Shared Function Sheet(Of T As Control)(view As GDBView, tab As Integer) As T
+        Return DirectCast(view.tabMain.TabPages(tab).Controls(0).Controls(0), T)
+    End Function
+
+    ''' <summary>Opens the building data sheets of object 001 (OBJMan > energy link > "Öffnen") and works them.</summary>
+    Private Shared Function WithSheets(liegId As String, work As Action(Of GDBView), ParamArray more() As Func(Of Form, DialogResult)) As Dialogs
+        Using window As New Form()
+            Dim obj = ShowObjects(window, liegId)
+            Return Dialogs.Handle(Sub() ClickCell(obj.dgOBJ, "colEditEnBer", 0),
+                                  {Later(Sub(f)
+                                             ClickLink(Only(Of EnBereiche)(f).lnklblOpen)
+                                             f.Close()
+                                         End Sub),
+                                   Later(Sub(f)
+                                             work(Only(Of GDBView)(f))
+                                             f.Close()
+                                         End Sub)}.Concat(more).ToArray())
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Sheets_OpenSaveAndMoveBetweenSubAreas()
+        AddArea(530, "530001")
+        TestHost.Exec("INSERT INTO T_GD_B (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (530, 'A', '1'), (530, 'A', '2')")
+        TestHost.Exec("INSERT INTO T_GD_H (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (530, 'A', '1'), (530, 'B', '1')")
+        Dim seen As New List(Of String)
+        Dim d = WithSheets("530001", Sub(v)
+                                         seen.Add(String.Join(",", {v.lnklblBaukoerper, v.lnklblHeizung, v.lnklblLueftung, v.lnklblStrom, v.lnklblW, v.lnklblWA}.Where(Function(l) l.Visible).Select(Function(l) l.Text)))
+                                         ClickLink(v.lnklblBaukoerper)
+                                         seen.Add(String.Join(",", v.tabMain.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text)))
+                                         Dim gdb = Sheet(Of Uc_GDB)(v, 0)
+                                         gdb.txtAW_Dicke.Text = "30"
+                                         gdb.cmdOK.PerformClick()
+                                         ClickLink(v.lnklblHeizung)
+                                         Dim gdh = Sheet(Of Uc_GDH)(v, 0)
+                                         seen.Add(gdh.txtEBBAbkuerzung.Text)
+                                         gdh.txtKessel_Fabrikat.Text = "Viessmann"
+                                         gdh.txtKessel_Leistung.Text = "viel"
+                                         gdh.cmdOK.PerformClick()
+                                         gdh.txtKessel_Leistung.Text = "120"
+                                         gdh.cmdOK.PerformClick()
+                                         v.cmdNextEn.PerformClick()
+                                         seen.Add(Sheet(Of Uc_GDH)(v, 0).txtEBBAbkuerzung.Text)
+                                     End Sub, AddressOf Ok, AddressOf Ok, AddressOf Ok)
+        Assert.Equal({"Baukörper,Heizung", "BlattNr. 1,BlattNr. 2", "AB", "NB"}, seen)
+        Assert.Equal({"Formular erfolgreich gespeichert", "Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", "Formular erfolgreich gespeichert"}, d.Texts.Skip(2))
+        Assert.Equal(30.0, CDbl(TestHost.Scalar("SELECT WAND_A_DICKE FROM T_GD_B WHERE ENBEREICHID = 530 AND BLATTNR = '1'")))
+        Assert.Equal("Viessmann|120", String.Join("|", TestHost.Query("SELECT KESSEL_FABRIKAT, KESSEL_LEISTUNG FROM T_GD_H WHERE ENBEREICHID = 530 AND UENBEREICHID = 'A'").Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
+    Public Sub Sheets_EveryTypeLoadsAndSaves()
+        AddArea(531, "531001")
+        For Each table In {"T_GD_B", "T_GD_H", "T_GD_L", "T_GD_S", "T_GD_W", "T_GD_WA"}
+            TestHost.Exec("INSERT INTO " & table & " (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (531, 'A', '7')")
+        Next
+        Dim sheets As New List(Of String)
+        Dim d = WithSheets("531001", Sub(v)
+                                         For Each link In {v.lnklblBaukoerper, v.lnklblHeizung, v.lnklblLueftung, v.lnklblStrom, v.lnklblW, v.lnklblWA}
+                                             ClickLink(link)
+                                             Dim uc = Sheet(Of uc_GDBBase)(v, 0)
+                                             sheets.Add(uc.GetType().Name & " " & uc.BlattNr)
+                                             DirectCast(uc.Controls.Find("cmdOK", True).Single(), Button).PerformClick()
+                                         Next
+                                     End Sub, AddressOf Ok, AddressOf Ok, AddressOf Ok, AddressOf Ok, AddressOf Ok, AddressOf Ok)
+        Assert.Equal({"Uc_GDB 7", "Uc_GDH 7", "Uc_GDL 7", "uc_GDS 7", "uc_GDW 7", "uc_GDWA 7"}, sheets)
+        Assert.Equal(Enumerable.Repeat("Formular erfolgreich gespeichert", 6), d.Texts.Skip(2))
+    End Sub
+
+    Private Shared Sub ClickMenu(menu As ToolStrip, item As ToolStripItem)
+        GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu, {New ToolStripItemClickedEventArgs(item)})
+    End Sub
+
+    Private Shared Function Input(value As String) As Func(Of Form, DialogResult)
+        Return Function(f)
+                   DirectCast(f, TORTERIO.BLL.LROOE.FInput).NewValue = value
+                   Return DialogResult.OK
+               End Function
+    End Function
+
+    Private Shared Function Yes(f As Form) As DialogResult
+        Return DialogResult.Yes
+    End Function
+
+    <Fact>
+    Public Sub NewSheet_AddsTheChosenTypeUnderAFreeNumber()
+        AddArea(532, "532001")
+        TestHost.Exec("INSERT INTO T_GD_H (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (532, 'A', '1')")
+        Dim heizung As Boolean
+        Dim d = WithSheets("532001", Sub(v)
+                                         ClickLink(v.lnklblAddPage)
+                                         Dim uc = v.tabMain.TabPages(0).Controls.OfType(Of ucAddGDPage)().Single()
+                                         uc.cmbArt.SelectedItem = "Lüftung"
+                                         uc.cmdOK.PerformClick()
+                                         uc.txtBlattNr.Text = "1"
+                                         uc.cmbArt.SelectedItem = "Heizung"
+                                         uc.cmdOK.PerformClick()
+                                         uc.cmbArt.SelectedItem = "Lüftung"
+                                         uc.cmdOK.PerformClick()
+                                         Assert.True(uc.IsDisposed)
+                                         heizung = v.lnklblLueftung.Visible
+                                     End Sub, AddressOf Ok, AddressOf Ok)
+        Assert.Equal({"Bitte füllen Sie zuerst die BlattNr aus!", "BlattNr ist bereits vorhanden!"}, d.Texts.Skip(2))
+        Assert.True(heizung)
+        Assert.Equal(1L, CLng(TestHost.Scalar("SELECT COUNT(*) FROM T_GD_L WHERE ENBEREICHID = 532 AND UENBEREICHID = 'A' AND BLATTNR = '1'")))
+    End Sub
+
+    <Fact>
+    Public Sub TabMenu_NewRenameMoveCopyPrintDelete()
+        AddArea(533, "533001")
+        TestHost.Exec("INSERT INTO T_GD_L (ENBEREICHID, UENBEREICHID, BLATTNR, ANMERKUNG, BETRD_LUFTANL_VORH) VALUES (533, 'A', '1', 'Dachzentrale', true)")
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "garlaren-test-print-gdb")
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        FormPrinting.FormPrinting.OutputFolder = folder
+        Dim tabs As New List(Of String)
+        Dim d = WithSheets("533001", Sub(v)
+                                         ClickLink(v.lnklblLueftung)
+                                         ClickMenu(v.cmnuTabGDB, v.mnuAddPage)
+                                         v.tabMain.SelectedIndex = 1
+                                         ClickMenu(v.cmnuTabGDB, v.mnuRenamePage)
+                                         ClickMenu(v.cmnuTabGDB, v.mnuRenamePage)
+                                         tabs.Add(String.Join(",", v.tabMain.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text)))
+                                         Dim target = v.mnuUEnChange.DropDownItems.Cast(Of ToolStripItem)().Single(Function(i) i.Text = "Neubau")
+                                         GetType(ToolStripDropDownItem).GetMethod("OnDropDownItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v.mnuUEnChange, {New ToolStripItemClickedEventArgs(target)})
+                                         tabs.Add(String.Join(",", v.tabMain.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text)))
+                                         v.tabMain.SelectedIndex = 0
+                                         ClickMenu(v.cmnuTabGDB, v.mnuCopy2UEnBereich)
+                                         ClickMenu(v.cmnuTabGDB, v.mnuPrintCurrent)
+                                         ClickMenu(v.cmnuTabGDB, v.mnuDeletePage)
+                                         tabs.Add(String.Join(",", v.tabMain.TabPages.Cast(Of TabPage)().Select(Function(p) p.Text)))
+                                     End Sub,
+                               Input("2"), Input("1"), AddressOf Ok, Input("3"), AddressOf Yes,
+                               Later(Sub(f)
+                                         Dim fc = DirectCast(f, FCopy2UEN)
+                                         Dim row = fc.dgEdit.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("colUEnBerID").Value) = "B")
+                                         ClickCell(fc.dgEdit, "colSel", row.Index)
+                                         fc.cmdOK.PerformClick()
+                                     End Sub), AddressOf Yes)
+        Assert.Equal({"BlattNr. 1,BlattNr 3", "BlattNr. 1", ""}, tabs)
+        Assert.Equal("BlattNr ist bereits vorhanden!", d.Texts(4))
+        Dim rows = TestHost.Query("SELECT UENBEREICHID, BLATTNR, ANMERKUNG FROM T_GD_L WHERE ENBEREICHID = 533 ORDER BY UENBEREICHID, BLATTNR")
+        Assert.Equal({"B 1 Dachzentrale", "B 3 "}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join(" ", r.ItemArray)).ToArray())
+        Assert.Single(IO.Directory.GetFiles(folder, "*.png"))
+    End Sub
+
+    <Fact>
+    Public Sub Close_WarnsAboutUnsavedChanges()
+        AddArea(534, "534001")
+        TestHost.Exec("INSERT INTO T_GD_S (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (534, 'A', '1')")
+        Dim stillOpen As Boolean
+        Dim d = WithSheets("534001", Sub(v)
+                                         ClickLink(v.lnklblStrom)
+                                         Dim uc = Sheet(Of uc_GDS)(v, 0)
+                                         uc.Controls.Find("txtSonstiges", True).Single().Text = "Notstrom geplant"
+                                         v.cmdClose.PerformClick()
+                                         stillOpen = v.ParentForm.Visible
+                                         v.cmdClose.PerformClick()
+                                     End Sub, Function(f) DialogResult.Cancel, AddressOf Ok)
+        Assert.True(stillOpen)
+        Assert.Equal(2, d.Texts.Where(Function(t) t.StartsWith("Es wurden Daten in den Datenblättern geändert")).Count())
     End Sub
 
 End Class
