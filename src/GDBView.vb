@@ -661,9 +661,9 @@ Public Class GDBView
                             Title = "Gebäudedaten Lüftung"
                         Case "uc_GDS"
                             Title = "Gebäudedaten Strom"
-                        Case "us_GDW"
-                            Title = "Gebäudedaten Wasser"
                         Case "uc_GDWA"
+                            Title = "Gebäudedaten Wasser"
+                        Case "uc_GDW"
                             Title = "Gebäudedaten Warmwasser"
                     End Select
                     ' {0} is replaced by the page number.

@@ -263,7 +263,7 @@ Namespace FormPrinting
 
     ''' <summary>
     ''' Prints the image of a control on a print document, one control a page, with an optional page number.
-    ''' Without an installed printer the page is written as a PNG file into OutputFolder.
+    ''' Without an installed printer the page (also one to preview) is written as a PNG file into OutputFolder.
     ''' </summary>
     Public Class FormPrinting
         Public Shared Property OutputFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "GarlaRen-Druck")
@@ -301,16 +301,17 @@ Namespace FormPrinting
                 Dim handler As PrintPageEventHandler = Sub(s, e) e.Graphics.DrawImage(bmp, e.MarginBounds.Location)
                 AddHandler doc.PrintPage, handler
                 Try
-                    If PrintPreview Then
-                        Using dlg As New PrintPreviewDialog With {.Document = doc}
-                            dlg.ShowDialog()
-                        End Using
-                    ElseIf PrinterSettings.InstalledPrinters.Count > 0 Then
-                        doc.Print()
-                    Else
+                    ' A preview needs a printer too (Mono's asks for one on every paint).
+                    If PrinterSettings.InstalledPrinters.Count = 0 Then
                         IO.Directory.CreateDirectory(OutputFolder)
                         LastOutputFile = IO.Path.Combine(OutputFolder, String.Format("Seite{0:000}.png", s_pageNumber))
                         bmp.Save(LastOutputFile, Imaging.ImageFormat.Png)
+                    ElseIf PrintPreview Then
+                        Using dlg As New PrintPreviewDialog With {.Document = doc}
+                            dlg.ShowDialog()
+                        End Using
+                    Else
+                        doc.Print()
                     End If
                 Finally
                     RemoveHandler doc.PrintPage, handler
