@@ -25,6 +25,8 @@ Public Class EnergyTests
     ''' <summary>A left click on the content of a grid cell.</summary>
     Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
         Dim cell = grid.Rows(row).Cells(column)
+        grid.CurrentCell = cell
+        Application.DoEvents()
         Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
         Dim c = cell.ContentBounds
         Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + c.X + Math.Max(1, c.Width \ 2), r.Y + c.Y + Math.Max(1, c.Height \ 2), 0)

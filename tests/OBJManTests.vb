@@ -29,6 +29,8 @@ Public Class OBJManTests
     ''' <summary>A left click on the content of a grid cell (link, image or check box).</summary>
     Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
         Dim cell = grid.Rows(row).Cells(column)
+        grid.CurrentCell = cell
+        Application.DoEvents()
         Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
         Dim c = cell.ContentBounds
         Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + c.X + Math.Max(1, c.Width \ 2), r.Y + c.Y + Math.Max(1, c.Height \ 2), 0)
@@ -73,6 +75,14 @@ Public Class OBJManTests
             obj.cmbLiegID.Text = "35000*"
             obj.cmdRefreshFilter.PerformClick()
             Assert.Equal({"350001", "350002"}, Ids(obj.dgLIGObj, "colLigID").OrderBy(Function(x) x).ToArray())
+
+            obj.cmbLiegID.Text = "359999"
+            obj.cmdRefreshFilter.PerformClick()
+            Assert.Empty(Ids(obj.dgLIGObj, "colLigID"))
+            Assert.False(obj.cmsAddObj.Enabled)
+
+            obj.chkFilter.Checked = False
+            Assert.Contains("350003", Ids(obj.dgLIGObj, "colLigID"))
         End Using
     End Sub
 
@@ -104,6 +114,9 @@ Public Class OBJManTests
             Dim editor = obj.panMain.Controls.OfType(Of ObjektEdit)().Single()
             Assert.True(editor.Visible)
             Assert.False(obj.splDatagrids.Visible)
+            editor.cmdCancel.PerformClick()
+            Assert.True(editor.IsDisposed)
+            Assert.True(obj.splDatagrids.Visible)
         End Using
     End Sub
 
@@ -127,6 +140,45 @@ Public Class OBJManTests
     End Sub
 
     <Fact>
+    Public Sub AddObject_RefusesAnEmptyNameOrATakenId()
+        AddProperty("380002", "Amtshaus West 2")
+        AddObject("380002", "001", "Hauptgebäude")
+        Using f As New FAddObj(TestHost.Db, "380002", "Amtshaus West 2")
+            f.Show()
+            f.tbBezeichnung.Text = ""
+            Dim d = Dialogs.Answer(Sub() f.cmdAnlegen.PerformClick(), DialogResult.OK)
+            Assert.StartsWith("Objekt-ID muß numerisch (Länge 3)", d.Texts(0))
+            f.tbBezeichnung.Text = "Garage"
+            f.tbObjID.Text = "001"
+            d = Dialogs.Answer(Sub() f.cmdAnlegen.PerformClick(), DialogResult.OK)
+            Assert.StartsWith("Objekt-ID bereits vorhanden.", d.Texts(0))
+        End Using
+        Assert.Equal(1L, CLng(TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT WHERE LIEGID = '380002'")))
+    End Sub
+
+    <Fact>
+    Public Sub WithoutWriteRight_ObjectsCanNeitherBeAddedNorDeleted_UnreadableOnesHidden()
+        AddProperty("390002", "Amtshaus Mitte 2")
+        AddObject("390002", "001", "Hauptgebäude")
+        AddObject("390002", "002", "Tresor")
+        Dim policies = TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies
+        policies(OBJMan.ProvidedName) = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 200)
+        policies(OBJMan.ProvidedName & "|390002-002") = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(False, False, 200)
+        Try
+            Using window As New Form()
+                Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+                SelectProperty(obj, "390002")
+                Assert.Equal({"001"}, Ids(obj.dgOBJ, "colObjID"))
+                Assert.False(obj.dgOBJ.Columns("colDelete").Visible)
+                Assert.False(obj.cmsAddObj.Enabled)
+            End Using
+        Finally
+            policies.Remove(OBJMan.ProvidedName)
+            policies.Remove(OBJMan.ProvidedName & "|390002-002")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeleteIcon_RemovesTheObjectAndItsRows()
         AddProperty("390001", "Amtshaus Mitte")
         AddObject("390001", "001", "Hauptgebäude")
@@ -138,6 +190,8 @@ Public Class OBJManTests
         Using window As New Form()
             Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
             SelectProperty(obj, "390001")
+            Dialogs.Answer(Sub() ClickCell(obj.dgOBJ, "colDelete", RowOf(obj.dgOBJ, "colObjID", "002")), DialogResult.No)
+            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID"))
             Dim d = Dialogs.Answer(Sub() ClickCell(obj.dgOBJ, "colDelete", RowOf(obj.dgOBJ, "colObjID", "002")), DialogResult.Yes, DialogResult.OK)
             Assert.Equal("Das Löschen der Objektdaten war erfolgreich", d.Texts(1))
             Assert.Equal({"001"}, Ids(obj.dgOBJ, "colObjID"))
