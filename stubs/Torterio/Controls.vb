@@ -107,9 +107,24 @@ Namespace TORTERIO
     End Class
 
     ''' <summary>The link column. Mono's link-column setters change the cell template, then walk the rows of the
-    ''' column's grid, which a column in no grid lacks: the designer code of some forms sets up columns it never adds.</summary>
+    ''' column's grid, which a column in no grid lacks: the designer code of some forms sets up columns it never adds.
+    ''' Its cells show the column's Text when UseColumnTextForLinkValue is set.</summary>
     Public Class TORTERIO_LinkColumn
         Inherits DataGridViewLinkColumn
+
+        Public Sub New()
+            CellTemplate = New LinkCell()
+        End Sub
+
+        ''' <summary>Keeps UseColumnTextForLinkValue on the copies made for new rows (Mono's link cell drops it).</summary>
+        Private Class LinkCell
+            Inherits DataGridViewLinkCell
+            Public Overrides Function Clone() As Object
+                Dim c = DirectCast(MyBase.Clone(), DataGridViewLinkCell)
+                c.UseColumnTextForLinkValue = UseColumnTextForLinkValue
+                Return c
+            End Function
+        End Class
 
         Private Sub Apply(setter As Action)
             Try
@@ -374,6 +389,19 @@ Namespace TORTERIO.ADGV
             Return Nothing
         End Function
 
+        ''' <summary>Check box columns get cells that format an empty (DBNull) value as False, as .NET's do.</summary>
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            If e.Column.CellTemplate IsNot Nothing AndAlso e.Column.CellTemplate.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New CheckBoxCell()
+            MyBase.OnColumnAdded(e)
+        End Sub
+
+        Private Class CheckBoxCell
+            Inherits DataGridViewCheckBoxCell
+            Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
+                Return MyBase.GetFormattedValue(If(IsDBNull(value), Nothing, value), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+            End Function
+        End Class
+
         ''' <summary>Binds the table and applies the current filter and sort to it.</summary>
         Public Sub Fill(table As DataTable)
             DataSource = table
@@ -422,7 +450,7 @@ Namespace FormPrinting
 
     ''' <summary>
     ''' Prints the image of a control on a print document, one control a page, with an optional page number.
-    ''' Without an installed printer the page is written as a PNG file into OutputFolder.
+    ''' Without an installed printer the page (also one to preview) is written as a PNG file into OutputFolder.
     ''' </summary>
     Public Class FormPrinting
         Public Shared Property OutputFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "GarlaRen-Druck")
@@ -451,7 +479,7 @@ Namespace FormPrinting
                 Using g = Graphics.FromImage(bmp)
                     g.Clear(Color.White)
                 End Using
-                m_control.DrawToBitmap(bmp, New Rectangle(0, 0, size.Width, size.Height))
+                Draw(m_control, bmp, New Rectangle(0, 0, size.Width, size.Height))
                 If PageNumbering Then
                     Using g = Graphics.FromImage(bmp)
                         g.DrawString(String.Format(PageNumberingFormat, s_pageNumber), SystemFonts.DefaultFont, Brushes.Black, 0, size.Height + 5)
@@ -460,21 +488,31 @@ Namespace FormPrinting
                 Dim handler As PrintPageEventHandler = Sub(s, e) e.Graphics.DrawImage(bmp, e.MarginBounds.Location)
                 AddHandler doc.PrintPage, handler
                 Try
-                    If PrintPreview Then
-                        Using dlg As New PrintPreviewDialog With {.Document = doc}
-                            dlg.ShowDialog()
-                        End Using
-                    ElseIf PrinterSettings.InstalledPrinters.Count > 0 Then
-                        doc.Print()
-                    Else
+                    ' A preview needs a printer too (Mono's asks for one on every paint).
+                    If PrinterSettings.InstalledPrinters.Count = 0 Then
                         IO.Directory.CreateDirectory(OutputFolder)
                         LastOutputFile = IO.Path.Combine(OutputFolder, String.Format("Seite{0:000}.png", s_pageNumber))
                         bmp.Save(LastOutputFile, Imaging.ImageFormat.Png)
+                    ElseIf PrintPreview Then
+                        Using dlg As New PrintPreviewDialog With {.Document = doc}
+                            dlg.ShowDialog()
+                        End Using
+                    Else
+                        doc.Print()
                     End If
                 Finally
                     RemoveHandler doc.PrintPage, handler
                 End Try
             End Using
+        End Sub
+
+        ''' <summary>Draws the control and over it its visible children (Mono's DrawToBitmap draws the control alone).</summary>
+        Private Shared Sub Draw(ctl As Control, bmp As Bitmap, bounds As Rectangle)
+            ctl.DrawToBitmap(bmp, bounds)
+            For i = ctl.Controls.Count - 1 To 0 Step -1
+                Dim c = ctl.Controls(i)
+                If c.Visible Then Draw(c, bmp, New Rectangle(bounds.X + c.Left, bounds.Y + c.Top, c.Width, c.Height))
+            Next
         End Sub
     End Class
 
