@@ -40,10 +40,18 @@ Public Class OBJManTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Runs an action on a dialog after it has shown (so its own message boxes are answered in turn).</summary>
+    ''' <summary>Works the dialog once it runs, again on each tick until it has closed (Mono's file dialog may miss an early click).</summary>
     Private Shared Function Later(action As Action(Of Form)) As Func(Of Form, DialogResult)
         Return Function(f)
-                   f.BeginInvoke(Sub() action(f))
+                   Dim t As New Timer With {.Interval = 200}
+                   AddHandler t.Tick, Sub()
+                                          If f.IsDisposed OrElse Not f.Visible Then
+                                              t.Dispose()
+                                          Else
+                                              action(f)
+                                          End If
+                                      End Sub
+                   t.Start()
                    Return DialogResult.None
                End Function
     End Function

@@ -15,6 +15,8 @@ Public NotInheritable Class TestHost
             SyncLock s_lock
                 If s_session Is Nothing Then
                     TORTERIO.LogHandler.ShowMessages = False
+                    ' Mono's file dialogs open on the desktop folder and stop with a message while it is missing.
+                    Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
                     TORTERIO.PropertyService.FilePath = Path.Combine(Path.GetTempPath(), "garlaren-test-properties.xml")
                     File.Delete(TORTERIO.PropertyService.FilePath)
                     Dim cs = SqlServerStandIn.DatabaseSetup.ConnectionStringFor(If(Environment.GetEnvironmentVariable("GARLAREN_TEST_DB"), "garlaren_test"))
