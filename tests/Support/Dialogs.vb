@@ -5,6 +5,8 @@ Imports System.Reflection
 ''' appear, as a user would; collects their texts.
 ''' </summary>
 Public NotInheritable Class Dialogs
+    ''' <summary>The answering runs, innermost last: only the innermost one answers.</summary>
+    Private Shared ReadOnly s_active As New List(Of Dialogs)
     ''' <summary>Texts of the dialogs answered (a message box's message, else the form's title).</summary>
     Public ReadOnly Property Texts As New List(Of String)
     Private ReadOnly m_handlers As Queue(Of Func(Of Form, DialogResult))
@@ -25,22 +27,36 @@ Public NotInheritable Class Dialogs
     ''' <summary>Runs the action; each modal dialog it opens goes to the next handler, which works the form and returns the result to close it with (None: the handler closed it itself).</summary>
     Public Shared Function Handle(action As Action, ParamArray handlers() As Func(Of Form, DialogResult)) As Dialogs
         Dim d As New Dialogs(handlers)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, AddressOf d.Tick
-            t.Start()
-            action()
-            t.Stop()
-        End Using
+        s_active.Add(d)
+        Try
+            Using t As New Timer With {.Interval = 50}
+                AddHandler t.Tick, AddressOf d.Tick
+                t.Start()
+                action()
+                t.Stop()
+            End Using
+        Finally
+            s_active.Remove(d)
+        End Try
         Return d
     End Function
 
     Private Sub Tick(sender As Object, e As EventArgs)
+        If s_active.LastOrDefault() IsNot Me Then Return
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
             If m_seen.Contains(f) OrElse Not f.Modal OrElse Not f.Visible Then Continue For
             m_seen.Add(f)
             Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
-            Dim result = If(m_handlers.Count > 0, m_handlers.Dequeue()(f), DialogResult.Cancel)
+            Dim result As DialogResult
+            ' Mono does not tick a timer again while its tick runs: a dialog the handler opens in turn is
+            ' answered by a second timer meanwhile.
+            Using nested As New Timer With {.Interval = 50}
+                AddHandler nested.Tick, AddressOf Tick
+                nested.Start()
+                result = If(m_handlers.Count > 0, m_handlers.Dequeue()(f), DialogResult.Cancel)
+                nested.Stop()
+            End Using
             If result <> DialogResult.None Then f.DialogResult = result
         Next
     End Sub
