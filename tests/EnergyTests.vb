@@ -22,24 +22,6 @@ Public Class EnergyTests
         Return obj
     End Function
 
-    ''' <summary>A left click on the content of a grid cell.</summary>
-    Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
-        Dim cell = grid.Rows(row).Cells(column)
-        grid.CurrentCell = cell
-        Application.DoEvents()
-        Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
-        Dim c = cell.ContentBounds
-        Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + c.X + Math.Max(1, c.Width \ 2), r.Y + c.Y + Math.Max(1, c.Height \ 2), 0)
-        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick", "OnClick"}
-            GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {If(name = "OnClick", EventArgs.Empty, args)})
-        Next
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub ClickLink(link As LinkLabel)
-        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
-    End Sub
-
     ''' <summary>Runs an action on a dialog after it has shown (so its own dialogs are answered in turn).</summary>
     Private Shared Function Later(action As Action(Of Form)) As Func(Of Form, DialogResult)
         Return Function(f)

@@ -16,27 +16,9 @@ Public Class OBJManTests
         Return grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(column).Value)).ToList()
     End Function
 
-    Private Shared Function RowOf(grid As DataGridView, column As String, value As String) As Integer
-        Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = value).Index
-    End Function
-
     ''' <summary>Selects the property row as a click would (the object grid follows).</summary>
     Private Shared Sub SelectProperty(obj As OBJMan, liegId As String)
         obj.dgLIGObj.CurrentCell = obj.dgLIGObj.Rows(RowOf(obj.dgLIGObj, "colLigID", liegId)).Cells("colLigID")
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>A left click on the content of a grid cell (link, image or check box).</summary>
-    Private Shared Sub ClickCell(grid As DataGridView, column As String, row As Integer)
-        Dim cell = grid.Rows(row).Cells(column)
-        grid.CurrentCell = cell
-        Application.DoEvents()
-        Dim r = grid.GetCellDisplayRectangle(cell.ColumnIndex, row, False)
-        Dim c = cell.ContentBounds
-        Dim args As New MouseEventArgs(MouseButtons.Left, 1, r.X + c.X + Math.Max(1, c.Width \ 2), r.Y + c.Y + Math.Max(1, c.Height \ 2), 0)
-        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick", "OnClick"}
-            GetType(Control).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {If(name = "OnClick", EventArgs.Empty, args)})
-        Next
         Application.DoEvents()
     End Sub
 
