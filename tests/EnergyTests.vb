@@ -22,14 +22,6 @@ Public Class EnergyTests
         Return obj
     End Function
 
-    ''' <summary>Runs an action on a dialog after it has shown (so its own dialogs are answered in turn).</summary>
-    Private Shared Function Later(action As Action(Of Form)) As Func(Of Form, DialogResult)
-        Return Function(f)
-                   f.BeginInvoke(Sub() action(f))
-                   Return DialogResult.None
-               End Function
-    End Function
-
     Private Shared Function Ok(f As Form) As DialogResult
         Return DialogResult.OK
     End Function

@@ -23,7 +23,7 @@ Public Class OBJManTests
     End Sub
 
     ''' <summary>Works the dialog once it runs, again on each tick until it has closed (Mono's file dialog may miss an early click).</summary>
-    Private Shared Function Later(action As Action(Of Form)) As Func(Of Form, DialogResult)
+    Private Shared Function UntilClosed(action As Action(Of Form)) As Func(Of Form, DialogResult)
         Return Function(f)
                    Dim t As New Timer With {.Interval = 200}
                    AddHandler t.Tick, Sub()
@@ -373,7 +373,7 @@ Public Class OBJManTests
         Using window As New Form()
             Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
             Dim d = Dialogs.Handle(Sub() obj.ObjekthistorieImportierenToolStripMenuItem.PerformClick(),
-                                   Later(Sub(f)
+                                   UntilClosed(Sub(f)
                                              f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                                              f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                                          End Sub), AddressOf Ok)

@@ -58,14 +58,6 @@ Public Class ObjektEditTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Works a dialog after the answering tick is over, so the message boxes it opens are answered too; the work closes the dialog.</summary>
-    Private Shared Function Later(work As Action(Of Form)) As Func(Of Form, DialogResult)
-        Return Function(f)
-                   f.BeginInvoke(New Action(Sub() work(f)))
-                   Return DialogResult.None
-               End Function
-    End Function
-
     <Fact>
     Public Sub Save_WritesObjectHuellflaechenNebenadressenAndOffersAufgelassenForProperty()
         AddObject("300044", "001", "Hauptgebäude")

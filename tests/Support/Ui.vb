@@ -22,6 +22,14 @@ Public Module Ui
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
     End Sub
 
+    ''' <summary>Works a dialog from its own message loop, after the answering tick; the work closes the dialog.</summary>
+    Public Function Later(work As Action(Of Form)) As Func(Of Form, DialogResult)
+        Return Function(f)
+                   f.BeginInvoke(New Action(Sub() work(f)))
+                   Return DialogResult.None
+               End Function
+    End Function
+
     ''' <summary>The index of the row whose cell in the column shows the value.</summary>
     Public Function RowOf(grid As DataGridView, column As String, value As String) As Integer
         Return grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(column).Value) = value).Index
