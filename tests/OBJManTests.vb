@@ -368,7 +368,7 @@ Public Class OBJManTests
     End Function
 
     <Fact>
-    Public Sub HistoryImport_ReadsTheSurveyUpToTheBulkCopy()
+    Public Sub HistoryImport_WritesARowForEachObjectOfTheSurvey()
         Dim file = SurveyFile({"430101", "P-7", "001;002"}, {"430101", "P-8", ""})
         Using window As New Form()
             Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
@@ -377,9 +377,10 @@ Public Class OBJManTests
                                              f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                                              f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                                          End Sub), AddressOf Ok)
-            ' SqlBulkCopy needs SQL Server: this step can't run here.
-            Assert.StartsWith("Fehler beim Bulkinsert!", d.Texts(1))
+            Assert.Single(d.Texts)
         End Using
+        Dim rows = TestHost.Query("SELECT LIEGID, OBJID, PROJEKTNUMMER FROM T_OBJEKT_HISTORIE WHERE LIEGID = '430101' ORDER BY PROJEKTNUMMER, OBJID")
+        Assert.Equal({"430101|001|P-7", "430101|002|P-7", "430101||P-8"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 
     <Fact>

@@ -17,7 +17,7 @@ Namespace TORTERIO.XMLStructure
 
         Public Sub New(name As String, connectionString As String)
             Me.Name = name
-            m_conn = New StandInConnection(connectionString)
+            m_conn = New SqlClient.SqlConnection(connectionString)
         End Sub
 
         Public ReadOnly Property Name As String
