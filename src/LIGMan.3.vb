@@ -389,7 +389,7 @@ Partial Public Class LIGMan
                 m_Config.Dock = DockStyle.Fill
                 m_Config.Visible = True
         End Select
-        m_LastActivePanel = Name
+        m_LastActivePanel = Name.ToLower
 
         Me.ResumeLayout(True)
     End Sub

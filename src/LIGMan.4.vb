@@ -53,6 +53,7 @@ Partial Public Class LIGMan
 	End Sub
 
 	Private Sub mnuConfig_Click(sender As Object, e As EventArgs) Handles mnuConfig.Click
+		ReadPlanGroups()
 		m_Config = New ucConfig(m_PlanGroups)
 		AddHandler m_Config.ConfigFinalized, AddressOf ConfigFinalized
 		SelectActivePanel("config")

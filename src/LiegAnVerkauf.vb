@@ -249,9 +249,11 @@ Public Class LiegAnVerkauf
                                 ' exception.
                                 m_Cancled = False
 
-                                ' After the first insert the mode switches to Edit, so the next
-                                ' save issues the UPDATE.
+                                ' After the first insert the mode switches to Edit and keeps the new
+                                ' row's AVID, so the next save issues the UPDATE of that row.
                                 If m_LiegMode = ModeEnum.Add Then
+                                    tCmd.CommandText = "SELECT max(AVID) FROM T_LIEG_AN_VERKAUF WHERE LID=@lid"
+                                    m_AVID = CInt(tCmd.ExecuteScalar)
                                     m_LiegMode = ModeEnum.Edit
                                     MsgBox("Anlegen des Liegenschafts An-Verkauf erfolgreich!", MsgBoxStyle.Information, "Liegenschafts An-Verkauf...")
                                     Me.cmdFinalizeAnVer.Visible = True

@@ -244,7 +244,7 @@ Partial Public Class OBJMan
 
     End Sub
 
-    Private Sub cmdVerwaltung_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles cmdVerwaltung.Click
+    Private Sub cmdVerwaltung_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdVerwaltung.Click
         cmsVerwaltung.Show(DirectCast(sender, Control), 10, 10)
     End Sub
 

@@ -73,6 +73,7 @@ Inherits AbstractPlugInUC
     End Sub
     Private Sub ConfigContext(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
         If e.ClickedItem.Text = "Konfiguration" Then
+            ReadPlanGroups()
             m_ConfigEdit = New ObjektMgmt.ucConfig(m_Plangroups)
 
             AddHandler m_ConfigEdit.ConfigFinalized, AddressOf ConfigFinalized

@@ -242,6 +242,21 @@ Partial Public Class ObjektEdit
                     End If
                 Next
 
+                ' Documents not recorded in RKVView: the ixDOC rows with RKV 'LIEG' for the property's ID,
+                ' opened in FDocixfms.
+                Dim iRkvId As Integer = CInt(m_dataSource.GetValue("SELECT ID FROM T_LIEGENSCHAFT WHERE LIEGID=@liegid", m_dataSource.GetNewParameter("liegid", m_LiegId)))
+                Dim xdt As DataTable = m_dataSource.RunQuery("SELECT Count(RKVID) AS CNTRKV FROM ixDOC GROUP BY RKVID,RKV HAVING RKV='LIEG' AND RKVID=@rkvid", m_dataSource.GetNewParameter("rkvid", CStr(iRkvId)))
+                If xdt.Rows.Count > 0 Then
+                    If lstDocs.Items.ContainsKey("ixfms") = False Then
+                        Dim x As ListViewItem = lstDocs.Items.Add("ixfms", "Sonstige (ixFMS)", "")
+                        x.SubItems.Add(xdt.Rows(0)(0))
+                        x.Group = lstDocs.Groups.Add("grpixfms", "Sonstige (ixFMS)")
+                        x.Tag = iRkvId
+                    Else
+                        lstDocs.Items("ixfms").SubItems(1).Text = CStr(xdt.Rows(0)(0))
+                    End If
+                End If
+
                 If cb_dok_ausblenden.Checked = True Then
                     Dim lvgremove As New List(Of ListViewGroup)
                     Dim lvremove As New List(Of ListViewItem)

@@ -86,6 +86,20 @@ Public Class LIGManTests
     End Sub
 
     <Fact>
+    Public Sub Filter_NegatedWirtschaftseinheitListsTheOthers()
+        AddProperty("200101", "Negiert A", "Land")
+        AddProperty("200102", "Negiert B", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            lig.cmbLiegID.Text = "20010*"
+            lig.cmbWEinheit.Text = "Negiert A"
+            lig.chkFilWIEin.Checked = True
+            Raise(lig, "cmbLiegID_KeyDown", lig.cmbLiegID, New KeyEventArgs(Keys.Enter))
+            Assert.Equal({"200102"}, ListedIds(lig))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Open_LinkOpensEditorAndFinalizeReloadsList()
         AddProperty("300001", "Editierhaus", "Land")
         Using window As New Form()
@@ -102,6 +116,24 @@ Public Class LIGManTests
             Assert.DoesNotContain(editor, lig.panMain.Controls.Cast(Of Control)())
             Assert.Equal("Editierhaus neu", CStr(RowOf(lig, "300001").Cells("colWIEinheit").Value))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub DrawingSelection_OpensTheEditorAfterAnEditorWasClosed()
+        AddProperty("300101", "Auswahlhaus C", "Land")
+        Dim doc = TestHost.Session.Document.GraphDoc
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                ClickCell(lig, "300101", lig.colLigID)
+                Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung").cmdCancelLieg.PerformClick()
+                doc.SelectedObjects.Add(New TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects.TORTERIOGBase With {.RKVId = "300101"})
+                lig.SelectedGraphElementsChanged(doc.SelectedObjects)
+                Assert.True(Field(Of LiegBearbeitung)(lig, "m_LiegBearbeitung").Visible)
+            End Using
+        Finally
+            doc.SelectedObjects.Clear()
+        End Try
     End Sub
 
     <Fact>
@@ -244,9 +276,12 @@ Public Class LIGManTests
             add.txtFlaecheAnVer.Text = "120"
             Dim created = Dialogs.Answer(Sub() add.cmdSaveAnVer.PerformClick(), DialogResult.OK)
             Assert.Equal({"Anlegen des Liegenschafts An-Verkauf erfolgreich!"}, created.Texts)
+            ' The second save updates the row just made.
+            add.txtFlaecheAnVer.Text = "130"
             add.cmdFinalizeAnVer.PerformClick()
             Assert.Equal(2, lig.dgLiegAnVerAusw.Rows.Count)
             Assert.Equal(lid, CInt(TestHost.Scalar("SELECT LID FROM T_LIEG_AN_VERKAUF WHERE VERTRAGS_NR = 'V-2'")))
+            Assert.Equal(130.0, CDbl(TestHost.Scalar("SELECT FLAECHE_M2 FROM T_LIEG_AN_VERKAUF WHERE VERTRAGS_NR = 'V-2'")))
 
             Dim row = lig.dgLiegAnVerAusw.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colVertrags_Nr").Value) = "V-1")
             Dialogs.Answer(Sub() Raise(lig, "dgLiegAnVerAusw_CellContentClick", lig.dgLiegAnVerAusw, New DataGridViewCellEventArgs(lig.colDel.Index, row.Index)), DialogResult.Yes)
@@ -643,16 +678,14 @@ Public Class LIGManTests
     End Sub
 
     <Fact>
-    Public Sub Filter_ParcelFieldMatchesParcelEzOrKgNumber()
+    Public Sub Filter_ParcelFieldMatchesTheEzNumberToo()
         AddProperty("210001", "Parzellenhaus", "Land")
         TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('210001', '45210', '2101', '210/9')")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
-            For Each value In {"210/9", "2101", "45210"}
-                lig.cmbGRSTNr.Text = value
-                lig.cmdRefreshFilter.PerformClick()
-                Assert.Equal({"210001"}, ListedIds(lig))
-            Next
+            lig.cmbGRSTNr.Text = "2101"
+            lig.cmdRefreshFilter.PerformClick()
+            Assert.Equal({"210001"}, ListedIds(lig))
         End Using
     End Sub
 

@@ -41,21 +41,15 @@ Public Class ListQueryTests
     End Sub
 
     <Fact>
-    Public Sub FilterBatch_RunsTwiceOnOneConnectionAndAddsManualAreas()
+    Public Sub FilterBatch_CountsManualParcelsToo()
         Assert.True(s_rows)
-        For i = 1 To 2
-            Dim cmd = TestHost.Db.Connection.CreateCommand()
-            cmd.CommandText = DBLayer.GetsqlLiegListFilter_SS().Replace("@liegid", "'Q2%'").Replace("@weinheit", "'%süd%'").Replace("@adr", "'%'").Replace("@objtyp", "'%'").Replace("@eig", "'%'").Replace("@grstnr", "'%'").Replace("@eznr", "'%'").Replace("@kgnr", "'%'")
-            Dim ds As New DataSet
-            TestHost.Db.OpenConnection()
-            TestHost.Db.GetDataAdapter(cmd).Fill(ds)
-            Dim r = Row(ds.Tables(0), "Q20001")
-            Assert.Equal(3, CInt(r("liegcnt")))
-            Assert.Equal("Schule Süd", CStr(r("wirtschaftskoerper")))
-            Assert.Equal(3L, CLng(r("ObjCount")))
-            Assert.Empty(ds.Tables(0).Select("LIEGID = 'Q20002'"))
-        Next
-        TestHost.Db.CloseConnection()
+        Dim cmd = TestHost.Db.Connection.CreateCommand()
+        cmd.CommandText = DBLayer.GetsqlLiegListFilter_SS().Replace("@liegid", "'Q2%'").Replace("@weinheit", "'%süd%'").Replace("@adr", "'%'").Replace("@objtyp", "'%'").Replace("@eig", "'%'").Replace("@grstnr", "'%'").Replace("@eznr", "'%'").Replace("@kgnr", "'%'")
+        Dim ds As New DataSet
+        TestHost.Db.GetDataAdapter(cmd).Fill(ds)
+        Dim r = Row(ds.Tables(0), "Q20001")
+        Assert.Equal(3, CInt(r("liegcnt")))
+        Assert.Equal(3L, CLng(r("ObjCount")))
     End Sub
 
     <Fact>

@@ -327,16 +327,14 @@ Public Class ObjektEditTests
         TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (148, 'Verträge', 1)")
         TestHost.Exec("INSERT INTO T_DOC_WORDTOCAT (CategoryId, WID, Word, Sortierung) VALUES (148, 1, 'Miete', 1)")
         TestHost.Exec("INSERT INTO ixconfig (name, value) VALUES ('PATH_ixDMS', 'dms')")
-        TestHost.Exec("INSERT INTO ixDoc (RKV, RKVID, Name, Label, Categories, Words, Path, Ext) VALUES ('LIEG', '148', 'vertrag', 'Mietvertrag', '', '', 'alt', 'pdf')")
-        Dim docId = TestHost.Scalar("SELECT ID FROM ixDoc WHERE RKVID = '148'")
+        Dim propertyId = CStr(TestHost.Scalar("SELECT ID FROM T_LIEGENSCHAFT WHERE LIEGID = '300148'"))
+        TestHost.Exec("INSERT INTO ixDoc (RKV, RKVID, Name, Label, Categories, Words, Path, Ext) VALUES ('LIEG', @p0, 'vertrag', 'Mietvertrag', '', '', 'alt', 'pdf')", propertyId)
+        Dim docId = TestHost.Scalar("SELECT ID FROM ixDoc WHERE RKV = 'LIEG' AND RKVID = @p0", propertyId)
         Using window As New Form()
             Dim ed = OpenEditor(window, "300148", "001")
-            ' Nothing in the editor makes the group "grpixfms"; the item is put there as that branch expects.
             Dim docs = C(Of ListView)(ed, "lstDocs")
-            Dim item = docs.Items.Add("ixfms", "ixFMS", "")
-            item.Tag = 148
-            item.Group = docs.Groups.Add("grpixfms", "ixFMS")
-            item.Selected = True
+            Assert.Equal("1", docs.Items("ixfms").SubItems(1).Text)
+            docs.Items("ixfms").Selected = True
             Dim emptyDesc As String = Nothing
             Dim d = Dialogs.Handle(Sub() Run(ed, "lstDocs_DoubleClick", docs, EventArgs.Empty),
                                    Later(Sub(f)

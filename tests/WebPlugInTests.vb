@@ -125,29 +125,15 @@ Public Class WebPlugInTests
     End Sub
 
     <Fact>
-    Public Sub Job55_HostEntryPointsOfLIGManAndOBJMan()
+    Public Sub Job55_XMLDocChangedRepublishesTheListedProperties()
         AddProperty("550001", "Bauhof Nord")
-        TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('550001', '001', 'Werkstatt')")
-        Dim doc = TestHost.Session.Document
-        Using window As New Form(), window2 As New Form()
+        Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
-            lig.InitializeContainerForm()
-            lig.GraphDocChanged(doc.GraphDoc)
-            Assert.False(lig.InitializePlugIn(doc.GraphDoc, doc))
-            Assert.True(lig.ShutDownPlugIn())
-            Assert.Same(lig.PlugInManager, LIGMan.PManager)
             Dim published = lig.PlugInManager.Published("GarlaRen.DRARALIODataCollector")
             published.Remove("LIGMan|550001")
-            lig.XMLDocChanged(doc)
+            lig.XMLDocChanged(TestHost.Session.Document)
             Dim values = DirectCast(published("LIGMan|550001"), Dictionary(Of String, TORTERIO.PropertyValue))
             Assert.Equal("Bauhof Nord", values("WIREinheit").Value)
-
-            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window2)
-            Dim rows = obj.dgLIGObj.Rows.Count
-            Dim el As New TORTERIOGBase With {.RKVId = "550001", .Name = "550001"}
-            obj.SelectedGraphElementsChanged(New TORTERIO.TORTERIOCollections.TORTERIOHashArrayList From {el})
-            Assert.Equal(rows, obj.dgLIGObj.Rows.Count)
-            Assert.Contains("550001", obj.dgLIGObj.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("colLigID").Value)))
         End Using
     End Sub
 

@@ -138,7 +138,7 @@ CREATE TABLE t_energiebereich (
 CREATE TABLE t_uenergiebereich (
   enbereichid integer, uenbereichid citext,
   uenbereich_benennung citext, uenbereich_benennung_kurz citext,
-  uenbereich_beh_flaeche numeric, uenbereich_durchsch_rh numeric,
+  uenbereich_beh_flaeche numeric DEFAULT 0, uenbereich_durchsch_rh numeric DEFAULT 0,
   anschr_name citext, anschr_strasse citext, anschr_plz citext, anschr_ort citext,
   codenr citext, jahr citext
 );

@@ -204,7 +204,7 @@ Public Class DBLayer
 											) fs ON fs.liegid = lg.LIEGID
 											--ACHTUNG Like MUSS SO GESCHREIBEN WERDEN!!!!!!!!
 										WHERE t_liegenschaft.LIEGID Like @liegid
-											AND isnull(t_liegenschaft.Wirtschaftskoerper,'') like @weinheit
+											AND isnull(t_liegenschaft.Wirtschaftskoerper,'') Like @weinheit
 											AND isnull(t_liegenschaft.Strasse,'') + ' ' + isnull(t_liegenschaft.PLZ,'') + ' ' + isnull(t_liegenschaft.Ort,'') Like @adr
 											AND isnull(t_liegenschaft.Objekttyp,'') Like @objtyp
 											AND isnull(t_liegenschaft.Eigentuemer,'') Like @eig
