@@ -9,6 +9,9 @@ Namespace Host
     Public Module Program
         <STAThread>
         Public Sub Main()
+            ' The users' culture: German texts, dates dd.MM.yyyy and the decimal comma.
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-AT")
+            Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
             Application.EnableVisualStyles()
             Trace.Listeners.Add(New ConsoleTraceListener())
             Dim connectionString = SqlServerStandIn.DatabaseSetup.ConnectionString
