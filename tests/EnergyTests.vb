@@ -56,7 +56,7 @@ Public Class EnergyTests
                                      f.Close()
                                  End Sub))
         End Using
-        Assert.Equal({"Altbau (A)|AB|1200|4020 Linz", "Neubau (B)|NB|800|2.8"}, details)
+        Assert.Equal({"Altbau (A)|AB|1200|4020 Linz", "Neubau (B)|NB|800|2,8"}, details)
         Assert.Equal({"Altbau", "Neubau", "2000", "2"}, overview)
         Assert.Single(IO.Directory.GetFiles(folder, "*.png"))
     End Sub

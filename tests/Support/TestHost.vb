@@ -14,6 +14,12 @@ Public NotInheritable Class TestHost
         Get
             SyncLock s_lock
                 If s_session Is Nothing Then
+                    ' The users' culture (de-AT), as the start sets it: on this thread, which runs the tests and their
+                    ' forms, and on any other thread xunit may run a test on.
+                    Globalization.CultureInfo.DefaultThreadCurrentCulture = New Globalization.CultureInfo("de-AT")
+                    Globalization.CultureInfo.DefaultThreadCurrentUICulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+                    Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+                    Threading.Thread.CurrentThread.CurrentUICulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
                     TORTERIO.LogHandler.ShowMessages = False
                     ' Mono's file dialogs open on the desktop folder and stop with a message while it is missing.
                     Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
