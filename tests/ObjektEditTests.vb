@@ -275,21 +275,31 @@ Public Class ObjektEditTests
     <Fact>
     Public Sub Huellflaechen_AddFassadeAndDach_SumAndDelete()
         AddObject("300047", "001", "Halle")
-        TestHost.Exec("INSERT INTO T_OBJEKT_HUELLFLAECHEN (rkvid, unterscheidung, bezeichnung, m2) VALUES ('300047-001', 'Fassaden', 'Nord', '10'), ('300047-001', 'Fassaden', 'Süd', '5')")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HUELLFLAECHEN (rkvid, unterscheidung, bezeichnung, m2) VALUES ('300047-001', 'Fassaden', 'Nord', '10'), ('300047-001', 'Fassaden', 'Süd', '12')")
         Using window As New Form()
             Dim ed = OpenEditor(window, "300047", "001")
-            Assert.Equal("15", C(Of Label)(ed, "lbSummeFassade").Text)
+            Assert.Equal("22", C(Of Label)(ed, "lbSummeFassade").Text)
             F(Of ToolStripMenuItem)(ed, "FassadeHinzufügenToolStripMenuItem").PerformClick()
             F(Of ToolStripMenuItem)(ed, "DachHinzufügenToolStripMenuItem").PerformClick()
             Assert.Equal(3L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300047-001' AND unterscheidung = 'Fassaden'"))
             Assert.Equal(1L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300047-001' AND unterscheidung = 'Dach'"))
             Dim fassaden = C(Of DataGridView)(ed, "dgFassaden")
+            Dim dach = C(Of DataGridView)(ed, "dgDach")
             Assert.Equal(3, fassaden.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
-            Assert.Equal(1, C(Of DataGridView)(ed, "dgDach").Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            Assert.Equal(1, dach.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+            ' The new rows' areas as the users type them, with the decimal comma; saving shows the sums.
+            For Each area In {(fassaden, "31,5"), (dach, "20,25")}
+                area.Item1.CurrentCell = area.Item1.Rows(RowOf(area.Item1, "colBez", "")).Cells("colM2")
+                TypeInto(area.Item1, "colM2", area.Item2)
+                area.Item1.CurrentCell = area.Item1.CurrentRow.Cells("colBez")
+            Next
+            Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.OK)
+            Assert.Equal("53,5", C(Of Label)(ed, "lbSummeFassade").Text)
+            Assert.Equal("20,25", C(Of Label)(ed, "lbSummeDach").Text)
             Dim nord = fassaden.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colBez").Value) = "Nord")
             Dialogs.Answer(Sub() Run(ed, "dgFassaden_CellContentClick", fassaden, New DataGridViewCellEventArgs(fassaden.Columns("colDelete").Index, nord.Index)), DialogResult.Yes)
             Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300047-001' AND bezeichnung = 'Nord'"))
-            Assert.Equal("5", C(Of Label)(ed, "lbSummeFassade").Text)
+            Assert.Equal("43,5", C(Of Label)(ed, "lbSummeFassade").Text)
         End Using
     End Sub
 
