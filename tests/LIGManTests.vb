@@ -126,8 +126,6 @@ Public Class LIGManTests
             SelectRow(lig, "500001")
             Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnuLieg_ItemClicked", lig.cmnuLieg, New ToolStripItemClickedEventArgs(lig.mnuDelLieg)), DialogResult.Yes)
             Assert.Single(d.Texts)
-            ' Mono's grid drops a bound row from the display only (its table keeps the row): the list is read again.
-            lig.cmdRefreshFilter.PerformClick()
             Assert.DoesNotContain("500001", ListedIds(lig))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT WHERE LIEGID = '500001'")))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_OBJEKT WHERE LIEGID = '500001'")))

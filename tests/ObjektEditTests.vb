@@ -261,6 +261,20 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub Nebenadressen_DeletingOneOfTwoKeepsTheOtherInGridAndTable()
+        AddObject("300246", "001", "Schule")
+        TestHost.Exec("INSERT INTO T_OBJEKT_ADR (LIEGID, OBJID, STRASSE, HAUSNR, Bezeichnung) VALUES ('300246', '001', 'Hofgasse', '1', 'Hinterhof'), ('300246', '001', 'Torgasse', '2', 'Torweg')")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300246", "001")
+            Dim grid = C(Of DataGridView)(ed, "dgNebenadressen")
+            Dim row = RowOf(grid, "colBezeichnung", "Torweg")
+            Dialogs.Answer(Sub() Run(ed, "dgNebenadressen_CellContentClick", grid, New DataGridViewCellEventArgs(grid.Columns("colDelete").Index, row)), DialogResult.Yes)
+            Assert.Equal({"Hinterhof"}, grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("colBezeichnung").Value)))
+            Assert.Equal({"Hinterhof"}, DirectCast(grid.DataSource, DataTable).Select().Select(Function(r) CStr(r("Bezeichnung"))))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Nebenadressen_EmptyStreetIsMarkedAndNothingAdded()
         AddObject("300146", "001", "Schule")
         Using window As New Form()

@@ -104,6 +104,29 @@ Namespace TORTERIO
             ' Mono may bind the rows anew while it adds the new row; the position asked for can be gone then.
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick) AndAlso rowIndex < Rows.Count
         End Function
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New BoundRowCollection(Me)
+        End Function
+    End Class
+
+    ''' <summary>The rows of the stand-in grids. As in .NET, removing a row of a bound grid removes its item from
+    ''' the bound list through the grid's currency manager, and the list's change takes the row off the grid
+    ''' (Mono's grid drops the row alone and keeps the item).</summary>
+    Friend Class BoundRowCollection
+        Inherits DataGridViewRowCollection
+
+        Public Sub New(grid As DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        Public Overrides Sub Remove(row As DataGridViewRow)
+            If DataGridView.DataSource Is Nothing OrElse row.IsNewRow Then
+                MyBase.Remove(row)
+            Else
+                DirectCast(DataGridView.BindingContext(DataGridView.DataSource, DataGridView.DataMember), CurrencyManager).RemoveAt(row.Index)
+            End If
+        End Sub
     End Class
 
     ''' <summary>The link column. Mono's link-column setters change the cell template, then walk the rows of the
@@ -348,6 +371,10 @@ Namespace TORTERIO.ADGV
         Public Property SortDescription As Dictionary(Of String, String)
         Public Event FilterStringChanged As EventHandler
         Public Event SortStringChanged As EventHandler
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New BoundRowCollection(Me)
+        End Function
 
         Public Property FilterString As String
             Get
