@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports GarlaRen
+Imports TORTERIO
 Imports TORTERIO.BLL.LROOE
 
 ''' <summary>Jobs 1–19: the property list of LIGMan.</summary>
@@ -203,6 +204,18 @@ Public Class LIGManTests
             Assert.Equal(250.0, CDbl(TestHost.Scalar("SELECT SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800001'")))
             Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE LIEGID = '800001' AND GSTNR = '800/2'")))
             Assert.Equal("3", CStr(RowOf(lig, "800001").Cells("colGRST").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AssignedParcels_OpenWithoutAnError()
+        AddProperty("800201", "Leerhaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim logged = LogHandler.Entries.Count
+            Dim d = Dialogs.Answer(Sub() ClickCell(lig, "800201", lig.colGRST), DialogResult.Cancel)
+            Assert.Single(d.Texts)
+            Assert.DoesNotContain(LogHandler.Entries.Skip(logged), Function(e) e.Contains(" ERROR "))
         End Using
     End Sub
 

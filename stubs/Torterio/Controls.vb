@@ -52,7 +52,8 @@ Namespace TORTERIO
 
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
             MyBase.OnUserAddedRow(e)
-            If CurrentRow IsNot Nothing Then OnDefaultValuesNeeded(New DataGridViewRowEventArgs(CurrentRow))
+            ' Mono also puts the current cell in the new row while it makes the grid's window: no user is there yet.
+            If CurrentRow IsNot Nothing AndAlso Created Then OnDefaultValuesNeeded(New DataGridViewRowEventArgs(CurrentRow))
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
