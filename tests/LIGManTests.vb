@@ -208,6 +208,29 @@ Public Class LIGManTests
     End Sub
 
     <Fact>
+    Public Sub AssignedParcels_ManualRowTypedIntoTheGridIsSaved()
+        AddProperty("800101", "Handhaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dialogs.Handle(Sub() ClickCell(lig, "800101", lig.colGRST),
+                Function(f)
+                    Dim grid = DirectCast(f, FGrstZuw).dgGrst
+                    grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("KGNR")
+                    For Each cell In {({"KGNR", "45877"}), ({"gstnr", "77/1"}), ({"sumflaeche", "300"})}
+                        grid.CurrentCell = grid.CurrentRow.Cells(cell(0))
+                        grid.BeginEdit(True)
+                        grid.EditingControl.Text = cell(1)
+                    Next
+                    grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("KGNR")
+                    Dialogs.Answer(Sub() DirectCast(f, FGrstZuw).btnSave.PerformClick(), DialogResult.OK)
+                    Return DialogResult.Cancel
+                End Function)
+        End Using
+        Dim rows = TestHost.Query("SELECT KGNR, GSTNR, SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800101'").Rows
+        Assert.Equal({"45877", "77/1", "300"}, rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(v) Convert.ToString(v)))
+    End Sub
+
+    <Fact>
     Public Sub AssignedParcels_OpenWithoutAnError()
         AddProperty("800201", "Leerhaus", "Land")
         Using window As New Form()

@@ -22,6 +22,7 @@ Namespace TORTERIO
         Private m_newRowCellCommitted As Boolean
         Private m_leavingRow As Boolean
         Private m_rebound As Boolean
+        Private m_addingColumn As Integer = -1
 
         Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
             Get
@@ -50,10 +51,36 @@ Namespace TORTERIO
             If IsCurrentCellInEditMode AndAlso DirectCast(sender, Control).Text <> Convert.ToString(CurrentCell.FormattedValue) Then NotifyCurrentCellDirty(True)
         End Sub
 
+        ''' <summary>ReadOnly as in .NET: making the grid read-only drops its columns' own ReadOnly, and a column's
+        ''' ReadOnly set while the grid is read-only has no effect; once the grid is writable, so are its columns.</summary>
+        Protected Overrides Sub OnReadOnlyChanged(e As EventArgs)
+            For Each c As DataGridViewColumn In Columns
+                c.ReadOnly = False
+            Next
+            MyBase.OnReadOnlyChanged(e)
+        End Sub
+
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
-            MyBase.OnUserAddedRow(e)
+            ' Mono swaps the new row for one bound to a new item while its current cell is still the old row's;
+            ' moving on, it takes the bound row for the one left, cancels it and adds another. A bound grid lets
+            ' go of the cell first.
+            m_addingColumn = CurrentCellAddress.X
+            If DataSource IsNot Nothing Then MyBase.SetCurrentCellAddressCore(-1, -1, False, False, False)
+            Try
+                MyBase.OnUserAddedRow(e)
+            Finally
+                m_addingColumn = -1
+            End Try
             ' Mono also puts the current cell in the new row while it makes the grid's window: no user is there yet.
             If CurrentRow IsNot Nothing AndAlso Created Then OnDefaultValuesNeeded(New DataGridViewRowEventArgs(CurrentRow))
+        End Sub
+
+        ''' <summary>CellValidating gets the text the user typed as its FormattedValue, as in .NET (Mono hands on the parsed value).</summary>
+        Protected Overrides Sub OnCellValidating(e As DataGridViewCellValidatingEventArgs)
+            Dim typed = If(IsCurrentCellInEditMode, CurrentCell.EditedFormattedValue, e.FormattedValue)
+            Dim args = DirectCast(Activator.CreateInstance(GetType(DataGridViewCellValidatingEventArgs), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.ColumnIndex, e.RowIndex, typed}, Nothing), DataGridViewCellValidatingEventArgs)
+            MyBase.OnCellValidating(args)
+            e.Cancel = args.Cancel
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
@@ -70,8 +97,8 @@ Namespace TORTERIO
             MyBase.OnDataBindingComplete(e)
         End Sub
 
+        ''' <summary>Mono raises RowLeave on every move of the current cell; the grid raises it once, when the row changes.</summary>
         Protected Overrides Sub OnRowLeave(e As DataGridViewCellEventArgs)
-            If m_leavingRow Then MyBase.OnRowLeave(e)
         End Sub
 
         Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
@@ -79,6 +106,8 @@ Namespace TORTERIO
                 m_newRowCellCommitted = False
                 Return False
             End If
+            ' Meanwhile Mono moves to the bound row: it stays in the user's column, and no row is left.
+            If m_addingColumn >= 0 AndAlso rowIndex >= 0 Then Return MoveTo(m_addingColumn, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             If m_leavingRow OrElse CurrentCell Is Nothing OrElse rowIndex = CurrentCell.RowIndex Then
                 Return MoveTo(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End If
@@ -89,7 +118,7 @@ Namespace TORTERIO
             m_rebound = False
             Try
                 ' A handler may bind the grid anew; the position asked for is then gone.
-                OnRowLeave(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+                MyBase.OnRowLeave(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
                 If m_rebound Then Return False
                 OnRowValidating(e)
                 If e.Cancel OrElse m_rebound Then Return False
@@ -109,6 +138,23 @@ Namespace TORTERIO
         Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
             Return New BoundRowCollection(Me)
         End Function
+
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            If e.Column.CellTemplate IsNot Nothing AndAlso e.Column.CellTemplate.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New CheckBoxCell()
+            MyBase.OnColumnAdded(e)
+        End Sub
+
+        ''' <summary>A check box cell of the new row the user is in shows the row's bound item, as .NET's does (Mono's shows the default).</summary>
+        Private Class CheckBoxCell
+            Inherits DataGridViewCheckBoxCell
+            Public Overrides ReadOnly Property DefaultNewRowValue As Object
+                Get
+                    Dim item = If(RowIndex >= 0 AndAlso RowIndex = DataGridView.CurrentCellAddress.Y, OwningRow.DataBoundItem, Nothing)
+                    Dim field = If(item Is Nothing, Nothing, TypeDescriptor.GetProperties(item)(OwningColumn.DataPropertyName))
+                    Return If(field Is Nothing, MyBase.DefaultNewRowValue, field.GetValue(item))
+                End Get
+            End Property
+        End Class
     End Class
 
     ''' <summary>The rows of the stand-in grids. As in .NET, removing a row of a bound grid removes its item from
