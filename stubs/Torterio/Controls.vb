@@ -283,9 +283,23 @@ Namespace TORTERIO
         Public Property Theme As Theme
     End Class
 
+    ''' <summary>The themed style of every second row. Like the vendor's, its back colour is the theme's (here one
+    ''' plain light grey), not the colour the designer code sets.</summary>
     Public Class TORTERIO_AlternatingRowsDefaultCellStyleDG
         Inherits DataGridViewCellStyle
         Public Property Theme As Theme
+
+        Public Sub New()
+            MyBase.BackColor = Color.FromArgb(245, 246, 246)
+        End Sub
+
+        Public Shadows Property BackColor As Color
+            Get
+                Return MyBase.BackColor
+            End Get
+            Set(value As Color)
+            End Set
+        End Property
     End Class
 
     Public Class TORTERIO_ColumnHeadersDefaultCellStyleDG
