@@ -313,13 +313,16 @@ Namespace TORTERIO
     End Class
 
     ''' <summary>A text box that filters the rows of the grid it is bound to (all words must occur in a row);
-    ''' while it is empty and not focused it shows a prompt (SetFiltertext).</summary>
+    ''' while it is empty and not focused it shows a prompt (SetFiltertext). FilterLabel shows how many rows the
+    ''' grid shows, whenever they change.</summary>
     Public Class DataGridFilterBox
         Inherits UserControl
         Private WithEvents txtFilter As New TextBox With {.Dock = DockStyle.Fill}
         Private WithEvents lblPrompt As New Label With {.Dock = DockStyle.Fill, .ForeColor = SystemColors.GrayText, .BackColor = SystemColors.Window}
         Private WithEvents tmr As New Timer()
-        Public Property Datagrid As DataGridView
+        Private WithEvents m_grid As DataGridView
+        Private WithEvents m_list As CurrencyManager
+        Private m_noneText As String
         Public Property ExcludeColumns As String() = {}
         Public Property FilterLabel As Label
         Public Property FilterPrefix As String
@@ -338,6 +341,15 @@ Namespace TORTERIO
             If disposing Then tmr.Dispose()
             MyBase.Dispose(disposing)
         End Sub
+
+        Public Property Datagrid As DataGridView
+            Get
+                Return m_grid
+            End Get
+            Set(value As DataGridView)
+                m_grid = value
+            End Set
+        End Property
 
         Public Property FilterDelay As Integer
             Get
@@ -385,17 +397,34 @@ Namespace TORTERIO
             Dim words = txtFilter.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim cm = TryCast(Datagrid.BindingContext?(Datagrid.DataSource, Datagrid.DataMember), CurrencyManager)
             cm?.SuspendBinding()
-            Dim shown = 0
             For Each row As DataGridViewRow In Datagrid.Rows
                 If row.IsNewRow Then Continue For
                 Dim text = String.Join(" ", From c As DataGridViewCell In row.Cells
                                             Where c.OwningColumn.Visible AndAlso Not ExcludeColumns.Contains(c.OwningColumn.Name)
                                             Select Convert.ToString(c.FormattedValue)).ToLowerInvariant()
                 row.Visible = words.All(Function(w) text.Contains(w.ToLowerInvariant()))
-                If row.Visible Then shown += 1
             Next
             cm?.ResumeBinding()
-            If FilterLabel IsNot Nothing Then FilterLabel.Text = shown & " Einträge"
+            ShowCount()
+        End Sub
+
+        ''' <summary>The grid was bound anew: its list is watched from now on (after the grid, which takes its rows from it).</summary>
+        Private Sub m_grid_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles m_grid.DataBindingComplete
+            m_list = TryCast(m_grid.BindingContext(m_grid.DataSource, m_grid.DataMember), CurrencyManager)
+            ShowCount()
+        End Sub
+
+        Private Sub m_list_ListChanged(sender As Object, e As ListChangedEventArgs) Handles m_list.ListChanged
+            ShowCount()
+        End Sub
+
+        ''' <summary>Writes the count of the rows the grid shows into FilterLabel; with none, the label's own text
+        ''' from the designer (e.g. "keine Daten gefunden!").</summary>
+        Private Sub ShowCount()
+            If FilterLabel Is Nothing OrElse Datagrid Is Nothing Then Return
+            If m_noneText Is Nothing Then m_noneText = FilterLabel.Text
+            Dim shown = Datagrid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Visible AndAlso Not r.IsNewRow)
+            FilterLabel.Text = If(shown = 0, m_noneText, shown & " Einträge")
         End Sub
     End Class
 
