@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports GarlaRen
+Imports TORTERIO
 Imports TORTERIO.BLL.LROOE
 
 ''' <summary>Jobs 1–19: the property list of LIGMan.</summary>
@@ -158,8 +159,6 @@ Public Class LIGManTests
             SelectRow(lig, "500001")
             Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnuLieg_ItemClicked", lig.cmnuLieg, New ToolStripItemClickedEventArgs(lig.mnuDelLieg)), DialogResult.Yes)
             Assert.Single(d.Texts)
-            ' Mono's grid drops a bound row from the display only (its table keeps the row): the list is read again.
-            lig.cmdRefreshFilter.PerformClick()
             Assert.DoesNotContain("500001", ListedIds(lig))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT WHERE LIEGID = '500001'")))
             Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_OBJEKT WHERE LIEGID = '500001'")))
@@ -237,6 +236,41 @@ Public Class LIGManTests
             Assert.Equal(250.0, CDbl(TestHost.Scalar("SELECT SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800001'")))
             Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE LIEGID = '800001' AND GSTNR = '800/2'")))
             Assert.Equal("3", CStr(RowOf(lig, "800001").Cells("colGRST").Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AssignedParcels_ManualRowTypedIntoTheGridIsSaved()
+        AddProperty("800101", "Handhaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dialogs.Handle(Sub() ClickCell(lig, "800101", lig.colGRST),
+                Function(f)
+                    Dim grid = DirectCast(f, FGrstZuw).dgGrst
+                    grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("KGNR")
+                    For Each cell In {({"KGNR", "45877"}), ({"gstnr", "77/1"}), ({"sumflaeche", "300"})}
+                        grid.CurrentCell = grid.CurrentRow.Cells(cell(0))
+                        grid.BeginEdit(True)
+                        grid.EditingControl.Text = cell(1)
+                    Next
+                    grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("KGNR")
+                    Dialogs.Answer(Sub() DirectCast(f, FGrstZuw).btnSave.PerformClick(), DialogResult.OK)
+                    Return DialogResult.Cancel
+                End Function)
+        End Using
+        Dim rows = TestHost.Query("SELECT KGNR, GSTNR, SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800101'").Rows
+        Assert.Equal({"45877", "77/1", "300"}, rows.Cast(Of DataRow)().Single().ItemArray.Select(Function(v) Convert.ToString(v)))
+    End Sub
+
+    <Fact>
+    Public Sub AssignedParcels_OpenWithoutAnError()
+        AddProperty("800201", "Leerhaus", "Land")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim logged = LogHandler.Entries.Count
+            Dim d = Dialogs.Answer(Sub() ClickCell(lig, "800201", lig.colGRST), DialogResult.Cancel)
+            Assert.Single(d.Texts)
+            Assert.DoesNotContain(LogHandler.Entries.Skip(logged), Function(e) e.Contains(" ERROR "))
         End Using
     End Sub
 

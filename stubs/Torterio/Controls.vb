@@ -22,6 +22,7 @@ Namespace TORTERIO
         Private m_newRowCellCommitted As Boolean
         Private m_leavingRow As Boolean
         Private m_rebound As Boolean
+        Private m_addingColumn As Integer = -1
 
         Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
             Get
@@ -50,9 +51,36 @@ Namespace TORTERIO
             If IsCurrentCellInEditMode AndAlso DirectCast(sender, Control).Text <> Convert.ToString(CurrentCell.FormattedValue) Then NotifyCurrentCellDirty(True)
         End Sub
 
+        ''' <summary>ReadOnly as in .NET: making the grid read-only drops its columns' own ReadOnly, and a column's
+        ''' ReadOnly set while the grid is read-only has no effect; once the grid is writable, so are its columns.</summary>
+        Protected Overrides Sub OnReadOnlyChanged(e As EventArgs)
+            For Each c As DataGridViewColumn In Columns
+                c.ReadOnly = False
+            Next
+            MyBase.OnReadOnlyChanged(e)
+        End Sub
+
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
-            MyBase.OnUserAddedRow(e)
-            If CurrentRow IsNot Nothing Then OnDefaultValuesNeeded(New DataGridViewRowEventArgs(CurrentRow))
+            ' Mono swaps the new row for one bound to a new item while its current cell is still the old row's;
+            ' moving on, it takes the bound row for the one left, cancels it and adds another. A bound grid lets
+            ' go of the cell first.
+            m_addingColumn = CurrentCellAddress.X
+            If DataSource IsNot Nothing Then MyBase.SetCurrentCellAddressCore(-1, -1, False, False, False)
+            Try
+                MyBase.OnUserAddedRow(e)
+            Finally
+                m_addingColumn = -1
+            End Try
+            ' Mono also puts the current cell in the new row while it makes the grid's window: no user is there yet.
+            If CurrentRow IsNot Nothing AndAlso Created Then OnDefaultValuesNeeded(New DataGridViewRowEventArgs(CurrentRow))
+        End Sub
+
+        ''' <summary>CellValidating gets the text the user typed as its FormattedValue, as in .NET (Mono hands on the parsed value).</summary>
+        Protected Overrides Sub OnCellValidating(e As DataGridViewCellValidatingEventArgs)
+            Dim typed = If(IsCurrentCellInEditMode, CurrentCell.EditedFormattedValue, e.FormattedValue)
+            Dim args = DirectCast(Activator.CreateInstance(GetType(DataGridViewCellValidatingEventArgs), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {e.ColumnIndex, e.RowIndex, typed}, Nothing), DataGridViewCellValidatingEventArgs)
+            MyBase.OnCellValidating(args)
+            e.Cancel = args.Cancel
         End Sub
 
         Protected Overrides Sub OnCellEndEdit(e As DataGridViewCellEventArgs)
@@ -69,8 +97,8 @@ Namespace TORTERIO
             MyBase.OnDataBindingComplete(e)
         End Sub
 
+        ''' <summary>Mono raises RowLeave on every move of the current cell; the grid raises it once, when the row changes.</summary>
         Protected Overrides Sub OnRowLeave(e As DataGridViewCellEventArgs)
-            If m_leavingRow Then MyBase.OnRowLeave(e)
         End Sub
 
         Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
@@ -78,6 +106,8 @@ Namespace TORTERIO
                 m_newRowCellCommitted = False
                 Return False
             End If
+            ' Meanwhile Mono moves to the bound row: it stays in the user's column, and no row is left.
+            If m_addingColumn >= 0 AndAlso rowIndex >= 0 Then Return MoveTo(m_addingColumn, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             If m_leavingRow OrElse CurrentCell Is Nothing OrElse rowIndex = CurrentCell.RowIndex Then
                 Return MoveTo(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             End If
@@ -88,7 +118,7 @@ Namespace TORTERIO
             m_rebound = False
             Try
                 ' A handler may bind the grid anew; the position asked for is then gone.
-                OnRowLeave(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+                MyBase.OnRowLeave(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
                 If m_rebound Then Return False
                 OnRowValidating(e)
                 If e.Cancel OrElse m_rebound Then Return False
@@ -104,6 +134,46 @@ Namespace TORTERIO
             ' Mono may bind the rows anew while it adds the new row; the position asked for can be gone then.
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick) AndAlso rowIndex < Rows.Count
         End Function
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New BoundRowCollection(Me)
+        End Function
+
+        Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
+            If e.Column.CellTemplate IsNot Nothing AndAlso e.Column.CellTemplate.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New CheckBoxCell()
+            MyBase.OnColumnAdded(e)
+        End Sub
+
+        ''' <summary>A check box cell of the new row the user is in shows the row's bound item, as .NET's does (Mono's shows the default).</summary>
+        Private Class CheckBoxCell
+            Inherits DataGridViewCheckBoxCell
+            Public Overrides ReadOnly Property DefaultNewRowValue As Object
+                Get
+                    Dim item = If(RowIndex >= 0 AndAlso RowIndex = DataGridView.CurrentCellAddress.Y, OwningRow.DataBoundItem, Nothing)
+                    Dim field = If(item Is Nothing, Nothing, TypeDescriptor.GetProperties(item)(OwningColumn.DataPropertyName))
+                    Return If(field Is Nothing, MyBase.DefaultNewRowValue, field.GetValue(item))
+                End Get
+            End Property
+        End Class
+    End Class
+
+    ''' <summary>The rows of the stand-in grids. As in .NET, removing a row of a bound grid removes its item from
+    ''' the bound list through the grid's currency manager, and the list's change takes the row off the grid
+    ''' (Mono's grid drops the row alone and keeps the item).</summary>
+    Friend Class BoundRowCollection
+        Inherits DataGridViewRowCollection
+
+        Public Sub New(grid As DataGridView)
+            MyBase.New(grid)
+        End Sub
+
+        Public Overrides Sub Remove(row As DataGridViewRow)
+            If DataGridView.DataSource Is Nothing OrElse row.IsNewRow Then
+                MyBase.Remove(row)
+            Else
+                DirectCast(DataGridView.BindingContext(DataGridView.DataSource, DataGridView.DataMember), CurrencyManager).RemoveAt(row.Index)
+            End If
+        End Sub
     End Class
 
     ''' <summary>The link column. Mono's link-column setters change the cell template, then walk the rows of the
@@ -213,9 +283,23 @@ Namespace TORTERIO
         Public Property Theme As Theme
     End Class
 
+    ''' <summary>The themed style of every second row. Like the vendor's, its back colour is the theme's (here one
+    ''' plain light grey), not the colour the designer code sets.</summary>
     Public Class TORTERIO_AlternatingRowsDefaultCellStyleDG
         Inherits DataGridViewCellStyle
         Public Property Theme As Theme
+
+        Public Sub New()
+            MyBase.BackColor = Color.FromArgb(245, 246, 246)
+        End Sub
+
+        Public Shadows Property BackColor As Color
+            Get
+                Return MyBase.BackColor
+            End Get
+            Set(value As Color)
+            End Set
+        End Property
     End Class
 
     Public Class TORTERIO_ColumnHeadersDefaultCellStyleDG
@@ -229,13 +313,16 @@ Namespace TORTERIO
     End Class
 
     ''' <summary>A text box that filters the rows of the grid it is bound to (all words must occur in a row);
-    ''' while it is empty and not focused it shows a prompt (SetFiltertext).</summary>
+    ''' while it is empty and not focused it shows a prompt (SetFiltertext). FilterLabel shows how many rows the
+    ''' grid shows, whenever they change.</summary>
     Public Class DataGridFilterBox
         Inherits UserControl
         Private WithEvents txtFilter As New TextBox With {.Dock = DockStyle.Fill}
         Private WithEvents lblPrompt As New Label With {.Dock = DockStyle.Fill, .ForeColor = SystemColors.GrayText, .BackColor = SystemColors.Window}
         Private WithEvents tmr As New Timer()
-        Public Property Datagrid As DataGridView
+        Private WithEvents m_grid As DataGridView
+        Private WithEvents m_list As CurrencyManager
+        Private m_noneText As String
         Public Property ExcludeColumns As String() = {}
         Public Property FilterLabel As Label
         Public Property FilterPrefix As String
@@ -254,6 +341,15 @@ Namespace TORTERIO
             If disposing Then tmr.Dispose()
             MyBase.Dispose(disposing)
         End Sub
+
+        Public Property Datagrid As DataGridView
+            Get
+                Return m_grid
+            End Get
+            Set(value As DataGridView)
+                m_grid = value
+            End Set
+        End Property
 
         Public Property FilterDelay As Integer
             Get
@@ -301,17 +397,34 @@ Namespace TORTERIO
             Dim words = txtFilter.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries)
             Dim cm = TryCast(Datagrid.BindingContext?(Datagrid.DataSource, Datagrid.DataMember), CurrencyManager)
             cm?.SuspendBinding()
-            Dim shown = 0
             For Each row As DataGridViewRow In Datagrid.Rows
                 If row.IsNewRow Then Continue For
                 Dim text = String.Join(" ", From c As DataGridViewCell In row.Cells
                                             Where c.OwningColumn.Visible AndAlso Not ExcludeColumns.Contains(c.OwningColumn.Name)
                                             Select Convert.ToString(c.FormattedValue)).ToLowerInvariant()
                 row.Visible = words.All(Function(w) text.Contains(w.ToLowerInvariant()))
-                If row.Visible Then shown += 1
             Next
             cm?.ResumeBinding()
-            If FilterLabel IsNot Nothing Then FilterLabel.Text = shown & " Einträge"
+            ShowCount()
+        End Sub
+
+        ''' <summary>The grid was bound anew: its list is watched from now on (after the grid, which takes its rows from it).</summary>
+        Private Sub m_grid_DataBindingComplete(sender As Object, e As DataGridViewBindingCompleteEventArgs) Handles m_grid.DataBindingComplete
+            m_list = TryCast(m_grid.BindingContext(m_grid.DataSource, m_grid.DataMember), CurrencyManager)
+            ShowCount()
+        End Sub
+
+        Private Sub m_list_ListChanged(sender As Object, e As ListChangedEventArgs) Handles m_list.ListChanged
+            ShowCount()
+        End Sub
+
+        ''' <summary>Writes the count of the rows the grid shows into FilterLabel; with none, the label's own text
+        ''' from the designer (e.g. "keine Daten gefunden!").</summary>
+        Private Sub ShowCount()
+            If FilterLabel Is Nothing OrElse Datagrid Is Nothing Then Return
+            If m_noneText Is Nothing Then m_noneText = FilterLabel.Text
+            Dim shown = Datagrid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) r.Visible AndAlso Not r.IsNewRow)
+            FilterLabel.Text = If(shown = 0, m_noneText, shown & " Einträge")
         End Sub
     End Class
 
@@ -348,6 +461,10 @@ Namespace TORTERIO.ADGV
         Public Property SortDescription As Dictionary(Of String, String)
         Public Event FilterStringChanged As EventHandler
         Public Event SortStringChanged As EventHandler
+
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New BoundRowCollection(Me)
+        End Function
 
         Public Property FilterString As String
             Get
