@@ -139,22 +139,29 @@ Namespace TORTERIO
             Return New BoundRowCollection(Me)
         End Function
 
+        ''' <summary>Check box columns get the cells of the stand-in grids (CheckBoxCell).</summary>
         Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
             If e.Column.CellTemplate IsNot Nothing AndAlso e.Column.CellTemplate.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New CheckBoxCell()
             MyBase.OnColumnAdded(e)
         End Sub
+    End Class
 
-        ''' <summary>A check box cell of the new row the user is in shows the row's bound item, as .NET's does (Mono's shows the default).</summary>
-        Private Class CheckBoxCell
-            Inherits DataGridViewCheckBoxCell
-            Public Overrides ReadOnly Property DefaultNewRowValue As Object
-                Get
-                    Dim item = If(RowIndex >= 0 AndAlso RowIndex = DataGridView.CurrentCellAddress.Y, OwningRow.DataBoundItem, Nothing)
-                    Dim field = If(item Is Nothing, Nothing, TypeDescriptor.GetProperties(item)(OwningColumn.DataPropertyName))
-                    Return If(field Is Nothing, MyBase.DefaultNewRowValue, field.GetValue(item))
-                End Get
-            End Property
-        End Class
+    ''' <summary>The check box cell of the stand-in grids, as .NET's: an empty (DBNull) value shows as False, and a
+    ''' cell of the new row the user is in shows the row's bound item (Mono's shows the default).</summary>
+    Friend Class CheckBoxCell
+        Inherits DataGridViewCheckBoxCell
+
+        Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
+            Return MyBase.GetFormattedValue(If(IsDBNull(value), Nothing, value), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+        End Function
+
+        Public Overrides ReadOnly Property DefaultNewRowValue As Object
+            Get
+                Dim item = If(RowIndex >= 0 AndAlso RowIndex = DataGridView.CurrentCellAddress.Y, OwningRow.DataBoundItem, Nothing)
+                Dim field = If(item Is Nothing, Nothing, TypeDescriptor.GetProperties(item)(OwningColumn.DataPropertyName))
+                Return If(field Is Nothing, MyBase.DefaultNewRowValue, field.GetValue(item))
+            End Get
+        End Property
     End Class
 
     ''' <summary>The rows of the stand-in grids. As in .NET, removing a row of a bound grid removes its item from
@@ -506,18 +513,11 @@ Namespace TORTERIO.ADGV
             Return Nothing
         End Function
 
-        ''' <summary>Check box columns get cells that format an empty (DBNull) value as False, as .NET's do.</summary>
+        ''' <summary>Check box columns get the cells of the stand-in grids (CheckBoxCell).</summary>
         Protected Overrides Sub OnColumnAdded(e As DataGridViewColumnEventArgs)
             If e.Column.CellTemplate IsNot Nothing AndAlso e.Column.CellTemplate.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New CheckBoxCell()
             MyBase.OnColumnAdded(e)
         End Sub
-
-        Private Class CheckBoxCell
-            Inherits DataGridViewCheckBoxCell
-            Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
-                Return MyBase.GetFormattedValue(If(IsDBNull(value), Nothing, value), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
-            End Function
-        End Class
 
         ''' <summary>Binds the table and applies the current filter and sort to it.</summary>
         Public Sub Fill(table As DataTable)
