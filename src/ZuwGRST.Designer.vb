@@ -390,7 +390,7 @@ Partial Class ZuwGRST
         '
         'colInVerkauf
         '
-        Me.colInVerkauf.DataPropertyName = "In Verkaufbool"
+        Me.colInVerkauf.DataPropertyName = "InVerkaufBool"
         Me.colInVerkauf.HeaderText = "In Verkauf"
         Me.colInVerkauf.Name = "colInVerkauf"
         Me.colInVerkauf.ReadOnly = True

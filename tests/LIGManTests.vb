@@ -204,7 +204,7 @@ Public Class LIGManTests
         TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('800001', '45801', '55', '800/1')")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
-            Dim counts As New List(Of Integer)
+            Dim counts As New List(Of Integer), sold As New List(Of Object)
             Dim saved As Dialogs = Nothing, twice As Dialogs = Nothing
             Dim d = Dialogs.Handle(Sub() ClickCell(lig, "800001", lig.colGRST),
                 Function(f)
@@ -218,9 +218,11 @@ Public Class LIGManTests
                     manual("SumFLAECHE") = 250.0
                     manual.Table.Rows.Add(manual)
                     saved = Dialogs.Answer(Sub() frm.btnSave.PerformClick(), DialogResult.OK)
+                    sold.Add(frm.dgGrst.Rows(0).Cells(frm.colInVerkauf.Index).FormattedValue)
 
                     Raise(frm, "lnklblZuwGRST_LinkClicked", frm.lnklblZuwGRST, Nothing)
                     Dim zuw = Field(Of ZuwGRST)(frm, "m_ZuwGRST")
+                    sold.Add(zuw.dgZugwGRST.Rows(0).Cells(zuw.colInVerkauf.Index).FormattedValue)
                     Dim row = zuw.dgGRST.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("colGSTNR").Value) = "800/2")
                     Raise(zuw, "dgGRST_CellContentClick", zuw.dgGRST, New DataGridViewCellEventArgs(zuw.colAddGRST.Index, row.Index))
                     counts.Add(zuw.dgZugwGRST.Rows.Count)
@@ -232,6 +234,7 @@ Public Class LIGManTests
             Assert.Equal({"Das Speichern der Daten war erfolgreich!"}, saved.Texts)
             Assert.Equal({"Grundstück bereits zugewiesen!"}, twice.Texts)
             Assert.Equal({2, 3}, counts)
+            Assert.Equal(New Object() {True, True}, sold)
             Assert.Equal(Format(Now, "yyyyMMdd") & "0000", CStr(TestHost.Scalar("SELECT INVERKAUF FROM T_LIEG_ZUW_GRST WHERE GSTNR = '800/1'")))
             Assert.Equal(250.0, CDbl(TestHost.Scalar("SELECT SumFLAECHE FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800001'")))
             Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE LIEGID = '800001' AND GSTNR = '800/2'")))
@@ -253,7 +256,8 @@ Public Class LIGManTests
                         grid.BeginEdit(True)
                         grid.EditingControl.Text = cell(1)
                     Next
-                    grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("KGNR")
+                    ' A click on Speichern takes the focus from the grid, which commits the row.
+                    DirectCast(f, FGrstZuw).btnSave.Focus()
                     Dialogs.Answer(Sub() DirectCast(f, FGrstZuw).btnSave.PerformClick(), DialogResult.OK)
                     Return DialogResult.Cancel
                 End Function)
@@ -272,6 +276,30 @@ Public Class LIGManTests
             Assert.Single(d.Texts)
             Assert.DoesNotContain(LogHandler.Entries.Skip(logged), Function(e) e.Contains(" ERROR "))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AssignedParcels_DeletingTheSecondManualRowAndSavingLeavesAWorkingGrid()
+        AddProperty("800301", "Zweihaus", "Land")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST_MANUELL (LIEGID, KGNR, GSTNR) VALUES ('800301', '49999', '15'), ('800301', '49999', '16')")
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            Dim logged = LogHandler.Entries.Count
+            Dim shown As New List(Of String)
+            Dialogs.Handle(Sub() ClickCell(lig, "800301", lig.colGRST),
+                Function(f)
+                    Dim grid = DirectCast(f, FGrstZuw).dgGrst
+                    grid.CurrentCell = grid.Rows(1).Cells("colDelete")
+                    Raise(f, "dgGrst_CellContentClick", grid, New DataGridViewCellEventArgs(grid.CurrentCell.ColumnIndex, 1))
+                    Dialogs.Answer(Sub() DirectCast(f, FGrstZuw).btnSave.PerformClick(), DialogResult.OK)
+                    shown.AddRange(grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.IsNewRow, "neu", CStr(r.Cells("gstnr").Value))))
+                    grid.CurrentCell = grid.Rows(0).Cells("gstnr")
+                    Return DialogResult.Cancel
+                End Function)
+            Assert.Equal({"15", "neu"}, shown)
+            Assert.DoesNotContain(LogHandler.Entries.Skip(logged), Function(e) e.Contains(" ERROR "))
+        End Using
+        Assert.Equal("15", CStr(TestHost.Scalar("SELECT GSTNR FROM T_LIEG_ZUW_GRST_MANUELL WHERE LIEGID = '800301'")))
     End Sub
 
     <Fact>

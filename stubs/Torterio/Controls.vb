@@ -23,6 +23,8 @@ Namespace TORTERIO
         Private m_leavingRow As Boolean
         Private m_rebound As Boolean
         Private m_addingColumn As Integer = -1
+        ''' <summary>Set while BoundRowCollection removes a bound row through the currency manager.</summary>
+        Friend RemovingRow As Boolean
 
         Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
             Get
@@ -61,6 +63,8 @@ Namespace TORTERIO
         End Sub
 
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+            ' Mono moves into the new row when the current row above it is removed; no item is added for that.
+            If RemovingRow Then Return
             ' Mono swaps the new row for one bound to a new item while its current cell is still the old row's;
             ' moving on, it takes the bound row for the one left, cancels it and adds another. A bound grid lets
             ' go of the cell first.
@@ -135,6 +139,21 @@ Namespace TORTERIO
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick) AndAlso rowIndex < Rows.Count
         End Function
 
+        ''' <summary>When the grid loses the focus (e.g. to a button), its current row is validated and a changed row is
+        ''' committed to the bound list, as in .NET (Mono commits only when the current row changes).</summary>
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            MyBase.OnValidating(e)
+            If e.Cancel OrElse CurrentCell Is Nothing OrElse Not IsCurrentRowDirty Then Return
+            If IsCurrentCellInEditMode AndAlso Not EndEdit() Then e.Cancel = True : Return
+            Dim args As New DataGridViewCellCancelEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex)
+            OnRowValidating(args)
+            e.Cancel = args.Cancel
+            If e.Cancel Then Return
+            OnRowValidated(New DataGridViewCellEventArgs(args.ColumnIndex, args.RowIndex))
+            m_rowDirty = False
+            If DataSource IsNot Nothing Then DirectCast(BindingContext(DataSource, DataMember), CurrencyManager).EndCurrentEdit()
+        End Sub
+
         Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
             Return New BoundRowCollection(Me)
         End Function
@@ -146,14 +165,26 @@ Namespace TORTERIO
         End Sub
     End Class
 
-    ''' <summary>The check box cell of the stand-in grids, as .NET's: an empty (DBNull) value shows as False, and a
-    ''' cell of the new row the user is in shows the row's bound item (Mono's shows the default).</summary>
+    ''' <summary>The check box cell of the stand-in grids, as .NET's: an empty (DBNull) value shows as False, a value
+    ''' that is no Boolean (e.g. the integer of a computed column) shows as True when it is the TrueValue, and a
+    ''' cell of the new row the user is in shows the row's bound item (Mono's shows the default). The box is drawn
+    ''' from the formatted value (Mono's draws only Boolean values).</summary>
     Friend Class CheckBoxCell
         Inherits DataGridViewCheckBoxCell
 
         Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
-            Return MyBase.GetFormattedValue(If(IsDBNull(value), Nothing, value), rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+            If IsDBNull(value) Then value = Nothing
+            If value IsNot Nothing AndAlso Not ThreeState AndAlso Not TypeOf value Is Boolean Then value = Convert.ToString(value) = Convert.ToString(TrueValue)
+            Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
         End Function
+
+        Protected Overrides Sub Paint(graphics As Graphics, clipBounds As Rectangle, cellBounds As Rectangle, rowIndex As Integer, elementState As DataGridViewElementStates, value As Object, formattedValue As Object, errorText As String, cellStyle As DataGridViewCellStyle, advancedBorderStyle As DataGridViewAdvancedBorderStyle, paintParts As DataGridViewPaintParts)
+            MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
+            If (paintParts And DataGridViewPaintParts.ContentForeground) = 0 OrElse ThreeState Then Return
+            Dim checked = If(EditingCellValueChanged, EditingCellFormattedValue, formattedValue)
+            CheckBoxRenderer.DrawCheckBox(graphics, New Point(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2),
+                                          If(TypeOf checked Is Boolean AndAlso CBool(checked), VisualStyles.CheckBoxState.CheckedNormal, VisualStyles.CheckBoxState.UncheckedNormal))
+        End Sub
 
         Public Overrides ReadOnly Property DefaultNewRowValue As Object
             Get
@@ -178,7 +209,13 @@ Namespace TORTERIO
             If DataGridView.DataSource Is Nothing OrElse row.IsNewRow Then
                 MyBase.Remove(row)
             Else
-                DirectCast(DataGridView.BindingContext(DataGridView.DataSource, DataGridView.DataMember), CurrencyManager).RemoveAt(row.Index)
+                Dim grid = TryCast(DataGridView, TORTERIO_DataGridView)
+                If grid IsNot Nothing Then grid.RemovingRow = True
+                Try
+                    DirectCast(DataGridView.BindingContext(DataGridView.DataSource, DataGridView.DataMember), CurrencyManager).RemoveAt(row.Index)
+                Finally
+                    If grid IsNot Nothing Then grid.RemovingRow = False
+                End Try
             End If
         End Sub
     End Class
