@@ -123,15 +123,21 @@ Namespace TORTERIO
             Try
                 ' A handler may bind the grid anew; the position asked for is then gone.
                 MyBase.OnRowLeave(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
-                If m_rebound Then Return False
-                OnRowValidating(e)
-                If e.Cancel OrElse m_rebound Then Return False
-                OnRowValidated(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
-                m_rowDirty = False
+                If m_rebound OrElse Not ValidateRow(e) Then Return False
                 Return MoveTo(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             Finally
                 m_leavingRow = False
             End Try
+        End Function
+
+        ''' <summary>RowValidating, then (unless it was cancelled or a handler bound the grid anew) RowValidated; the row
+        ''' is then no longer dirty.</summary>
+        Private Function ValidateRow(e As DataGridViewCellCancelEventArgs) As Boolean
+            OnRowValidating(e)
+            If e.Cancel OrElse m_rebound Then Return False
+            OnRowValidated(New DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex))
+            m_rowDirty = False
+            Return True
         End Function
 
         Private Function MoveTo(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
@@ -146,11 +152,8 @@ Namespace TORTERIO
             If e.Cancel OrElse CurrentCell Is Nothing OrElse Not IsCurrentRowDirty Then Return
             If IsCurrentCellInEditMode AndAlso Not EndEdit() Then e.Cancel = True : Return
             Dim args As New DataGridViewCellCancelEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex)
-            OnRowValidating(args)
-            e.Cancel = args.Cancel
-            If e.Cancel Then Return
-            OnRowValidated(New DataGridViewCellEventArgs(args.ColumnIndex, args.RowIndex))
-            m_rowDirty = False
+            m_rebound = False
+            If Not ValidateRow(args) Then e.Cancel = args.Cancel : Return
             If DataSource IsNot Nothing Then DirectCast(BindingContext(DataSource, DataMember), CurrencyManager).EndCurrentEdit()
         End Sub
 
