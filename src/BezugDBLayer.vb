@@ -222,9 +222,10 @@ Public Class BezugDBLayer
         Dim sql As String = "select *, case when typ.typ = 'Boolean' and ISNULL(eingabewert,'') = '' then 'False' else Eingabewert end as ShowValue from T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE eingabe" & vbNewLine
         sql &= "inner join T_LIEGENSCHAFT_BEZUGSGROESSEN bzg on eingabe.BezugsRefID = bzg.Autoid" & vbNewLine
         sql &= "inner join T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP typ on bzg.TypID = typ.ID" & vbNewLine
-        ' A row counts as valid in the window if it starts inside it, ends inside it, or started
-        ' before it and has no end date (null or empty). Both bounds are inclusive.
-        sql &= "where ((DateFrom >= @datefrom and DateFrom <= @dateto) or  (DateTo >= @datefrom and DateTo <= @dateto) or (DateFrom < @datefrom and isnull(DateTo,'') = ''))" & vbNewLine
+        ' A row counts as valid in the window if it starts inside it, ends inside it, started
+        ' before it and ends after it, or started before it and has no end date (null or empty).
+        ' Both bounds are inclusive.
+        sql &= "where ((DateFrom >= @datefrom and DateFrom <= @dateto) or  (DateTo >= @datefrom and DateTo <= @dateto) or (DateFrom < @datefrom and DateTo > @dateto) or (DateFrom < @datefrom and isnull(DateTo,'') = ''))" & vbNewLine
         Dim parameters As New List(Of System.Data.Common.DbParameter) From {ds.GetNewParameter("@datefrom", MatrixVon), ds.GetNewParameter("@dateto", MatrixBis)}
         If bereichid <> -1 Then
             sql &= "and bzg.BerID = " & bereichid & vbNewLine
