@@ -145,6 +145,7 @@ Partial Class Bezugsgroessen
         Me.dgMatrix.AllowUserToDeleteRows = False
         Me.dgMatrix.AllowUserToOrderColumns = True
         DataGridViewCellStyle9.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgMatrix.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle9
         Me.dgMatrix.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -157,6 +158,7 @@ Partial Class Bezugsgroessen
         DataGridViewCellStyle10.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgMatrix.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle10
         Me.dgMatrix.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgMatrix.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.[Default]
         Me.dgMatrix.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.GroupingEnabledByDefault
