@@ -418,7 +418,7 @@ Public Class Bezugsgroessen
 
                     ' The cell type is recognised from the cell's ToString text, which names its
                     ' class.
-                    If dgMatrix.CurrentCell.ToString.Contains("DataGridViewCheckBoxCell") Then
+                    If dgMatrix.Rows(e.RowIndex).Cells(e.ColumnIndex).ToString.Contains("DataGridViewCheckBoxCell") Then
                         chkEingabewert.Visible = True
                         tbEingabewert.Visible = False
                         m_IsCheckBoxCell = True
@@ -549,7 +549,7 @@ Public Class Bezugsgroessen
             ' before the new Gültig von. A new start on the 1st of a month ends the previous entry
             ' on the last day of the month before.
             Dim dtLastActiveEingabe As DataTable = BezugDBLayer.GetLastActiveBezugEingabe(m_ds, m_MatrixSelectedCellLiegID, m_MatrixSelectedCellObjID, m_MatrixSelectedCellBezugID)
-            If dtLastActiveEingabe?.Rows.Count > 0 Then
+            If dtLastActiveEingabe?.Rows.Count > 0 AndAlso (Not tbEingabewert.Visible OrElse tbEingabewert.Text.ToString() <> "") Then
                 'Aktulle bezeugsgröße ablaufen lassen 
 
                 Dim drLastActiveEingabe As DataRow = dtLastActiveEingabe(0)
@@ -633,7 +633,7 @@ Public Class Bezugsgroessen
         LoadBezugsgroessenByBereich()
         ' m_SelectedColumnID is still 0 until a cell has been clicked, so no cell is reselected
         ' before then.
-        If m_SelectedColumnID > 0 Then
+        If m_SelectedColumnID > 0 AndAlso m_selectedRowID >= 0 Then
             ' select cell
             dgMatrix.CurrentCell = dgMatrix.Rows(m_selectedRowID).Cells(m_SelectedColumnID)
         End If
@@ -642,7 +642,7 @@ Public Class Bezugsgroessen
 
     Private Sub dtpMatrixBis_ValueChanged(sender As Object, e As EventArgs) Handles dtpMatrixBis.ValueChanged
         LoadBezugsgroessenByBereich()
-        If m_SelectedColumnID > 0 Then
+        If m_SelectedColumnID > 0 AndAlso m_selectedRowID >= 0 Then
             ' select cell
             dgMatrix.CurrentCell = dgMatrix.Rows(m_selectedRowID).Cells(m_SelectedColumnID)
         End If
@@ -650,16 +650,15 @@ Public Class Bezugsgroessen
     End Sub
 
     Private Sub btnPrevYear_Click(sender As Object, e As EventArgs) Handles btnPrevYear.Click
-        ' This steps by 365 days, not one calendar year. Stepping forward from 1 January of a leap
-        ' year lands on 31 December of the same year. Each assignment raises ValueChanged, so the
+        ' This steps by one calendar year. Each assignment raises ValueChanged, so the
         ' matrix reloads twice.
-        dtpMatrixVon.Value = dtpMatrixVon.Value.Add(TimeSpan.FromDays(-365))
-        dtpMatrixBis.Value = dtpMatrixBis.Value.Add(TimeSpan.FromDays(-365))
+        dtpMatrixVon.Value = dtpMatrixVon.Value.AddYears(-1)
+        dtpMatrixBis.Value = dtpMatrixBis.Value.AddYears(-1)
     End Sub
 
     Private Sub btnNextYear_Click(sender As Object, e As EventArgs) Handles btnNextYear.Click
-        dtpMatrixVon.Value = dtpMatrixVon.Value.Add(TimeSpan.FromDays(365))
-        dtpMatrixBis.Value = dtpMatrixBis.Value.Add(TimeSpan.FromDays(365))
+        dtpMatrixVon.Value = dtpMatrixVon.Value.AddYears(1)
+        dtpMatrixBis.Value = dtpMatrixBis.Value.AddYears(1)
     End Sub
 
     Private Sub btnCurrentYear_Click(sender As Object, e As EventArgs) Handles btnCurrentYear.Click
@@ -815,7 +814,7 @@ Public Class Bezugsgroessen
 
 
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(Bezugsgroessen), "Fehler beim Öffnen des Berichts " & ex.Message, ex)
         End Try
 
     End Sub
