@@ -13,7 +13,7 @@ Public Class CalendarColumn
 
             ' Nothing passes. Other templates that fail the CalendarCell type check throw and
             ' leave the current template in place.
-            If Not value Is Nothing AndAlso Not value.[GetType]().IsAssignableFrom(GetType(CalendarCell)) Then
+            If Not value Is Nothing AndAlso Not GetType(CalendarCell).IsAssignableFrom(value.[GetType]()) Then
                 Throw New InvalidCastException("Must be a CalendarCell")
             End If
             MyBase.CellTemplate = value
