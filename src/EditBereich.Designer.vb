@@ -71,6 +71,7 @@ Partial Class EditBereich
         Me.dgBereiche.AllowUserToDeleteRows = False
         Me.dgBereiche.AllowUserToOrderColumns = True
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgBereiche.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
         Me.dgBereiche.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -83,6 +84,7 @@ Partial Class EditBereich
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgBereiche.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgBereiche.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgBereiche.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.LeftAlignText
         Me.dgBereiche.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.Minutes
