@@ -33,6 +33,15 @@ Public Class EditBereich
         Dim dt As DataTable = BezugDBLayer.GetAllBezugsgroessenBereiche(m_ds)
         ' If no table comes back, the previous table stays bound and in m_dt.
         If dt IsNot Nothing Then
+            If m_dt IsNot Nothing Then
+                For Each alt As DataRow In m_dt.Rows
+                    If alt.RowState = DataRowState.Modified Then
+                        For Each neu As DataRow In dt.Rows
+                            If CInt(neu("ID")) = CInt(alt("ID")) Then neu("Bereich") = alt("Bereich")
+                        Next
+                    End If
+                Next
+            End If
             m_dt = dt
             dgBereiche.DataSource = dt
         End If
@@ -50,8 +59,8 @@ Public Class EditBereich
             End If
             BezugDBLayer.InsertUpdateBezuggroessenBereich(m_ds, -1, tbBereich.Text.ToString)
             tbBereich.Clear()
-            ' Reloading replaces m_dt with a fresh table, so renames not yet saved are no longer
-            ' in it.
+            ' Reloading replaces m_dt with a fresh table; renames not yet saved are carried over
+            ' into it.
             LoadDaten()
         Else
             MsgBox("Das Feld Bereich darf nicht leer sein!", MsgBoxStyle.Information)
