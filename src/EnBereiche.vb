@@ -30,9 +30,10 @@ Public Class EnBereiche
             Me.cmbUEnBer.DataSource = m_dslrooe.RunQuery("SELECT RTrim(UEnBereich_Benennung) + ' (' + RTrim(UEnBereichID) + ')' as UBEZ, UEnBereich_Benennung,UEnBereichID FROM T_UEnergiebereich WHERE ENBereichId=" & m_EnBereichId & " Order by UEnBereich_Benennung")
             m_dslrooe.CloseConnection()
         Catch ex As Exception
-            ' Any error ends here without a message; the list stays empty and the connection is
+            ' Any error is reported in a message; the list stays empty and the connection is
             ' still closed.
             m_dslrooe.CloseConnection()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -60,6 +61,7 @@ Public Class EnBereiche
             End If
         Catch ex As Exception
             m_dslrooe.CloseConnection()
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -107,5 +109,6 @@ Public Class EnBereiche
         U_Ebreich.Top = 10
         frm.Text = "Uebersicht"
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 End Class
