@@ -49,6 +49,9 @@ Public Class FAddEditGB
             End If
 
         Catch ex As Exception
+            LogHandler.LogError(GetType(FAddEditGB), "Fehler beim Laden", ex)
+            MsgBox("Der Eintrag konnte nicht geladen werden.", MsgBoxStyle.Exclamation)
+            cmdSave.Enabled = False
         End Try
     End Sub
 
