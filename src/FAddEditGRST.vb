@@ -31,7 +31,7 @@ Public Class FAddEditGRST
     ''' </summary>
     Private Sub FAddEditGRST_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         FillBenAbschn()
-        If m_New Then FillGB()
+        If m_New AndAlso cmbGrundbuch.DataSource Is Nothing Then FillGB()
         ucLDBSelect.SelectedKGNR = m_KGNR
         If Not m_Staat = 0 Then ucLDBSelect.SelectedSTAATNR = m_Staat
         If Not m_Bundesland = 0 Then ucLDBSelect.SelectedBDLNR = m_Bundesland
