@@ -55,7 +55,8 @@ Public Class FAddEditKG
             End If
 
         Catch ex As Exception
-
+            TORTERIO.LogHandler.LogError(GetType(FAddEditKG), "Fehler beim Laden", ex)
+            MsgBox("Fehler beim Laden der KG-Daten.", MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
