@@ -59,8 +59,8 @@ Public Class FAddObj
     End Sub
 
     Private Sub cmdAnlegen_Click(sender As Object, e As EventArgs) Handles cmdAnlegen.Click
-        ' Saving runs only with a non-empty name and an ID of exactly three characters.
-        If tbObjID.Text <> String.Empty AndAlso tbBezeichnung.Text.ToString <> String.Empty AndAlso tbObjID.Text.ToString.Length = 3 Then
+        ' Saving runs only with a non-empty name and an ID of exactly three digits above zero.
+        If tbObjID.Text <> String.Empty AndAlso tbBezeichnung.Text.ToString <> String.Empty AndAlso tbObjID.Text.ToString.Length = 3 AndAlso System.Text.RegularExpressions.Regex.IsMatch(tbObjID.Text, "^[0-9]{3}\z") AndAlso tbObjID.Text <> "000" Then
             ' The dialog stays open when saving fails or the ID already exists.
             If Me.Speichern Then
                 MsgBox("Objekt erfolgreich angelegt.", MsgBoxStyle.Information)
