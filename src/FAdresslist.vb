@@ -54,7 +54,7 @@ Public Class FAdresslist
                 ' the preselection below can find it again.
                 dgAdressenliste.DataSource = m_ds.RunQuery("SELECT [SKZ] + ' / ' + [HAUSNUMMER] [ID],[OKZ],[ORTNAM],[ADRCD],[PLZ],[SKZ],[STRASSE],[HAUSNUMMER],[RW_ADRESSE],[HW_ADRESSE],[OBJNR],[SUBCD] FROM " & m_table)
 
-                If Not String.IsNullOrEmpty(m_tbAdressId.Text) Then
+                If m_tbAdressId IsNot Nothing AndAlso Not String.IsNullOrEmpty(m_tbAdressId.Text) Then
                     For Each row As DataGridViewRow In dgAdressenliste.Rows
                         ' The comparison ignores case. Only the first matching row is selected and
                         ' scrolled into view.
