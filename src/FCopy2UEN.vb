@@ -49,6 +49,7 @@ Public Class FCopy2UEN
             ' sheet number.
             Call BuildBlattNrs(DV)
         Catch ex As Exception
+            MsgBox("Fehler beim Laden der Unterenergiebereiche!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Fehler...")
         End Try
     End Sub
 
@@ -69,7 +70,7 @@ Public Class FCopy2UEN
                 Dim bNr As Integer = 1
                 Dim bNrStr As String = String.Empty
                 For i As Integer = cc To (cc + Row("Anzahl") - 1)
-                    Do While Not GDBBLL.BlattNrExsists(cmd, m_EnBerID, Row("UEnBereichID"), bNr, m_GDBType)
+                    Do While GDBBLL.BlattNrExsists(cmd, m_EnBerID, Row("UEnBereichID"), bNr, m_GDBType)
                         bNr += 1
                     Loop
                     bNrStr &= bNr & ";"
@@ -168,6 +169,7 @@ Public Class FCopy2UEN
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
         Dim cmdCopy As System.Data.Common.DbCommand = Nothing
         Dim trans As System.Data.Common.DbTransaction = Nothing
+        Dim copied As Boolean = False
         Try
             m_DataSource.OpenConnection()
             cmdCopy = m_DataSource.Connection.CreateCommand
@@ -185,6 +187,7 @@ Public Class FCopy2UEN
                 End If
             Next
             trans.Commit()
+            copied = True
         Catch ex As Exception
             If trans IsNot Nothing Then trans.Rollback()
             MsgBox("Fehler beim kopieren der Datenblätter!", MsgBoxStyle.Critical, "Fehler...")
@@ -192,7 +195,7 @@ Public Class FCopy2UEN
         If trans IsNot Nothing Then trans.Dispose()
         If cmdCopy IsNot Nothing Then cmdCopy.Dispose()
         If m_DataSource IsNot Nothing Then m_DataSource.CloseConnection()
-        Me.DialogResult = DialogResult.OK
+        Me.DialogResult = If(copied, DialogResult.OK, DialogResult.Cancel)
         Me.Close()
     End Sub
 
