@@ -68,6 +68,7 @@ Partial Class FDoc
         Me.dgDoc.AllowUserToAddRows = False
         Me.dgDoc.AllowUserToDeleteRows = False
         DataGridViewCellStyle8.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgDoc.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle8
         Me.dgDoc.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -80,6 +81,7 @@ Partial Class FDoc
         DataGridViewCellStyle9.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle9.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgDoc.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle9
         Me.dgDoc.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgDoc.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colOpen, Me.colDel, Me.colCatID, Me.colWID, Me.colRKVID, Me.colDocId, Me.colBez, Me.colAZ, Me.colDatVertrag, Me.colDatBeginn, Me.colDatEnde, Me.colDatErinner, Me.colToolTip, Me.colPath, Me.colExt, Me.colName, Me.colSpan})
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -89,6 +91,7 @@ Partial Class FDoc
         DataGridViewCellStyle10.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgDoc.DefaultCellStyle = DataGridViewCellStyle10
         Me.dgDoc.EnableHeadersVisualStyles = False
         Me.dgDoc.Location = New System.Drawing.Point(0, 0)
         Me.dgDoc.MultiSelect = False
