@@ -14,6 +14,7 @@ Public Class FDoc
     Private m_RKV_ID As String
     Private m_dsixfms As TORTERIODataSource
     Private m_ucDocAdd As ucDocAdd
+    Private m_SaveFailed As Boolean
 
     Sub New(ByVal dsixfms As TORTERIODataSource, ByVal CatId As Integer, ByVal WID As Integer, ByVal RKV_Id As String)
         InitializeComponent()
@@ -34,7 +35,7 @@ Public Class FDoc
     End Sub
 
     ''' <summary>
-    ''' Any error is swallowed, and the grid then keeps its previous data source.
+    ''' Any error is reported, and the grid then keeps its previous data source.
     ''' </summary>
     Private Sub FillDocList()
         If m_dsixfms IsNot Nothing Then
@@ -64,7 +65,7 @@ Public Class FDoc
                 End If
                 dbCommand.Dispose()
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Dokumente laden...")
             End Try
             If TMPConnState = ConnectionState.Closed Then m_dsixfms.CloseConnection()
         End If
@@ -89,6 +90,7 @@ Public Class FDoc
         If m_dsixfms IsNot Nothing Then
             ' Unlike FillDocList, this always opens and then closes the connection, whatever its
             ' state was before.
+            m_SaveFailed = False
             m_dsixfms.OpenConnection()
             For Each gridrow As DataGridViewRow In Me.dgDoc.Rows
                 If gridrow.DataBoundItem.GetType Is GetType(DataRowView) Then
@@ -108,14 +110,15 @@ Public Class FDoc
                                                          "Datum_Erinnerung=@daterinner WHERE docid=@docid"
                                 SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("bez", dr("bezeichnung").ToString))
                                 SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("az", dr("az").ToString))
-                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("datvertrag", dr("datum_vertrag").ToString))
-                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("DatBeginn", dr("Datum_Beginn").ToString))
-                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("DatEnde", dr("DATUM_Ende").ToString))
-                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("daterinner", dr("Datum_Erinnerung").ToString))
+                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("datvertrag", dr("datum_vertrag")))
+                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("DatBeginn", dr("Datum_Beginn")))
+                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("DatEnde", dr("DATUM_Ende")))
+                                SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("daterinner", dr("Datum_Erinnerung")))
                                 SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("docid", dr("docid").ToString))
                                 SQLcommand.ExecuteNonQuery()
                             Catch ex As Exception
-
+                                m_SaveFailed = True
+                                MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Dokumente speichern...")
                             End Try
                         End Using
                     End If
@@ -133,7 +136,7 @@ Public Class FDoc
     Handles cmdClose.Click
         ' Saving must run before Close, while the grid and its bound table still exist.
         SaveChangedDocDates()
-        Me.Close()
+        If Not m_SaveFailed Then Me.Close()
     End Sub
 
     Private Sub DocAddClosed(ByVal sender As Object, ByVal e As CancelEventArgs)
@@ -172,9 +175,12 @@ Public Class FDoc
                 Case colDel.Name
                     If m_dsixfms IsNot Nothing Then
                         m_dsixfms.OpenConnection()
+                        Dim tx As Common.DbTransaction = Nothing
                         Try
+                            tx = m_dsixfms.Connection.BeginTransaction()
                             Dim SQLcommand As Common.DbCommand
                             SQLcommand = m_dsixfms.Connection.CreateCommand
+                            SQLcommand.Transaction = tx
                             ' The link row is removed first, and then the document row.
                             SQLcommand.CommandText = "DELETE FROM T_DOC_EXT WHERE CategoryId=@catid AND WID=@wid and Docid=@docid"
                             SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("catid", m_CatID))
@@ -184,15 +190,18 @@ Public Class FDoc
                             SQLcommand.Dispose()
 
                             SQLcommand = m_dsixfms.Connection.CreateCommand
+                            SQLcommand.Transaction = tx
                             SQLcommand.CommandText = "DELETE FROM ixDoc WHERE ID=@docid"
                             SQLcommand.Parameters.Add(m_dsixfms.GetNewParameter("docid", dgDoc.Rows(e.RowIndex).Cells(colDocId.Name).Value))
                             SQLcommand.ExecuteNonQuery()
                             SQLcommand.Dispose()
+                            tx.Commit()
                             ' This is reached only if both deletes succeeded. Otherwise the row
                             ' stays in the grid.
                             dgDoc.Rows.RemoveAt(e.RowIndex) 'von dg entfernen
                         Catch ex As Exception
-
+                            If tx IsNot Nothing AndAlso tx.Connection IsNot Nothing Then tx.Rollback()
+                            MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Dokument löschen...")
                         End Try
                         m_dsixfms.CloseConnection()
 
