@@ -45,8 +45,8 @@ Public Class FDocixfms
             cmbCat.DataSource = m_dsixfms.RunQuery("SELECT * FROM T_DOC_CAT")
             m_dsixfms.CloseConnection()
         Catch ex As Exception
-
-
+            m_dsixfms.CloseConnection()
+            MsgBox("Fehler beim Laden der Dokumente!", MsgBoxStyle.Critical, "ixFMS Dokumente...")
         End Try
         Me.BackColor = Color.White
         ' Stays disabled until a document is selected and editing is allowed.
@@ -71,6 +71,9 @@ Public Class FDocixfms
                 m_dsixfms.CloseConnection()
             End If
         Catch ex As Exception
+            m_dsixfms.CloseConnection()
+            cmbWord.DataSource = Nothing
+            MsgBox("Fehler beim Laden der Unterkategorien!", MsgBoxStyle.Critical, "ixFMS Zuweisung...")
         End Try
 
     End Sub
@@ -90,6 +93,7 @@ Public Class FDocixfms
     End Sub
 
     Private Sub cmdAttach_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAttach.Click
+        Dim cmd As IDbCommand = Nothing
         Try
             If txtDesc.Text.Length > 0 Then
                 errPro.SetError(txtDesc, String.Empty)
@@ -102,7 +106,7 @@ Public Class FDocixfms
             m_dsixfms.OpenConnection()
             ' The panel is only enabled while an item is selected, so index 0 exists here.
             Dim item As ListViewItem = lstixDocs.SelectedItems.Item(0)
-            Dim cmd As IDbCommand = m_dsixfms.Connection.CreateCommand
+            cmd = m_dsixfms.Connection.CreateCommand
             cmd.CommandText = "SELECT DocID FROM T_DOC_EXT WHERE DocID=" & item.Tag
 
             ' ExecuteScalar returns Nothing when no T_DOC_EXT row exists for this DocID, so a
@@ -126,9 +130,12 @@ Public Class FDocixfms
             item.SubItems.Item(2).Text = cmbCat.Text
             item.SubItems.Item(3).Text = cmbWord.Text
 
+            cmd.Dispose()
             m_dsixfms.CloseConnection()
             MsgBox("Dokument erfolgreich zugewiesen!", MsgBoxStyle.Information, "ixFMS Zuweisung...")
         Catch ex As Exception
+            If cmd IsNot Nothing Then cmd.Dispose()
+            m_dsixfms.CloseConnection()
             MsgBox("Fehler beim Zuweisen des Dokuments!", MsgBoxStyle.Critical, "ixFMS Zuweisung...")
         End Try
 
