@@ -115,8 +115,8 @@ Partial Public Class FEditLDB
     Private Sub cmdAdd_Click(sender As Object, e As EventArgs) Handles cmdAdd.Click
         Try
             If tbBundesland.Text.ToString() <> String.Empty AndAlso tbBundeslandNr.Text.ToString() <> String.Empty Then
-                ' A state code that cannot convert to Integer throws, and the catch below only
-                ' logs it without telling the user.
+                ' A state code that cannot convert to Integer throws, and the catch below
+                ' reports it to the user.
                 If FMLDB.InsertBundesland(m_ds, CInt(cmbStaatsKz.SelectedValue), tbBundesland.Text.ToString(), tbBundeslandNr.Text.ToString()) Then
                     MsgBox("Speichern erfolgreich.", MsgBoxStyle.Information)
                     ' Only a successful insert refreshes the state grid and the district list.
@@ -128,7 +128,7 @@ Partial Public Class FEditLDB
             End If
 
         Catch ex As Exception
-            TORTERIO.LogHandler.LogError(GetType(FEditLDB), "Fehler beim Hinzufügen eines Bundeslandes", ex)
+            TORTERIO.LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Hinzufügen eines Bundeslandes", ex)
         End Try
 
     End Sub
