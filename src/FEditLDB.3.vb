@@ -124,6 +124,7 @@ Partial Public Class FEditLDB
     Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
 
         Try
+            Dim bTest As Boolean = True
             For Each dr As DataRow In m_dtBundesland.Rows
 
                 Dim rs As DataRowState = CType(dr.RowState, System.Data.DataRowState)
@@ -131,17 +132,21 @@ Partial Public Class FEditLDB
                 ' Only Modified rows are written. Rows in any other state are passed over by this
                 ' loop.
                 If rs = DataRowState.Modified Then
-                    BLL.FMLDB.UpdateBundesland(m_ds, CStr(dr("bdlname")), CStr(dr("bdlnr")))
+                    If Not BLL.FMLDB.UpdateBundesland(m_ds, CStr(dr("bdlname")), CStr(dr("bdlnr"))) Then
+                        bTest = False
+                    End If
                 End If
             Next
 
             ' AcceptChanges resets every row to Unchanged, so the next save does not send these
-            ' rows again. This runs whatever UpdateBundesland returned.
-            m_dtBundesland.AcceptChanges()
-            cmdSave.Enabled = False
-            MsgBox("Update erfolgreich.", MsgBoxStyle.Information)
+            ' rows again. This runs only when every UpdateBundesland call succeeded.
+            If bTest Then
+                m_dtBundesland.AcceptChanges()
+                cmdSave.Enabled = False
+                MsgBox("Update erfolgreich.", MsgBoxStyle.Information)
+            End If
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Speichern", ex)
         End Try
     End Sub
 
@@ -152,9 +157,9 @@ Partial Public Class FEditLDB
             ' ValueMember is set.
             cmbBundesland.DisplayMember = "bdlname"
             cmbBundesland.ValueMember = "bdlnr"
-            ' The provinces come from m_tStaat, not from a combo. If the text is not numeric, CInt
+            ' The provinces come from the state selected in cmbStaatBez. If its value is not numeric, CInt
             ' throws and the error is only logged.
-            cmbBundesland.DataSource = BLL.FMLDB.SelectBDLList(m_ds, CInt(m_tStaat))
+            cmbBundesland.DataSource = BLL.FMLDB.SelectBDLList(m_ds, CInt(cmbStaatBez.SelectedValue))
             ' With no provinces there is nothing to select, so the district grid is cleared here
             ' rather than left showing entries from the previous state.
             If CType(cmbBundesland.DataSource, DataTable).Rows.Count = 0 Then
@@ -200,7 +205,7 @@ Partial Public Class FEditLDB
                 MsgBox("Textboxen müssen ausgefüllt werden.", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Hinzufügen des Bezirks", ex)
         End Try
     End Sub
 
@@ -238,7 +243,7 @@ Partial Public Class FEditLDB
                 MsgBox("Update erfolgreich.", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Speichern", ex)
         End Try
     End Sub
 
@@ -285,7 +290,8 @@ Partial Public Class FEditLDB
             cmbBundeslandGem.DataSource = BLL.FMLDB.SelectBDLList(m_ds, CInt(cmbStaatGem.SelectedValue))
 
         Catch ex As Exception
-
+            cmbBundeslandGem.DataSource = Nothing
+            LogHandler.LogError(GetType(FEditLDB), "Fehler beim Laden der Bundesländer", ex)
         End Try
     End Sub
 
@@ -317,7 +323,8 @@ Partial Public Class FEditLDB
             dgGem.DataSource = m_dtGem
             cmdSaveGem.Enabled = False
         Catch ex As Exception
-
+            dgGem.DataSource = Nothing
+            LogHandler.LogError(GetType(FEditLDB), "Fehler beim Laden der Gemeinden", ex)
         End Try
     End Sub
 
@@ -338,7 +345,7 @@ Partial Public Class FEditLDB
                 MsgBox("Textboxen müssen ausgefüllt werden.", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Hinzufügen der Gemeinde", ex)
         End Try
     End Sub
 
@@ -364,7 +371,7 @@ Partial Public Class FEditLDB
                 MsgBox("Update erfolgreich.", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Speichern", ex)
         End Try
     End Sub
 
