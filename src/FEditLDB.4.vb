@@ -157,7 +157,7 @@ Partial Public Class FEditLDB
                 If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
                 Dim dr As DataRowView = dgGRST.Rows(e.RowIndex).DataBoundItem
-                FMLDB.DeleteGST(m_ds, dr("KGNR"), dr("GSTNR"), dr("EZNR"))
+                If Not FMLDB.DeleteGST(m_ds, dr("KGNR"), dr("GSTNR"), dr("EZNR")) Then Exit Try
                 ' AcceptChanges removes the Deleted row at once, so the table keeps no pending
                 ' deletion and the grid updates without a reload.
                 dr.Row.Delete()
@@ -189,7 +189,7 @@ Partial Public Class FEditLDB
 
     Private Sub dgKG_CellContextMenuStripNeeded(sender As System.Object, e As System.Windows.Forms.DataGridViewCellContextMenuStripNeededEventArgs) Handles dgKG.CellContextMenuStripNeeded
         Try
-            dgKG.Rows(e.RowIndex).Selected = True
+            If e.RowIndex >= 0 Then dgKG.Rows(e.RowIndex).Selected = True
         Catch ex As Exception
             LogHandler.ShowError(GetType(FEditLDB), "Fehler  " & ex.Message, ex)
         End Try
