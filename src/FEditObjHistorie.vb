@@ -56,13 +56,14 @@ Public Class FEditObjHistorie
 
     Private Sub cmbLiegId_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLiegId.SelectedIndexChanged
         Try
-            ' Errors are swallowed here, so a failed load leaves both lists with their previous
-            ' contents.
+            ' On a failed load both lists are emptied and the error is shown.
             cmbObjID.DataSource = FMObjektHistorieLayer.SelectObjHistorieObjId(m_datasource, cmbLiegId.SelectedValue)
 
             cmbPrNr.DataSource = FMObjektHistorieLayer.SelectObjProjeNr(m_datasource, cmbLiegId.SelectedValue)
         Catch ex As Exception
-
+            cmbObjID.DataSource = Nothing
+            cmbPrNr.DataSource = Nothing
+            MsgBox("Fehler beim Laden. " & ex.Message)
         End Try
     End Sub
 
@@ -112,6 +113,8 @@ Public Class FEditObjHistorie
                 Next
             End If
         Catch ex As Exception
+            bSave.Enabled = False
+            MsgBox("Fehler beim Laden. " & ex.Message)
         End Try
     End Sub
 
