@@ -55,7 +55,7 @@ Public Class FGBA
 
 
           Catch ex As Exception
-
+            MsgBox(ex.Message)
           End Try
         End With
         m_DataSource.CloseConnection()
@@ -95,6 +95,9 @@ Public Class FGBA
       With m_DataSource.Connection
         Dim reportinfo = GetReportInformation(GBAReportPath)
 
+        If reportinfo Is Nothing Then
+          MsgBox("Grundbuchsauszugvorlage konnte nicht gelesen werden!")
+        Else
         For Each ds In reportinfo.DataSources
           Dim cmd As IDbCommand = .CreateCommand()
           ' Timeout is in seconds, per query.
@@ -121,14 +124,16 @@ Public Class FGBA
 
 
             Catch ex As Exception
-
+              MsgBox(ex.Message)
             End Try
 
           End Using
         Next
+        End If
 
 
       End With
+      m_DataSource.CloseConnection()
 
 
       repView.RefreshReport()
