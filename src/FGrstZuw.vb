@@ -387,7 +387,7 @@ Public Class FGrstZuw
         If s = mnuAddGRST.Name Then
             lnklblZuwGRST_LinkClicked(Nothing, Nothing)
         ElseIf s = mnuRemGRST.Name Then
-            If Not m_Datasource Is Nothing Then
+            If Not m_Datasource Is Nothing AndAlso m_SecPolicy.AllowWrite Then
                 Dim command As System.Data.IDbCommand
 
                 Try
@@ -409,6 +409,7 @@ Public Class FGrstZuw
                     ' menu and clicking would remove a different grid row.
                     Me.dgGrst.Rows.RemoveAt(Me.m_RowIndex)
                 Catch ex As Exception
+                    LogHandler.ShowError(GetType(FGrstZuw), "Fehler beim Löschen des Grundstücks!", ex)
                 End Try
                 ' Placed outside the Try so the connection is closed even when the delete fails.
                 m_Datasource.CloseConnection()
