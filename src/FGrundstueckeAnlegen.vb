@@ -171,9 +171,9 @@ Public Class FGrundstueckeAnlegen
                         End If
 
                         ' Parcel and site are linked through rkv_id88 and the parcel key. The link
-                        ' is inserted only when this exact combination is not yet present.
+                        ' is inserted only when rkv_id88 is set and this exact combination is not yet present.
                         sql = "select * from T_LIEG_ZUW_GRST where liegid='" & SqlText(drItem.Item("rkv_id88")) & "' and kgnr='" & SqlText(drItem.Item("kgnr")) & "' and eznr='" & SqlText(drItem.Item("ez")) & "' and gstnr='" & SqlText(drItem.Item("grsnummer")) & "'"
-                        If m_ds.RunQuery(sql).Rows.Count = 0 Then
+                        If Not IsDBNull(drItem.Item("rkv_id88")) AndAlso m_ds.RunQuery(sql).Rows.Count = 0 Then
                             'verknüpfung anlegen LiegZuwGrst
                             Dim sqlins As String = "INSERT INTO T_LIEG_ZUW_GRST (liegid,kgnr,eznr,gstnr) Values('" & SqlText(drItem.Item("rkv_id88")) & "','" & SqlText(drItem.Item("kgnr")) & "','" & SqlText(drItem.Item("ez")) & "','" & SqlText(drItem.Item("grsnummer")) & "')"
                             m_ds.ExcecuteNonQuery(sqlins)
