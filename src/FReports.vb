@@ -20,10 +20,10 @@ Public Class FReports
     Private Sub FReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If IO.Directory.Exists(RepPath) Then
             Dim di As New IO.DirectoryInfo(RepPath)
-            ' The "Lieg_" prefix is removed for display and added again in cmdShow_Click. Replace
-            ' removes every occurrence, so a file like "Lieg_Lieg_X" would not round-trip.
+            ' The "Lieg_" prefix is removed for display and added again in cmdShow_Click. Only the
+            ' leading prefix is removed, so a file like "Lieg_Lieg_X" round-trips.
             For Each f As IO.FileInfo In di.GetFiles("Lieg_*.rdlc")
-                cmbReports.Items.Add(IO.Path.GetFileNameWithoutExtension(f.FullName).Replace("Lieg_", ""))
+                cmbReports.Items.Add(IO.Path.GetFileNameWithoutExtension(f.FullName).Substring("Lieg_".Length))
             Next
         End If
         ' With no report files nothing is selected, and cmdShow_Click then looks for
@@ -39,6 +39,7 @@ Public Class FReports
     If repInfo IsNot Nothing Then
       Try
         Me.SuspendLayout()
+        Try
 
         ' A new viewer is created for each report, so the previous report, its parameters and its
         ' data sources are discarded.
@@ -75,6 +76,7 @@ Public Class FReports
         Dim ds As TORTERIODataSource = XMLProject.ActiveProject.GetDataSource(My.Settings.DataSource)
         Dim cnn = ds.Connection
         ds.OpenConnection()
+        Try
 
         Dim cmd = ds.Connection.CreateCommand
         Dim da = ds.GetDataAdapter(cmd)
@@ -94,9 +96,13 @@ Public Class FReports
           End If
         Next
 
+        Finally
         'close connection
         ds.CloseConnection()
+        End Try
+        Finally
         Me.ResumeLayout()
+        End Try
         repView.RefreshReport()
       Catch ex As Exception
         MsgBox("Beim Erstellen des Berichts ist ein Fehler aufgetreten!" + (vbCrLf + ex.Message), MsgBoxStyle.Critical, "Berichte..")
