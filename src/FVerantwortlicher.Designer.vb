@@ -96,6 +96,7 @@ Partial Class FVerantwortlicher
         Me.dgStammdaten.AllowUserToDeleteRows = False
         Me.dgStammdaten.AllowUserToResizeRows = False
         DataGridViewCellStyle11.BackColor = System.Drawing.Color.Cornsilk
+        Me.dgStammdaten.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle11
         Me.dgStammdaten.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -108,6 +109,7 @@ Partial Class FVerantwortlicher
         DataGridViewCellStyle12.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(185, Byte), Integer), CType(CType(151, Byte), Integer))
         DataGridViewCellStyle12.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle12.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgStammdaten.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle12
         Me.dgStammdaten.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle13.BackColor = System.Drawing.SystemColors.Window
@@ -116,6 +118,7 @@ Partial Class FVerantwortlicher
         DataGridViewCellStyle13.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle13.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle13.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgStammdaten.DefaultCellStyle = DataGridViewCellStyle13
         Me.dgStammdaten.EnableHeadersVisualStyles = False
         Me.dgStammdaten.Location = New System.Drawing.Point(12, 145)
         Me.dgStammdaten.Margin = New System.Windows.Forms.Padding(6, 0, 6, 0)
@@ -128,6 +131,7 @@ Partial Class FVerantwortlicher
         DataGridViewCellStyle14.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle14.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle14.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgStammdaten.RowHeadersDefaultCellStyle = DataGridViewCellStyle14
         Me.dgStammdaten.RowHeadersWidth = 25
         Me.dgStammdaten.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.dgStammdaten.ShowEditingIcon = False
