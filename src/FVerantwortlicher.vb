@@ -13,6 +13,7 @@ Public Class FVerantwortlicher
     Dim m_dt As DataTable
     Dim m_sec As LROOESecurityPolicy
     Dim m_DialogResult As DialogResult = DialogResult.Cancel
+    Dim m_SaveFailed As Boolean = False
 
     Public Sub New(ByVal ds As TORTERIO.XMLStructure.TORTERIODataSource, ByVal LiegID As String, ByVal ObjID As String, ByVal secpolicy As LROOESecurityPolicy)
 
@@ -106,7 +107,7 @@ Public Class FVerantwortlicher
             If Not m_sec.AllowWrite Then
                 Me.dgStammdaten.ReadOnly = True
                 Me.cmdAdd.Enabled = False
-                Me.dgStammdaten.Columns("colDelete").Visible = False
+                If Me.dgStammdaten.Columns.Contains("colDelete") Then Me.dgStammdaten.Columns("colDelete").Visible = False
                 Me.dgStammdaten.Columns("colZuw").Visible = False
             Else
                 ' From level 560 a writer can only reassign persons through colZuw. The header
@@ -225,10 +226,9 @@ Public Class FVerantwortlicher
                         Dim drview As DataRowView = CType(Me.dgStammdaten.Rows(e.RowIndex).DataBoundItem, System.Data.DataRowView)
                         sql = " Delete from T_FMS_PERSON_VIRTUELLE where RefPNR in (select RefPNR from T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE where Kategorie=@kat and unterscheidung='Elemente' and lieg_id=@liegid and  obj_id=@objid)"
                         m_ds.ExcecuteNonQuery(sql, m_ds.GetNewParameter("@kat", drview("Kategorie")), m_ds.GetNewParameter("@liegid", m_LiegID), m_ds.GetNewParameter("@objid", drview("rkvid").ToString.Substring(7, 3)))
-                        ' This condition reduces to lieg_id=@liegid. It removes the property-level
-                        ' record and the records of every object of the property for this
-                        ' category.
-                        sql = "Delete from T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE where Kategorie=@kat and unterscheidung='Elemente' and ((lieg_id=@liegid and obj_id=@objid) or lieg_id=@liegid)"
+                        ' This condition matches the member delete above. It removes only the
+                        ' record of this object for this category.
+                        sql = "Delete from T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE where Kategorie=@kat and unterscheidung='Elemente' and (lieg_id=@liegid and obj_id=@objid)"
                         m_ds.ExcecuteNonQuery(sql, m_ds.GetNewParameter("@kat", drview("Kategorie")), m_ds.GetNewParameter("@liegid", m_LiegID), m_ds.GetNewParameter("@objid", drview("rkvid").ToString.Substring(7, 3)))
                         sql = ""
                         ' Resyncs the remaining memberships and group names. The reload then drops
@@ -245,7 +245,7 @@ Public Class FVerantwortlicher
                     ' Lieg > 0 marks an existing property-level group, and clicking again only
                     ' reloads. Otherwise the category-wide person is ensured first, then the
                     ' property-level group is created, then its members are filled.
-                    If Not drview("Lieg") > 0 Then
+                    If Not drview("Lieg") > 0 AndAlso m_sec.AllowWrite Then
                         CheckKategorieExist(drview)
                         VirLieg(drview)
                         drview("lieg") = 1
@@ -257,7 +257,7 @@ Public Class FVerantwortlicher
                     ' Same as above for the object-level group. It is created for the object
                     ' selected in cmbObjekt, which is also the object the grid rows were loaded
                     ' for.
-                    If Not drview("LiegObj") > 0 Then
+                    If Not drview("LiegObj") > 0 AndAlso m_sec.AllowWrite Then
                         CheckKategorieExist(drview)
 
                         VirLiegObj(drview)
@@ -427,12 +427,14 @@ Public Class FVerantwortlicher
 
     Private Sub Speichern()
         Try
+            m_SaveFailed = False
             For Each dr As DataRow In m_dt.Rows
                 ' Only rows edited since loading are written, and each one resyncs its groups.
                 If dr.RowState = DataRowState.Modified Then
                     SpeichernVirtuellePersonen(dr)
                 End If
             Next
+            If m_SaveFailed Then Exit Sub
             MsgBox("Speichern erfolgreich", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             cmdSave.Enabled = False
             m_DialogResult = DialogResult.OK
@@ -563,7 +565,7 @@ Public Class FVerantwortlicher
             ' their members have changed.
             UpdatePersonIdent(dr("kategorie").ToString, m_LiegID)
         Catch ex As Exception
-            m_ds.RollbackTransaction()
+            m_SaveFailed = True
             LogHandler.ShowError(GetType(FVerantwortlicher), "Fehler beim Speichern der Virtuellen " & vbNewLine & ex.Message, ex)
         End Try
     End Sub
