@@ -86,7 +86,7 @@ Public Class GDBBLL
         Sql = FillPlaceholders(Sql, Values)
         Cmd.CommandText = Sql
 
-        Return (Cmd.ExecuteScalar Is Nothing)
+        Return (Cmd.ExecuteScalar IsNot Nothing)
     End Function
 
     Public Shared Sub CopyBlattNr(ByVal Cmd As Data.Common.DbCommand,
