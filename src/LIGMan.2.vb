@@ -231,12 +231,18 @@ Partial Public Class LIGMan
                             ' The connection is closed before switching panels, and the catch
                             ' closes it as well, so neither path leaves it open.
                             m_datasource.CloseConnection()
-                            SelectActivePanel("liegbearbeitung")
+                            If dt.Rows.Count > 0 Then
+                                SelectActivePanel("liegbearbeitung")
+                            Else
+                                SelectActivePanel("dglig")
+                            End If
                         Catch ex As Exception
                             If m_datasource IsNot Nothing Then
                                 m_datasource.CloseConnection()
                             End If
-                            m_LiegBearbeitung.Dispose()
+                            If m_LiegBearbeitung IsNot Nothing Then
+                                m_LiegBearbeitung.Dispose()
+                            End If
                             SelectActivePanel("dglig")
                         End Try
                     End If
@@ -272,6 +278,7 @@ Partial Public Class LIGMan
                         todeleteItems.Add(dRow)
                     End If
                 Catch ex As Exception
+                    todeleteItems.Add(dRow)
                 End Try
             Next
 
@@ -294,10 +301,10 @@ Partial Public Class LIGMan
                     TORTERIO.RKVView.CommonUIControls.Tools.DataGridViewServiceProvider.Fill(dgLIG, dt)
                 End If
                 m_dt = dt
-                TORTERIO.RKVView.CommonUIControls.Tools.DataGridViewServiceProvider.Fill(dgLIG, m_dt)
                 ' Only the rows left after the access filter are published.
                 PublishInfo(dt)
             Catch ex As Exception
+                ShowError(GetType(LIGMan), "Fehler beim Laden der Liegenschaftsliste " & ControlChars.NewLine & ex.Message, ex)
             End Try
 
 
