@@ -110,7 +110,14 @@ Partial Public Class LIGMan
 
 				dt = m_datasource.RunQuery(liegnr)
 				If dt.Rows.Count > 0 Then
-					dt.Columns(0).DataType = GetType(String)
+					Dim sdt As DataTable = dt.Clone()
+					sdt.Columns(0).DataType = GetType(String)
+					For Each srcRow As DataRow In dt.Rows
+						Dim vals As Object() = srcRow.ItemArray
+						If Not IsDBNull(vals(0)) Then vals(0) = Convert.ToString(vals(0))
+						sdt.Rows.Add(vals)
+					Next
+					dt = sdt
 				Else
 					dt.Columns.Clear()
 					dt.Columns.Add("MyCol", GetType(String))
@@ -151,6 +158,7 @@ Partial Public Class LIGMan
 	End Sub
 
 	Private Function FillLiegListFilter() As Integer
+		Dim mysqlcmd As IDbCommand = Nothing
 		Try
 			Dim FirstRowOld As Integer = dgLIG.FirstDisplayedScrollingRowIndex
 			Dim selRow As Integer = -100
@@ -168,7 +176,7 @@ Partial Public Class LIGMan
 			FillLiegListFilter = 0
 			m_datasource.OpenConnection()
 
-			Dim mysqlcmd As IDbCommand = m_datasource.Connection.CreateCommand
+			mysqlcmd = m_datasource.Connection.CreateCommand
 			mysqlcmd.CommandText = AdaptFilterSql(DBLayer.GetsqlLiegListFilter_SS())
 			mysqlcmd.CommandText = mysqlcmd.CommandText.Replace("@liegid", "'" + cmbLiegID.Text.Replace("*", "%").Replace("'", "''") + "'")
 			mysqlcmd.CommandText = mysqlcmd.CommandText.Replace("@weinheit", "'" + cmbWEinheit.Text.Replace("*", "%").Replace("'", "''") + "'")
@@ -200,7 +208,7 @@ Partial Public Class LIGMan
 							liegToDelete.Add(currRow)
 						End If
 					Catch ex As Exception
-
+						liegToDelete.Add(currRow)
 					End Try
 				Next
 				For Each currRow As DataRow In liegToDelete
@@ -237,7 +245,13 @@ Partial Public Class LIGMan
 				dgLIG.Sort(dgLIG.Columns(SortColumn), sOrder)
 			End If
 		Catch ex As Exception
-
+			If mysqlcmd IsNot Nothing Then
+				mysqlcmd.Dispose()
+			End If
+			If Not m_datasource Is Nothing Then
+				m_datasource.CloseConnection()
+			End If
+			MsgBox("Fehler beim Laden der Liegenschaftsliste!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
 		End Try
 	End Function
 
@@ -361,6 +375,8 @@ Partial Public Class LIGMan
 	End Sub
 
 	Private Sub cmdLiegInfoRep_Click(sender As Object, e As EventArgs) Handles cmdLiegInfoRep.Click
+		Dim r As Form = Nothing
+		Dim rpt As Microsoft.Reporting.WinForms.ReportViewer = Nothing
 		Try
 			Dim LigIDs As String = ""
 
@@ -378,8 +394,8 @@ Partial Public Class LIGMan
 				Dim reportDS As DataTable = m_datasource.RunQuery(reportQuery.Replace("@liegid", LigIDs))
 				m_datasource.CloseConnection()
 
-				Dim r As New Form
-				Dim rpt As New Microsoft.Reporting.WinForms.ReportViewer()
+				r = New Form
+				rpt = New Microsoft.Reporting.WinForms.ReportViewer()
 				r.StartPosition = FormStartPosition.CenterParent
 				r.Size = New Size(Me.Width - 100, Me.Height - 100)
 				r.Text = "Liegenschaftskurzinfo..."
@@ -402,7 +418,16 @@ Partial Public Class LIGMan
 			GC.Collect()
 			GC.WaitForPendingFinalizers()
 		Catch ex As Exception
-
+			If rpt IsNot Nothing Then
+				rpt.Dispose()
+			End If
+			If r IsNot Nothing Then
+				r.Dispose()
+			End If
+			If Not m_datasource Is Nothing Then
+				m_datasource.CloseConnection()
+			End If
+			MsgBox("Fehler beim Erstellen der Liegenschaftskurzinfo!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
 		End Try
 	End Sub
 
@@ -463,7 +488,7 @@ Partial Public Class LIGMan
 				MsgBox("Bitte wählen Sie zuerst die Liegenschaften aus, über welche Sie Informationen erhalten wollen!", MsgBoxStyle.Information, "Liegenschaftskurzinfo...")
 			End If
 		Catch ex As Exception
-
+			MsgBox("Fehler beim Öffnen der Berichte!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
 		End Try
 	End Sub
 
