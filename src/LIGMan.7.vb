@@ -210,7 +210,7 @@ Partial Public Class LIGMan
                         ' Building data comes in column pairs starting at column 4: the name is in
                         ' column z and its address in column z + 1. The loop stops at the first
                         ' empty name.
-                        For z As Integer = 4 To 40 Step 2
+                        For z As Integer = 4 To value1.GetUpperBound(1) Step 2
                             If value1(myRow, z) = String.Empty Then
                                 ' If there is no building in column 4, one building is made from
                                 ' column 2 and the address in column 3. This gives every property
@@ -251,19 +251,19 @@ Partial Public Class LIGMan
                                 im = New InsertUpateManager(m_datasource, "fmsproject")
                                 im.AddDataParameter("name", value1(myRow, z))
                                 im.AddDataParameter("namesort", value1(myRow, z))
-                                im.AddDataParameter("name2", tmpLiegID & "-00" & i)
+                                im.AddDataParameter("name2", tmpLiegID & "-" & i.ToString("000"))
                                 im.AddDataParameter("parentid", tmpLiegParetID)
                                 im.AddDataParameter("classid", "3")
-                                im.AddDataParameter("rkv_key", tmpLiegID & "-00" & i)
+                                im.AddDataParameter("rkv_key", tmpLiegID & "-" & i.ToString("000"))
                                 InsertUpdate(im)
                                 im.PerformInsert()
 
 
                                 im = New InsertUpateManager(m_datasource, "T_OBJEKT")
                                 im.AddDataParameter("liegid", tmpLiegID)
-                                im.AddDataParameter("objid", "00" & i)
+                                im.AddDataParameter("objid", i.ToString("000"))
                                 im.AddDataParameter("bez", value1(myRow, z))
-                                If value1(myRow, z + 1) IsNot Nothing Then
+                                If z + 1 <= value1.GetUpperBound(1) AndAlso value1(myRow, z + 1) IsNot Nothing Then
                                     mystrArr = value1(myRow, z + 1).ToString.Split(" ")
                                     im.AddDataParameter("strasse", mystrArr(0))
                                     If (mystrArr.Length > 1) Then
@@ -347,7 +347,7 @@ Partial Public Class LIGMan
                 Dim myRow As Integer = 2
                 Do
 
-                    If value1(myRow, 1) = String.Empty AndAlso value1(myRow, 2) = String.Empty Then
+                    If Convert.ToString(value1(myRow, 1)) = String.Empty AndAlso value1(myRow, 2) = String.Empty Then
                         Exit Do
                     Else
                         Dim im As New InsertUpateManager(m_datasource, "T_Liegenschaft")
@@ -383,6 +383,7 @@ Partial Public Class LIGMan
                             tmpStr = tmpStr.Replace("Test Thomas", W_D)
                             tmpStr = tmpStr.Replace("Thomas Test", W_D)
                             tmpStr = tmpStr.Replace("Demo Daniel", H_P)
+                            tmpStr = tmpStr.Replace("Daniel Demo", H_P)
                             im.AddDataParameter("BRAND_BEAUF", tmpStr)
                         End If
                         Dim tmpStr2 As String = ""
@@ -397,6 +398,7 @@ Partial Public Class LIGMan
                             tmpStr2 = tmpStr2.Replace("Test Thomas", W_D)
                             tmpStr2 = tmpStr2.Replace("Thomas Test", W_D)
                             tmpStr2 = tmpStr2.Replace("Demo Daniel", H_P)
+                            tmpStr2 = tmpStr2.Replace("Daniel Demo", H_P)
                             im.AddDataParameter("BRAND_VERTRET", tmpStr2)
                         End If
 
