@@ -169,36 +169,35 @@ Public Class LiegAnVerkauf
                     DataAdapter.Dispose()
                     If tdt.Rows.Count > 0 Then
                         Dim tRow As DataRow = tdt.Rows(0)
-                        ' CStr throws on a DBNull column, and the catch below swallows it. The
-                        ' first NULL in a CStr column therefore stops filling every field after
-                        ' it. The columns read with ToString turn NULL into an empty string
-                        ' instead.
-                        Me.txtLiegIdAnVer.Text = CStr(tRow.Item("LiegId"))
-                        Me.txtWirEinAnVer.Text = CStr(tRow.Item("wirtschaftseinheit"))
-                        Me.cmbAnVerArt.Text = CStr(tRow.Item("art"))
-                        Me.txtMappenNrAnVer.Text = CStr(tRow.Item("mappen_nr"))
-                        Me.txtVertragsNr.Text = CStr(tRow.Item("vertrags_nr"))
-                        Me.cmbVertragsArt.Text = CStr(tRow.Item("vertrags_art"))
-                        Me.txtDatum1Ver.Text = M_Shared.DateFromDB(CStr(tRow.Item("datum_1")), My.Resources.strDateFormatProgramm)
-                        Me.txtDatum2Ver.Text = M_Shared.DateFromDB(CStr(tRow.Item("datum_2")), My.Resources.strDateFormatProgramm)
-                        Me.txtDatum3Ver.Text = M_Shared.DateFromDB(CStr(tRow.Item("datum_3")), My.Resources.strDateFormatProgramm)
-                        Me.txtBName1.Text = CStr(tRow.Item("name_1"))
-                        Me.txtBAdresse1.Text = CStr(tRow.Item("adresse_1"))
-                        Me.txtBName2.Text = CStr(tRow.Item("name_2"))
-                        Me.txtBAdresse2.Text = CStr(tRow.Item("adresse_2"))
-                        Me.txtBName3.Text = CStr(tRow.Item("name_3"))
-                        Me.txtBAdresse3.Text = CStr(tRow.Item("adresse_3"))
+                        ' Every column is read with ToString, which turns NULL into an empty
+                        ' string.
+                        Me.txtLiegIdAnVer.Text = tRow.Item("LiegId").ToString
+                        Me.txtWirEinAnVer.Text = tRow.Item("wirtschaftseinheit").ToString
+                        Me.cmbAnVerArt.Text = tRow.Item("art").ToString
+                        Me.txtMappenNrAnVer.Text = tRow.Item("mappen_nr").ToString
+                        Me.txtVertragsNr.Text = tRow.Item("vertrags_nr").ToString
+                        Me.cmbVertragsArt.Text = tRow.Item("vertrags_art").ToString
+                        Me.txtDatum1Ver.Text = M_Shared.DateFromDB(tRow.Item("datum_1").ToString, My.Resources.strDateFormatProgramm)
+                        Me.txtDatum2Ver.Text = M_Shared.DateFromDB(tRow.Item("datum_2").ToString, My.Resources.strDateFormatProgramm)
+                        Me.txtDatum3Ver.Text = M_Shared.DateFromDB(tRow.Item("datum_3").ToString, My.Resources.strDateFormatProgramm)
+                        Me.txtBName1.Text = tRow.Item("name_1").ToString
+                        Me.txtBAdresse1.Text = tRow.Item("adresse_1").ToString
+                        Me.txtBName2.Text = tRow.Item("name_2").ToString
+                        Me.txtBAdresse2.Text = tRow.Item("adresse_2").ToString
+                        Me.txtBName3.Text = tRow.Item("name_3").ToString
+                        Me.txtBAdresse3.Text = tRow.Item("adresse_3").ToString
                         Me.txtGrundbuchAnVer.Text = tRow.Item("grundbuch").ToString
                         Me.txtGerichtAnVer.Text = tRow.Item("bezirksgericht").ToString
                         Me.txtEZAnVer.Text = tRow.Item("einlagezahl").ToString
                         Me.txtFlaecheAnVer.Text = M_Shared.NumberFromDB(tRow.Item("flaeche_m2").ToString, "N0")
                         Me.txtVWert.Text = M_Shared.NumberFromDB(tRow.Item("kaufverkaufwert").ToString, "N2")
                         Me.txtGebuehren.Text = M_Shared.NumberFromDB(tRow.Item("wertgebuehr").ToString, "N2")
-                        Me.txtAnmerkungVer.Text = CStr(tRow.Item("anmerkung"))
+                        Me.txtAnmerkungVer.Text = tRow.Item("anmerkung").ToString
                     End If
                 Catch ex As Exception
 
                 End Try
+                tCmd.Dispose()
                 tDs.CloseConnection()
                 ' Filling the fields raised TextChanged and set Dirty, so it is reset once the
                 ' record is shown.
@@ -214,6 +213,7 @@ Public Class LiegAnVerkauf
         ' ValidateChildren raises Validating on each control. OnControlValidating then runs the
         ' parser, and any failure makes this False.
         If Me.ValidateChildren Then
+            Dim tSaved As Boolean = True
             If Not m_LiegId = String.Empty Then
                 If XMLStructure.XMLProject.ActiveProject IsNot Nothing Then
                     If XMLStructure.XMLProject.ActiveProject.GetDataSource(My.Settings.DataSource) IsNot Nothing Then
@@ -260,7 +260,7 @@ Public Class LiegAnVerkauf
                                     Me.cmdSaveAnVer.Text = "Speichern"
                                 End If
                             Catch ex As Exception
-
+                                tSaved = False
                                 MsgBox("Ein Fehler ist beim Speichern der Daten aufgetreten! Transaktion wird rückgängig gemacht.", MsgBoxStyle.Critical, "Speichern...")
 
                             End Try
@@ -270,9 +270,9 @@ Public Class LiegAnVerkauf
                     End If
                 End If
             End If
-            ' True means validation passed. It is also returned when saving was skipped (empty
-            ' LiegId, no project or data source, no connection) or when the statement threw.
-            Return True
+            ' True means validation passed and no statement threw. It is also returned when saving
+            ' was skipped (empty LiegId, no project or data source, no connection).
+            Return tSaved
         Else
             MsgBox("Im Formular wurden noch Eingabefehler oder Fehlende Eingaben gefunden!", MsgBoxStyle.Critical, "Eingabeprüfung...")
             Return False
@@ -344,7 +344,7 @@ Public Class LiegAnVerkauf
     Private Sub cmdSaveAnVer_Click(sender As System.Object, e As System.EventArgs) Handles cmdSaveAnVer.Click
         If SaveAnVerkauf() Then
             ' A successful insert has already switched the mode to Edit, so Dirty is cleared then
-            ' as well. It stays set only when the insert failed and the mode is still Add.
+            ' as well. It stays set only while the mode is still Add.
             If Me.m_LiegMode = ModeEnum.Edit Then
                 Dirty = False
             End If
@@ -358,10 +358,10 @@ Public Class LiegAnVerkauf
     'Finalize Button in der Formularsteuerung gedrückt...
     Private Sub cmdFinalizeAnVer_Click(sender As System.Object, e As System.EventArgs) Handles cmdFinalizeAnVer.Click
         If Dirty Then
-            ' Dirty is cleared before saving, and the result of SaveAnVerkauf is not checked.
-            ' EditFinalized is raised whether or not the save succeeded.
+            ' Dirty is cleared only after a successful save. If the save fails, the editor stays
+            ' open.
+            If Not SaveAnVerkauf() Then Return
             Dirty = False
-            SaveAnVerkauf()
         End If
         cmdCancelAnVer_Click(sender, e)
     End Sub
@@ -387,7 +387,7 @@ Public Class LiegAnVerkauf
             m_DataSource.OpenConnection()
             Try
                 ' Tracking is off so binding the lookups does not mark the record dirty. If a
-                ' query throws, the flag stays True and no later change is tracked.
+                ' query throws, the flag is reset in the catch.
                 m_ChangeTrackingDisabled = True
                 'Anver-Eingabe
                 'Art
@@ -403,7 +403,7 @@ Public Class LiegAnVerkauf
                 Me.cmbVertragsArt.SelectionLength = 0
                 m_ChangeTrackingDisabled = False
             Catch ex As Exception
-
+                m_ChangeTrackingDisabled = False
             End Try
             m_DataSource.CloseConnection()
         End If
