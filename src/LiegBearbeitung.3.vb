@@ -59,10 +59,12 @@ Partial Public Class LiegBearbeitung
                 Dirty = False
             End If
 
-            ' These captions are set in both modes and replace the Insert-mode texts assigned
+            ' These captions are set in edit mode only, so Insert mode keeps the texts assigned
             ' above.
-            cmdSaveLieg.Text = "&Speichern"
-            cmdCancelLieg.Text = "&Bearbeitung abbrechen"
+            If m_LiegMode <> ModeEnum.Add Then
+                cmdSaveLieg.Text = "&Speichern"
+                cmdCancelLieg.Text = "&Bearbeitung abbrechen"
+            End If
             cmdFinalizeLieg.Text = "&Abschließen"
 
 
