@@ -18,9 +18,8 @@ Partial Public Class LiegBearbeitung
             If Not m_DataSource Is Nothing Then
                 m_DataSource.OpenConnection()
                 Try
-                    ' Change tracking is off while the lists are bound. It is reset only when
-                    ' every step succeeds, because an exception skips the reset and is swallowed
-                    ' below.
+                    ' Change tracking is off while the lists are bound. It is reset after the last
+                    ' step, or in the handler below when a step fails.
                     m_ChangeTrackingDisabled = True
                     If m_LiegMode = ModeEnum.Add Then
                         cmbObjTyp.DataSource = m_DataSource.RunQuery(LiegBearbeitung.GetObjekttypen)
@@ -43,6 +42,8 @@ Partial Public Class LiegBearbeitung
                     ReadGBData(m_DataSource.Connection.CreateCommand)
                     m_ChangeTrackingDisabled = False
                 Catch ex As Exception
+                    m_ChangeTrackingDisabled = False
+                    MsgBox("Fehler beim Laden der Lookupdaten!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Fehler...")
                 End Try
                 ' Closed whether or not the inner block failed.
                 m_DataSource.CloseConnection()
@@ -87,7 +88,7 @@ Partial Public Class LiegBearbeitung
                 Dim itemB8 = lstObjMan.Items.Add("Haustechnik")
                 itemB8.Group = lgBau
                 ' One column is added per object, and each row item gets one subitem per object.
-                ' An object without a detail row adds a column but no subitems.
+                ' An object without a detail row adds a column with empty subitems.
                 For Each dr As DataRow In dtObj.Rows
                     lstObjMan.Columns.Add("Objekt " & dr.Item("objid"), 200)
                     Dim dt = BLL.FMLiegenschaftsLayer.GetObjekteByLiegIUndObjektId(m_DataSource, m_LiegId, CStr(dr.Item("objid")))
@@ -103,6 +104,15 @@ Partial Public Class LiegBearbeitung
                         itemB6.SubItems.Add(PNRs2Names(drobj.Item("BRAND_VERTRET").ToString(), tCmd.Connection.CreateCommand))
                         itemB7.SubItems.Add(PNRs2Names(drobj.Item("BETR_HOCHBAU").ToString(), tCmd.Connection.CreateCommand))
                         itemB8.SubItems.Add(PNRs2Names(drobj.Item("BETR_HAUSTECH").ToString(), tCmd.Connection.CreateCommand))
+                    Else
+                        item1.SubItems.Add("")
+                        item2.SubItems.Add("")
+                        item3.SubItems.Add("")
+                        item4.SubItems.Add("")
+                        itemB5.SubItems.Add("")
+                        itemB6.SubItems.Add("")
+                        itemB7.SubItems.Add("")
+                        itemB8.SubItems.Add("")
                     End If
                     dt.Dispose()
                 Next
@@ -162,6 +172,7 @@ Partial Public Class LiegBearbeitung
                             Dim scanPath = System.IO.Path.Combine(searchPath, plangroup.DirName)
                             Dim di As New DirectoryInfo(scanPath)
                             If Directory.Exists(di.FullName) Then
+                                Try
                                 Dim elements() As FileInfo = Nothing
                                 ' Split always returns at least one pattern, so elements is never
                                 ' Nothing after this loop. A file that matches two patterns is
@@ -184,10 +195,13 @@ Partial Public Class LiegBearbeitung
                                     ' The key is the file name without extension, and scanned
                                     ' plans are matched against it below.
                                     Dim lvItem = lstPlanDir.Items.Add(n, n, "")
-                                    lvItem.SubItems.Add(Format(dr.LastWriteTime, "dd.MM.yyyy hh:mm"))
+                                    lvItem.SubItems.Add(Format(dr.LastWriteTime, "dd.MM.yyyy HH:mm"))
                                     lvItem.Group = lvgroup
                                     lvItem.Tag = dr.FullName
                                 Next
+                                Catch uaex As UnauthorizedAccessException
+                                    'skip only this group
+                                End Try
 
                             End If
                         End If
@@ -248,7 +262,7 @@ Partial Public Class LiegBearbeitung
                                 Dim fd As String
                                 If System.IO.File.Exists(fn) Then
                                     Dim fi As System.IO.FileInfo = New System.IO.FileInfo(fn)
-                                    fd = Format(fi.LastWriteTime, "dd.MM.yyyy hh:mm")
+                                    fd = Format(fi.LastWriteTime, "dd.MM.yyyy HH:mm")
                                 Else
                                     fd = "Plan nicht vorhanden!"
                                 End If
@@ -262,6 +276,7 @@ Partial Public Class LiegBearbeitung
                             m_DataSource.CloseConnection()
                         Catch ex As Exception
                             m_DataSource.CloseConnection()
+                            MsgBox("Fehler beim Laden der Plandaten!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Fehler...")
                         End Try
                     End If
 
@@ -335,10 +350,10 @@ Partial Public Class LiegBearbeitung
             For Each drGrStZG As DataRow In dtGrStZG.Rows
                 ' The "; " separator is appended so a number already listed can be found again and
                 ' is not repeated.
-                If Not txtGrundStNr.Text.Contains(drGrStZG.Item("GSTNR") & ";") Then
+                If Not ("; " & txtGrundStNr.Text).Contains("; " & drGrStZG.Item("GSTNR") & ";") Then
                     txtGrundStNr.Text &= drGrStZG.Item("GSTNR") & "; "
                 End If
-                If Not txtEinlagezahl.Text.Contains(drGrStZG.Item("EZNR") & ";") Then
+                If Not ("; " & txtEinlagezahl.Text).Contains("; " & drGrStZG.Item("EZNR") & ";") Then
                     txtEinlagezahl.Text &= drGrStZG.Item("EZNR") & "; "
                 End If
                 ' Rows without an area are left out of the sum, and a total of no rows shows "0
