@@ -236,10 +236,11 @@ Partial Public Class LiegBearbeitung
                 m_DataSource.CloseConnection()
             End If
         Catch ex As Exception
-            ' The connection is closed on error; the error itself is not reported.
+            ' The connection is closed on error and the error is shown.
             If Not m_DataSource Is Nothing Then
                 m_DataSource.CloseConnection()
             End If
+            LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler bei der Grundstückszuordnung " + ex.Message, ex)
         End Try
     End Sub
     Private Sub lblDORIS_LINK_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lblDORIS_LINK.LinkClicked
@@ -502,6 +503,7 @@ Partial Public Class LiegBearbeitung
             Dim myForm As Form = New FBezugsgroessenAnzeige(m_DataSource, m_LiegId, m_secPolicyBezugsgroessenAdmin, EnumModulname.LROOELIEGENSCHAFT, "", m_PManager)
             myForm.StartPosition = FormStartPosition.CenterParent
             myForm.ShowDialog()
+            myForm.Dispose()
         Catch ex As Exception
 
             LogHandler.ShowError(GetType(LiegBearbeitung), "Fehler bei den Bezugsgrößen " + ex.Message, ex)
