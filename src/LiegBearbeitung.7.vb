@@ -1,5 +1,6 @@
 Imports System.Drawing
 Imports System.Windows.Forms
+Imports System.Runtime.InteropServices
 Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
 Imports TORTERIO.TORTERIO2DEngine.TORTERIODocuments
 Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphFacilities
@@ -18,16 +19,29 @@ Imports TORTERIO.XMLStructure.GraphElements
 Partial Public Class LiegBearbeitung
     Inherits System.Windows.Forms.UserControl
 
+    <DllImport("user32.dll")>
+    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
+    End Function
+
     Private Sub AdressenlisteBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdressenlisteBtn.Click
         Try
-            ' The picker gets the text boxes themselves, so it writes the address, ID and
-            ' coordinates straight into these fields; nothing is read back here after it closes.
-            Dim adresslist As New FAdresslist(Me.m_DataSource, txtOrt, txtPLZ, txtStrasse, txtHausNr, txtAD_ID, txtx_Koord, txty_Koord)
-            adresslist.Icon = System.Drawing.Icon.FromHandle(My.Resources.Liegenschaftsmanagement.GetHicon())
-            adresslist.StartPosition = FormStartPosition.CenterParent
-            ' Shown modally with the parent form as owner, so this panel stays blocked until the
-            ' picker closes, and CenterParent centres it on that form.
-            adresslist.ShowDialog(Me.ParentForm)
+            Using iconBitmap As Bitmap = My.Resources.Liegenschaftsmanagement
+                Dim hIcon As IntPtr = iconBitmap.GetHicon()
+                Try
+                    ' The picker gets the text boxes themselves, so it writes the address, ID and
+                    ' coordinates straight into these fields; nothing is read back here after it closes.
+                    Using adresslist As New FAdresslist(Me.m_DataSource, txtOrt, txtPLZ, txtStrasse, txtHausNr, txtAD_ID, txtx_Koord, txty_Koord)
+                        adresslist.Icon = System.Drawing.Icon.FromHandle(hIcon)
+                        adresslist.StartPosition = FormStartPosition.CenterParent
+                        ' Shown modally with the parent form as owner, so this panel stays blocked until the
+                        ' picker closes, and CenterParent centres it on that form.
+                        adresslist.ShowDialog(Me.ParentForm)
+                    End Using
+                Finally
+                    ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
+                    If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+                End Try
+            End Using
         Catch ex As Exception
             ' Any failure while building or showing the picker, the icon included, is shown to the
             ' user and does not leave the click handler.
