@@ -38,6 +38,7 @@ Partial Public Class LiegMgmt
             If e.DialogName = "LiegenschaftsmanagementGrundstuecksdaten" Then
                 Dim EditLDB = New FEditLDB(m_ds)
                 EditLDB.ShowDialog(Me)
+                EditLDB.Dispose()
             ElseIf e.DialogName = "LiegenschaftsmanagementBezugsgroessen" Then
                 ' The reference values dialog uses its own admin policy, not m_SecPolicy.
                 Dim secPol As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicy("LiegenschaftsmanagementBezugsgroesseAdmin")
@@ -45,6 +46,7 @@ Partial Public Class LiegMgmt
 
                 f.StartPosition = FormStartPosition.CenterParent
                 f.ShowDialog(Me)
+                f.Dispose()
             ElseIf e.DialogName = "LiegenschaftsmanagementGrundBuchAuszug" Then
                 Dim GBAus = New FGBA(liegId, m_ds)
                 GBAus.ShowDialog(Me)
@@ -87,6 +89,7 @@ Partial Public Class LiegMgmt
             Dim sInString As String = ""
             Dim sInString2 As String = ""
 
+            m_ListSelLiegIDs.Clear()
             For Each liegid As String In e.SelectedIDs
                 ' Apostrophes are doubled so each ID is a valid SQL string literal. For the IDs
                 ' 123456 and 234567, sInString becomes "'123456','234567'" and sInString2 becomes
@@ -150,7 +153,7 @@ Partial Public Class LiegMgmt
 #End Region 'Liegenschaftskurzinfo
 
         Catch ex As Exception
-
+            TORTERIO.LogHandler.ShowError(GetType(LiegMgmt), "Fehler beim Report!" + ex.Message, ex)
         End Try
     End Sub
 
@@ -284,7 +287,7 @@ Partial Public Class LiegMgmt
                     If LigDataset IsNot Nothing AndAlso LigDataset.Tables.Count > 0 AndAlso LigDataset.Tables.Contains("Liegenschaften") Then
                         ' The timestamp in the file name keeps repeated exports of the same report
                         ' from overwriting each other in My Documents.
-                        Dim OutDocument As String = System.IO.Path.Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), e.ReportName + "_" + Now.ToString("yyyyMMddhhmmss") + ".docx")
+                        Dim OutDocument As String = System.IO.Path.Combine(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), e.ReportName + "_" + Now.ToString("yyyyMMddHHmmss") + ".docx")
                         TORTERIO.BLL.Report.Word.NewWordFromTemplate(m_ds, e.ReportPath, OutDocument, LigDataset.Tables("Liegenschaften"))
                         If IO.File.Exists(OutDocument) AndAlso MsgBox("Möchten Sie den Bericht öffnen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Bericht...") = MsgBoxResult.Yes Then
                             Process.Start(OutDocument)
@@ -384,6 +387,7 @@ Partial Public Class LiegMgmt
                     ' share that room.
                     Dim dict_AbtName_RkvIdAnzahl_temp As New Dictionary(Of String, Dictionary(Of String, Integer))
                     For Each row1 As DataRow In e.UpdatedData.Rows
+                        If (row1.Item("rkv_id").ToString = String.Empty) Then Continue For
                         Dim rkvid As String = row1.Item("rkv_id")
                         Dim anbtname As String = row1.Item("name").ToString
                         If (anbtname = String.Empty) Then anbtname = "(keine Abteilung zugeordnet)"
@@ -418,9 +422,9 @@ Partial Public Class LiegMgmt
 
                                 Dim ii As Integer = 0
                                 For Each s3 As String In dictRkvNames(ss)
-                                    If (Not dict_AbtName_RkvIdAnzahl.ContainsKey(s)) Then dict_AbtName_RkvIdAnzahl.Add(s, New Dictionary(Of String, Integer))
-                                    If (Not dict_AbtName_RkvIdAnzahl(s).ContainsKey(ss)) Then
-                                        dict_AbtName_RkvIdAnzahl(s).Add(ss, ls(ii))
+                                    If (Not dict_AbtName_RkvIdAnzahl.ContainsKey(s3)) Then dict_AbtName_RkvIdAnzahl.Add(s3, New Dictionary(Of String, Integer))
+                                    If (Not dict_AbtName_RkvIdAnzahl(s3).ContainsKey(ss)) Then
+                                        dict_AbtName_RkvIdAnzahl(s3).Add(ss, ls(ii))
                                     End If
                                     ii += 1
                                 Next
@@ -540,31 +544,35 @@ Partial Public Class LiegMgmt
                                     End If
                                     ' Only the first two overview documents are used, as logo0 and
                                     ' logo1. Rows with no document keep the logo columns empty.
-                                    Dim sql = "select * from ixdoc where rkvid=" & dr.Item("liegid") & " and categories='LiegenschaftUebersicht'"
+                                    Dim sql = "select * from ixdoc where rkvid='" & dr.Item("liegid").ToString.Replace("'", "''") & "' and categories='LiegenschaftUebersicht'"
                                     Dim odt = m_ds.RunQuery(sql)
                                     If odt.Rows.Count > 0 Then
                                         Dim ofile As String = odt.Rows(0).Item("path") & "\" & odt.Rows(0).Item("label") & "." & odt.Rows(0).Item("ext")
                                         If IO.File.Exists(ofile) Then
-                                            Dim oimg As System.Drawing.Image
-                                            oimg = System.Drawing.Image.FromFile(ofile)
+                                            Using oimg As System.Drawing.Image = System.Drawing.Image.FromFile(ofile)
 
                                             Dim myCallback2 As New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
                                             ' ThumbnailCallback always returns False, so thumbnail
                                             ' creation is never aborted. Width and height are the
                                             ' original ones, so this only re-encodes the image as
                                             ' JPEG.
-                                            oimg.GetThumbnailImage(oimg.Width, oimg.Height, myCallback2, New IntPtr(100)).Save(tempPath + "\logo0.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                                            Using thumb As System.Drawing.Image = oimg.GetThumbnailImage(oimg.Width, oimg.Height, myCallback2, New IntPtr(100))
+                                                thumb.Save(tempPath + "\logo0.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                                            End Using
+                                            End Using
                                             dr.Item("logo0") = "file:///" & tempPath & "\logo0.jpg"
                                         End If
 
                                         If odt.Rows.Count > 1 Then
                                             Dim ofile1 As String = odt.Rows(1).Item("path") & "\" & odt.Rows(1).Item("label") & "." & odt.Rows(1).Item("ext")
                                             If IO.File.Exists(ofile1) Then
-                                                Dim oimg As System.Drawing.Image
-                                                oimg = System.Drawing.Image.FromFile(ofile1)
+                                                Using oimg As System.Drawing.Image = System.Drawing.Image.FromFile(ofile1)
 
                                                 Dim myCallback As New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
-                                                oimg.GetThumbnailImage(oimg.Width, oimg.Height, myCallback, New IntPtr(100)).Save(tempPath + "\logo1.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                                                Using thumb As System.Drawing.Image = oimg.GetThumbnailImage(oimg.Width, oimg.Height, myCallback, New IntPtr(100))
+                                                    thumb.Save(tempPath + "\logo1.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                                                End Using
+                                                End Using
                                                 dr.Item("logo1") = "file:///" & tempPath & "\logo1.jpg"
                                             End If
                                         End If
@@ -629,7 +637,7 @@ Partial Public Class LiegMgmt
                                         dr.Item("MieteProM2") = 0
                                     Else
                                         dr.Item("aktuelleMiete") = CDbl(FMProzessDokumente.GetLetztePreishistorieVertragsID(m_ds, dr.Item("VertragsID")))
-                                        dr.Item("MieteProM2") = CDbl(FMProzessDokumente.GetLetztePreishistorieVertragsID(m_ds, dr.Item("VertragsID")) / dr.Item("MietflaecheMV"))
+                                        dr.Item("MieteProM2") = If(CDbl(dr.Item("MietflaecheMV")) = 0, 0, CDbl(FMProzessDokumente.GetLetztePreishistorieVertragsID(m_ds, dr.Item("VertragsID")) / dr.Item("MietflaecheMV")))
                                     End If
                                 Next
                             End With
