@@ -102,8 +102,8 @@ Public Class DBLayer
 												END AS wirtschaftskoerper,
 											t_liegenschaft.DORIS_LINK,
 											name_bezirk,
-											liegcnt = CASE t_lieggrst.liegcntgg
-												WHEN NULL
+											liegcnt = CASE
+												WHEN t_lieggrst.liegcntgg IS NULL
 													THEN 0
 												ELSE t_lieggrst.liegcntgg
 												END,
@@ -238,8 +238,8 @@ Public Class DBLayer
         & "t_liegenschaft.Wirtschaftskoerper, t_liegenschaft.DORIS_LINK, t_liegenschaft.homepage,name_bezirk,mappen_nr," + vbCrLf _
         & "--IIf(t_lieggrst.liegcntgg Is Null,0,t_lieggrst.liegcntgg) AS liegcnt, " + vbCrLf _
         & "liegcnt = " + vbCrLf _
-        & "CASE t_lieggrst.liegcntgg" + vbCrLf _
-        & "  WHEN NULL THEN 0" + vbCrLf _
+        & "CASE" + vbCrLf _
+        & "  WHEN t_lieggrst.liegcntgg IS NULL THEN 0" + vbCrLf _
         & "  ELSE t_lieggrst.liegcntgg" + vbCrLf _
         & "END," + vbCrLf _
         & "--iif(t_liegver.liegvercnt is null,null,'(' + t_liegver.liegvercnt + ')') as liegvercntform," + vbCrLf _
