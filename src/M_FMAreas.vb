@@ -25,8 +25,10 @@ Module M_FMAreas
                 Dim Dummy_Summe As Double = 0
                 If dt.Rows.Count > 0 Then
                     Dummy_Summe = dt.Rows(0)("summe")
+                    lv.Items("lviFenster").Text = dt.Rows(0)("cnt")
+                Else
+                    lv.Items("lviFenster").Text = "0"
                 End If
-                lv.Items("lviFenster").Text = dt.Rows(0)("cnt")
                 ' The area is shown in a second column, which is created on the first fill and
                 ' reused on later calls.
                 If lv.Items("lviFenster").SubItems.Count < 2 Then lv.Items("lviFenster").SubItems.Add("")
@@ -39,8 +41,10 @@ Module M_FMAreas
                 Dummy_Summe = 0
                 If dt.Rows.Count > 0 Then
                     Dummy_Summe = dt.Rows(0)("summe")
+                    lv.Items("lviTueren").Text = dt.Rows(0)("cnt")
+                Else
+                    lv.Items("lviTueren").Text = "0"
                 End If
-                lv.Items("lviTueren").Text = dt.Rows(0)("cnt")
                 If lv.Items("lviTueren").SubItems.Count < 2 Then lv.Items("lviTueren").SubItems.Add("")
                 lv.Items("lviTueren").SubItems(1).Text = Format(Dummy_Summe / 10000, "N2") & " m²"
 
@@ -191,7 +195,7 @@ Module M_FMAreas
                         Case 2
                             F = Col3F
                     End Select
-                    If lvi.SubItems.Count >= i Then
+                    If lvi.SubItems.Count <= i Then
                         lvi.SubItems.Add(Format(dr.Item(i), F) & " m²")
                     Else
                         lvi.SubItems(i).Text = Format(dr.Item(i), F) & " m²"
