@@ -68,6 +68,7 @@ Partial Class OBJHistorie
         Me.dgObjHistorie.AllowUserToDeleteRows = False
         Me.dgObjHistorie.AllowUserToResizeRows = False
         DataGridViewCellStyle9.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgObjHistorie.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle9
         Me.dgObjHistorie.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -81,6 +82,7 @@ Partial Class OBJHistorie
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgObjHistorie.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.dgObjHistorie.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgObjHistorie.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colEdit, Me.colDelete, Me.colIsObject, Me.colID, Me.colObjekttyp, Me.colWirtschaftskoerper, Me.colObjektbezeichnung, Me.colLigID, Me.colOBJID, Me.colIm, Me.colBis, Me.colEreignis, Me.colPRJNr, Me.colPrjName})
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -90,6 +92,7 @@ Partial Class OBJHistorie
         DataGridViewCellStyle7.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle7.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle7.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgObjHistorie.DefaultCellStyle = DataGridViewCellStyle7
         Me.dgObjHistorie.EnableHeadersVisualStyles = False
         Me.dgObjHistorie.Location = New System.Drawing.Point(3, 28)
         Me.dgObjHistorie.MultiSelect = False
@@ -102,6 +105,7 @@ Partial Class OBJHistorie
         DataGridViewCellStyle10.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgObjHistorie.RowHeadersDefaultCellStyle = DataGridViewCellStyle10
         Me.dgObjHistorie.RowHeadersVisible = False
         Me.dgObjHistorie.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgObjHistorie.Size = New System.Drawing.Size(877, 597)
