@@ -95,6 +95,7 @@ Public Class OBJHistorie
                 End Select
             End If
         Catch ex As Exception
+            MsgBox(ex.ToString())
         End Try
     End Sub
 
@@ -115,6 +116,7 @@ Public Class OBJHistorie
                 Call FillHistorie()
             End If
         Catch ex As Exception
+            MsgBox(ex.ToString())
         End Try
     End Sub
 
