@@ -304,7 +304,7 @@ Partial Public Class OBJMan
 				Try
 					m_objectDataAdapter.Fill(ds)
 				Catch ex As Exception
-
+					Throw
 				End Try
 				If ds.Tables.Count > 0 AndAlso ds.Tables(0).Rows.Count > 0 Then
 					' Handlers that test m_EventsEnabled ignore the events raised while the
@@ -335,6 +335,9 @@ Partial Public Class OBJMan
 					' ToList materializes the lazy Where first, so the rows are not removed
 					' from the table while it is still being enumerated.
 					toDeleteRowsEnum.ToList.ForEach(AddressOf ds.Tables(0).Rows.Remove)
+				Else
+					Me.cmsAddObj.Enabled = True
+					Me.dgOBJ.Columns("colDelete").Visible = True
 				End If
 
 				' The edit link column follows the site's read permission, not its write
@@ -345,6 +348,9 @@ Partial Public Class OBJMan
 				m_dataSource.CloseConnection()
 			End If
 		Catch ex As Exception
+			If Not (m_dataSource Is Nothing) Then
+				m_dataSource.CloseConnection()
+			End If
 			TORTERIO.LogHandler.ShowError(GetType(OBJMan), "Fehler LoadDatenObj" & vbCrLf & ex.Message, ex)
 		End Try
 	End Sub
