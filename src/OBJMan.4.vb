@@ -115,10 +115,10 @@ Partial Public Class OBJMan
                     cmsDelRow.Items.Add(New ToolStripSeparator)
                     cmsDelRow.Items.Add("Abbrechen").Name = "mnuCancel"
                     AddHandler cmsDelRow.ItemClicked, AddressOf RowHeaderMenuClicked
-                    ' e.Y is relative to the clicked header cell; adding (RowIndex + 1) template
-                    ' row heights moves the menu down to that row, counting the column header as
-                    ' one row.
-                    cmsDelRow.Show(dgOBJ, New Point(e.X, e.Y + (e.RowIndex + 1) * dgOBJ.RowTemplate.Height))
+                    AddHandler cmsDelRow.Closed, AddressOf RowHeaderMenuClosed
+                    ' The menu opens at the mouse position in screen coordinates, so scrolling
+                    ' does not move it away from the clicked row.
+                    cmsDelRow.Show(Cursor.Position)
                 Else
                     dgOBJ.Rows(e.RowIndex).Cells(colObjID.Name).Selected = True
                 End If
@@ -133,8 +133,12 @@ Partial Public Class OBJMan
             If e.ClickedItem.Name = "mnuDel" Then
                 If Not m_dataSource Is Nothing Then
                     m_dataSource.OpenConnection()
+                    Dim cmd As DbCommand = Nothing
+                    Dim trans As DbTransaction = Nothing
                     Try
-                        Dim cmd As DbCommand = m_dataSource.Connection.CreateCommand()
+                        cmd = m_dataSource.Connection.CreateCommand()
+                        trans = m_dataSource.Connection.BeginTransaction()
+                        cmd.Transaction = trans
                         Dim strLigID As String = dgOBJ.Rows(CInt(e.ClickedItem.Tag)).Cells(colObjLiegId.Name).Value
                         Dim strObjID As String = dgOBJ.Rows(CInt(e.ClickedItem.Tag)).Cells(colObjID.Name).Value
                         ' Rows in T_OBJEKT_BT for the building are deleted before the building
@@ -147,12 +151,19 @@ Partial Public Class OBJMan
                         ' same LiegId and objid.
                         cmd.CommandText = "DELETE FROM T_OBJEKT WHERE LiegId=@liegid AND objid=@objid"
                         cmd.ExecuteNonQuery()
+                        trans.Commit()
+                        trans = Nothing
                         cmd.Dispose()
+                        Dim delRow As DataRow = DirectCast(dgOBJ.Rows(CInt(e.ClickedItem.Tag)).DataBoundItem, DataRowView).Row
                         m_EventsEnabled = False
                         ' Only the grid row is removed here; the grid is not reloaded.
                         dgOBJ.Rows.RemoveAt(CInt(e.ClickedItem.Tag))
+                        delRow.AcceptChanges()
                         m_EventsEnabled = True
                     Catch ex As Exception
+                        If trans IsNot Nothing Then trans.Rollback()
+                        If cmd IsNot Nothing Then cmd.Dispose()
+                        LogHandler.ShowError(GetType(OBJMan), "Fehler " & vbCrLf & ex.Message, ex)
                     End Try
 
                     ' Runs whether or not the delete succeeded, so the connection opened above is
@@ -168,6 +179,12 @@ Partial Public Class OBJMan
         End Try
     End Sub
 
+
+    Private Sub RowHeaderMenuClosed(ByVal sender As Object, ByVal e As ToolStripDropDownClosedEventArgs)
+        ' Disposed after closing has finished, also when no item was chosen.
+        Dim cms As ContextMenuStrip = CType(sender, ContextMenuStrip)
+        Me.BeginInvoke(New MethodInvoker(AddressOf cms.Dispose))
+    End Sub
 
     Private Sub ObjEditFinalized(ByVal sender As Object, ByVal e As EventArgs)
         Try
@@ -392,7 +409,7 @@ Partial Public Class OBJMan
     End Sub
 
     Private Sub dgOBJ_RowErrorTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowErrorTextNeededEventArgs) Handles dgOBJ.RowErrorTextNeeded
-        e.ErrorText = "TestError"
+        ' The row's own error text is kept as supplied.
     End Sub
 
     Private Sub dgOBJ_CellErrorTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellErrorTextNeededEventArgs) Handles dgOBJ.CellErrorTextNeeded
@@ -496,7 +513,7 @@ Partial Public Class OBJMan
                 ' the edit back in the grid.
                 DirectCast(dgOBJ.DataSource, DataTable).AcceptChanges()
             Catch ex As Exception
-
+                LogHandler.ShowError(GetType(OBJMan), "Fehler " & vbCrLf & ex.Message, ex)
             End Try
         End If
         ' Runs on every path, so the grid only keeps a change that was written and accepted above.
