@@ -157,17 +157,19 @@ Inherits AbstractPlugInUC
             m_dataSource.CloseConnection()
 
         Catch ex As Exception
+            m_dataSource.CloseConnection()
             MsgBox("Fehler beim Laden der Filterwerte!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Function FillLiegListFilter() As Integer
+        Dim command As IDbCommand = Nothing
         Try
             m_ObjCount = 0
             m_AufgObjCount = 0
             ' Stays 0 when an exception is caught before the row count is assigned.
             FillLiegListFilter = 0
             m_dataSource.OpenConnection()
-            Dim command As IDbCommand = m_dataSource.Connection.CreateCommand
+            command = m_dataSource.Connection.CreateCommand
             ' AdaptFilterSql has to run before the placeholders are replaced, because it searches
             ' for the literal text "Like @liegid" and the others, which is gone after
             ' substitution.
@@ -244,6 +246,8 @@ Inherits AbstractPlugInUC
                 cmsAddObj.Enabled = False
             End If
         Catch ex As Exception
+            If command IsNot Nothing Then command.Dispose()
+            m_dataSource.CloseConnection()
             LogHandler.ShowError(GetType(OBJMan), "Fehler " & vbNewLine & ex.Message, ex)
         End Try
     End Function
@@ -412,7 +416,7 @@ Inherits AbstractPlugInUC
             m_ReportManObjIds = m_ReportManObjIds.TrimEnd(",")
 
 
-            If m_ReportObjIds <> String.Empty OrElse m_ReportLiegIds <> String.Empty Then
+            If m_ReportObjIds <> String.Empty OrElse m_ReportLiegIds <> "''" Then
 
 
                 Dim rp As New TORTERIO.BLL.LROOE.FReports(PlugInManager.ReportsPath, "OBJ", objids, m_dataSource.Connection, reportTitle, _
@@ -448,7 +452,7 @@ Inherits AbstractPlugInUC
                 MsgBox("Bitte wählen sie zuerst die Liegenschaften aus, über welche Sie Informationen erhalten wollen!", MsgBoxStyle.Information, "Liegenschaftskurzinfo...")
             End If
         Catch ex As Exception
-
+            MsgBox("Fehler beim Öffnen des Berichts. " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
 
