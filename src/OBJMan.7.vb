@@ -17,7 +17,7 @@ Partial Public Class OBJMan
     Private Sub mnuLiegDeselectAll_Click(sender As System.Object, e As System.EventArgs) Handles mnuLiegDeselectAll.Click
         Try
             If dgLIGObj.Rows.Count > 0 Then
-                dgLIGObj.ResumeLayout()
+                dgLIGObj.SuspendLayout()
                 ' Column autosizing stays off while every check cell is reset, and the Finally
                 ' block restores AllCells even if the loop throws.
                 dgLIGObj.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
@@ -62,6 +62,8 @@ Partial Public Class OBJMan
         End Try
     End Sub
 
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
     Private Sub cmnuObjektSortieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuObjektSortieren.Click
         Try
             Dim m_ObjektSortierung As Form
@@ -69,8 +71,12 @@ Partial Public Class OBJMan
             m_ObjektSortierung = New TORTERIO.BLL.FObjektsortierung(Me.m_dataSource)
             m_ObjektSortierung.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
             ' Icon setzen
-            m_ObjektSortierung.Icon = System.Drawing.Icon.FromHandle(My.Resources.Liegenschaftsmanagement.GetHicon)
+            Dim hIcon As IntPtr = My.Resources.Liegenschaftsmanagement.GetHicon
+            m_ObjektSortierung.Icon = System.Drawing.Icon.FromHandle(hIcon)
             m_ObjektSortierung.ShowDialog()
+            m_ObjektSortierung.Dispose()
+            ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
 
         Catch ex As Exception
 
@@ -83,6 +89,7 @@ Partial Public Class OBJMan
             Dim objHist As FObjHistorie
             objHist = New FObjHistorie(Me.m_dataSource)
             objHist.ShowDialog()
+            objHist.Dispose()
         Catch ex As Exception
 
             MsgBox(ex.ToString)
