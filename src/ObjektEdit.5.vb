@@ -169,12 +169,15 @@ Partial Public Class ObjektEdit
                 tCmd.Parameters.Add(m_dataSource.GetNewParameter("whereLiegId", m_LiegId))
                 tCmd.Parameters.Add(m_dataSource.GetNewParameter("whereObjId", m_ObjId))
 
-                ' A failed UPDATE only shows a message. The grid updates, the property check, the
-                ' secondary addresses and the success message below still run.
+                ' A failed UPDATE shows a message and ends the save. The grid updates, the property
+                ' check, the secondary addresses and the success message below do not run.
                 Try
                     tCmd.ExecuteNonQuery()
                 Catch ex As Exception
                     MsgBox("Fehler beim Speichern der Daten!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Objektmanagement...")
+                    tCmd.Dispose()
+                    m_dataSource.CloseConnection()
+                    Exit Sub
                 End Try
                 tCmd.Dispose()
                 tCmd = Nothing
@@ -260,8 +263,8 @@ Partial Public Class ObjektEdit
                         ObjektMgmt.DBLayer.UpdateNebenadressen(m_dataSource, row)
                     End If
                 Next
-                ' This message appears whenever a data source exists, even after an error was
-                ' reported above.
+                ' This message appears whenever a data source exists and the building UPDATE
+                ' succeeded.
                 MsgBox("Daten wurden erfolgreich gespeichert!", MsgBoxStyle.Information, "Objektmanagement...")
 
             End If
