@@ -75,7 +75,7 @@ Partial Public Class ObjektEdit
                                 For Each planFile As System.IO.FileInfo In filelist
                                     Dim key As String = System.IO.Path.GetFileNameWithoutExtension(planFile.FullName)
                                     Dim lvi As ListViewItem = lstPlanDir.Items.Add(key, key, "")
-                                    lvi.SubItems.Add(Format(planFile.LastWriteTime, "dd.MM.yyyy hh:mm"))
+                                    lvi.SubItems.Add(Format(planFile.LastWriteTime, "dd.MM.yyyy HH:mm"))
                                     lvi.Group = lvGrp
                                     lvi.Tag = planFile.FullName
                                 Next
@@ -161,7 +161,7 @@ Partial Public Class ObjektEdit
                             Dim timestamp As String
                             If File.Exists(filename) Then
                                 Dim scanFile As New System.IO.FileInfo(filename)
-                                timestamp = Format(scanFile.LastWriteTime, "dd.MM.yyyy hh:mm")
+                                timestamp = Format(scanFile.LastWriteTime, "dd.MM.yyyy HH:mm")
                             Else
                                 timestamp = "Plan nicht vorhanden!"
                             End If
@@ -177,6 +177,7 @@ Partial Public Class ObjektEdit
                         m_dataSource.CloseConnection()
                     Catch ex As Exception
                         m_dataSource.CloseConnection()
+                        MsgBox("Fehler beim Laden der Plandaten!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Fehler...")
                     End Try
                 End If
             Else
@@ -286,6 +287,7 @@ Partial Public Class ObjektEdit
                         lstDocs.Groups.Remove(lvg)
                     Next
                 End If
+                m_dataSource.CloseConnection()
             End If
         Catch ex As Exception
             If m_dataSource IsNot Nothing Then m_dataSource.CloseConnection()
@@ -306,11 +308,12 @@ Partial Public Class ObjektEdit
     '#Region "Bauteilgrid"
 
     Private Sub FillBTGrid()
+        Dim dbState As ConnectionState = ConnectionState.Open
         Try
             If Not m_dataSource Is Nothing Then
                 ' The previous state is recorded so that the connection is closed only if it was
                 ' closed before this call.
-                Dim dbState As ConnectionState = m_dataSource.Connection.State
+                dbState = m_dataSource.Connection.State
                 If dbState <> ConnectionState.Open Then m_dataSource.OpenConnection()
 
                 Dim cmd As DbCommand = m_dataSource.Connection.CreateCommand
@@ -321,8 +324,7 @@ Partial Public Class ObjektEdit
 
                 Dim ds As New DataSet
                 da.Fill(ds)
-                ' If loading fails, the grid keeps its previous data, because errors are dropped
-                ' without a message.
+                ' If loading fails, the grid keeps its previous data and the error is shown.
                 If ds.Tables.Count > 0 Then
                     dgBT.DataSource = ds.Tables(0)
                 End If
@@ -332,7 +334,8 @@ Partial Public Class ObjektEdit
                 If dbState = ConnectionState.Closed Then m_dataSource.CloseConnection()
             End If
         Catch ex As Exception
-
+            If dbState = ConnectionState.Closed AndAlso m_dataSource IsNot Nothing Then m_dataSource.CloseConnection()
+            MsgBox("Fehler beim Laden der Bauteildaten!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Fehler...")
         End Try
     End Sub
 
@@ -401,7 +404,7 @@ Partial Public Class ObjektEdit
 
     Private Sub dgOBJ_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles dgBT.CellPainting
         If Me.dgBT.IsCurrentCellDirty = True AndAlso e.ErrorText <> String.Empty Then
-            e.Paint(e.ClipBounds, DataGridViewPaintParts.ErrorIcon)
+            e.Paint(e.ClipBounds, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ErrorIcon)
             Dim container As System.Drawing.Drawing2D.GraphicsContainer = e.Graphics.BeginContainer()
             ' The 18-pixel shift matches the right padding reserved for the icon during
             ' validation.
@@ -492,6 +495,7 @@ Partial Public Class ObjektEdit
 
             ' Click-Event setzen
             AddHandler cms.ItemClicked, AddressOf RowHeaderMenuClicked
+            AddHandler cms.Closed, AddressOf RowHeaderMenuClosed
 
             ' Menu anzeigen - Position berechnen
             cms.Show(dgBT, New Point(e.X, e.Y + Me.dgBT.RowTemplate.Height * (e.RowIndex + 1)))
@@ -530,6 +534,12 @@ Partial Public Class ObjektEdit
         ' Every right-click builds a new menu, so it is disposed after any choice, including
         ' "Abbrechen".
         DirectCast(sender, ContextMenuStrip).Dispose()
+    End Sub
+
+    Private Sub RowHeaderMenuClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripDropDownClosedEventArgs)
+        If e.CloseReason <> ToolStripDropDownCloseReason.ItemClicked Then
+            DirectCast(sender, ContextMenuStrip).Dispose()
+        End If
     End Sub
 
     Private Sub dgOBJ_RowErrorTextNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowErrorTextNeededEventArgs) Handles dgBT.RowErrorTextNeeded
