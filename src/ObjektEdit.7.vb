@@ -41,6 +41,7 @@ Partial Public Class ObjektEdit
         ' If reading the row throws, the row counts as the new row and every check and save
         ' below is skipped.
         Dim IsNewRow As Boolean = False
+        Dim dbcmd As DbCommand = Nothing
         'Versuchen die Values zu lesen wenn es der NewRow ist, dann gibt es eine Eception
         Try
             Dim count As Integer = aRow.Cells.Count
@@ -73,7 +74,7 @@ Partial Public Class ObjektEdit
                 If aRow.Tag IsNot Nothing AndAlso Not e.Cancel AndAlso dgBT.IsCurrentRowDirty Then
                     If m_dataSource.Connection.State <> ConnectionState.Open Then m_dataSource.Connection.Open()
 
-                    Dim dbcmd As DbCommand = m_dataSource.Connection.CreateCommand
+                    dbcmd = m_dataSource.Connection.CreateCommand
 
                     If m_dataSource.Connection.State = ConnectionState.Open Then
                         If (aRow.Tag = "New") Then
@@ -117,7 +118,7 @@ Partial Public Class ObjektEdit
                             ' Update
                             Dim btId As String = dgBT.Rows(e.RowIndex).Cells(colBTID.Name).Value
                             ' These conversions throw on a non-numeric number. The outer Catch
-                            ' then ends the handler with nothing saved and no message shown.
+                            ' then ends the handler with nothing saved and shows the error.
                             Dim btNr As Integer = aRow.Cells(colBTNR.Name).Value
                             Dim baujahr As String = aRow.Cells(colBAUJAHR.Name).Value
                             Dim beschr As String = aRow.Cells(colBESCHR.Name).Value
@@ -131,13 +132,13 @@ Partial Public Class ObjektEdit
                             dbcmd.Parameters.Add(m_dataSource.GetNewParameter("objid", m_ObjId))
                             dbcmd.Parameters.Add(m_dataSource.GetNewParameter("btid", btId))
 
-                            ' An update that fails raises no message and leaves the reload
+                            ' An update that fails shows the error and leaves the reload
                             ' flag unset.
                             Try
                                 dbcmd.ExecuteNonQuery()
                                 m_BTGridNeedsUpdate = True
                             Catch exi As Exception
-
+                                MsgBox(exi.ToString)
                             End Try
                             dbcmd.Dispose()
                             m_dataSource.Connection.Close()
@@ -153,7 +154,9 @@ Partial Public Class ObjektEdit
                 End If
             End If
         Catch ex As Exception
-
+            If dbcmd IsNot Nothing Then dbcmd.Dispose()
+            m_dataSource.Connection.Close()
+            MsgBox("Fehler beim Speichern des Bauteils!" + Constants.vbCrLf + ex.Message, MsgBoxStyle.Critical)
         End Try
 
     End Sub
@@ -353,10 +356,10 @@ Partial Public Class ObjektEdit
 
                 Dim DokumenteBearbeitenSecPolicyResult As LROOESecurityPolicy = LROOESecurityProvider.GetInheritedSecPolicyProjectDependend("Objektmanagement_DokumenteBearbeiten", m_LiegId)
 
-                ' And binds tighter than OrElse. Any one of three grants write: the building
-                ' policy, the management policy at level 100 or below, or the document edit
-                ' policy.
-                Dim AllowWrite As Boolean = (ObjektSecPolicyResult.AllowWrite OrElse ObjektManagementSecPolicyResult.AllowWrite And ObjektManagementSecPolicyResult.GroupLevel <= 100 OrElse DokumenteBearbeitenSecPolicyResult.AllowWrite)
+                ' And binds tighter than OrElse. Below group level 600, any one of three grants
+                ' write: the building policy, the management policy at level 100 or below, or
+                ' the document edit policy.
+                Dim AllowWrite As Boolean = (ObjektSecPolicyResult.AllowWrite OrElse ObjektManagementSecPolicyResult.AllowWrite And ObjektManagementSecPolicyResult.GroupLevel <= 100 OrElse DokumenteBearbeitenSecPolicyResult.AllowWrite) AndAlso m_secPol.GroupLevel < 600
                 Dim frmDoc As New TORTERIO.BLL.LROOE.FDoc(m_dataSource, m_PluginManager, _
                        DocCategory, DocCatVersion, m_LiegId + "-" + m_ObjId, AllowWrite)
 
@@ -366,8 +369,8 @@ Partial Public Class ObjektEdit
                 frmDoc.DocServerUse = PropertyService.Get(Of Boolean)("RKVView.Documents.UseDocServer", True)
                 frmDoc.MaxCatId = 100
 
-                ' The constructor above has already received the unrestricted value. Only the
-                ' four settings below use the revoked right.
+                ' The constructor above has already received the revoked right, and the four
+                ' settings below use it as well.
                 If m_secPol.GroupLevel >= 600 Then
                     '2013-03-13: Benutzergruppe Nur Bestellung und Buchung -> Rechte entsprechend aufheben
                     AllowWrite = False
@@ -419,7 +422,7 @@ Partial Public Class ObjektEdit
         ' empty field. Error marks set earlier stay on until all three are filled.
         errPro.SetIconAlignment(txtNAdrHausNr, ErrorIconAlignment.MiddleLeft)
         errPro.SetIconAlignment(txtNAdrStrasse, ErrorIconAlignment.MiddleLeft)
-        errPro.SetIconAlignment(txtBez, ErrorIconAlignment.MiddleLeft)
+        errPro.SetIconAlignment(tbBezeichnung, ErrorIconAlignment.MiddleLeft)
 
         If txtNAdrStrasse.Text = String.Empty Then
             errPro.SetError(txtNAdrStrasse, "Strasse muss ausgefüllt werden!")
@@ -429,13 +432,13 @@ Partial Public Class ObjektEdit
             errPro.SetError(txtNAdrHausNr, "Hausnummer muss ausgefüllt werden!")
             Return
         End If
-        If txtBez.Text = String.Empty Then
-            errPro.SetError(txtBez, "Bezeichnung muss ausgefüllt werden")
+        If tbBezeichnung.Text = String.Empty Then
+            errPro.SetError(tbBezeichnung, "Bezeichnung muss ausgefüllt werden")
             Return
         End If
         errPro.SetError(txtNAdrStrasse, String.Empty)
         errPro.SetError(txtNAdrHausNr, String.Empty)
-        errPro.SetError(txtBez, String.Empty)
+        errPro.SetError(tbBezeichnung, String.Empty)
 
 
         If Not m_dataSource Is Nothing Then
@@ -463,6 +466,7 @@ Partial Public Class ObjektEdit
             End Try
 
             ' The connection is closed whether the insert succeeded or failed.
+            dbcmd.Dispose()
             m_dataSource.CloseConnection()
         End If
     End Sub
@@ -482,7 +486,7 @@ Partial Public Class ObjektEdit
                 Dim sPlanName As String = CType(lstPlanDir.SelectedItems(0).Tag, String)
                 ' Only existing .dwf and .pdf files open, and anything else gets the message
                 ' below.
-                If sPlanName <> String.Empty AndAlso Path.GetExtension(sPlanName) = ".dwf" AndAlso IO.File.Exists(sPlanName) Then
+                If sPlanName <> String.Empty AndAlso String.Equals(Path.GetExtension(sPlanName), ".dwf", StringComparison.OrdinalIgnoreCase) AndAlso IO.File.Exists(sPlanName) Then
                     Dim aParent As Control = Me
                     ' If no ancestor is an AbstractPlugInUC, the walk reaches Nothing and
                     ' throws, which ends in the Catch below.
@@ -491,7 +495,7 @@ Partial Public Class ObjektEdit
                     End While
                     DirectCast(aParent, AbstractPlugInUC).PlugInManager.OpenDrawing(sPlanName)
                     SessionService.Set("Objektmanagement", "RKVView_ViewerDoc_Foreground", 1)
-                ElseIf sPlanName <> String.Empty AndAlso Path.GetExtension(sPlanName) = ".pdf" AndAlso IO.File.Exists(sPlanName) Then
+                ElseIf sPlanName <> String.Empty AndAlso String.Equals(Path.GetExtension(sPlanName), ".pdf", StringComparison.OrdinalIgnoreCase) AndAlso IO.File.Exists(sPlanName) Then
                     ' Open PDF-Document
                     '   Prepare main file
                     Dim mainProcess As New System.Diagnostics.Process
@@ -539,8 +543,8 @@ Partial Public Class ObjektEdit
     End Sub
 
     Private Sub lnkEnBerVer_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkEnBerVer.LinkClicked
+        Dim frmEn As New Form
         Try
-            Dim frmEn As New Form
             Dim ucEn As New ucAddEnBereich(m_dataSource)
 
             frmEn.StartPosition = FormStartPosition.CenterParent
@@ -559,7 +563,8 @@ Partial Public Class ObjektEdit
             frmEn.Dispose()
 
         Catch ex As Exception
-
+            frmEn.Dispose()
+            LogHandler.ShowError(GetType(ObjektEdit), "Fehler bei den Energiebereichen " + ex.Message, ex)
         End Try
     End Sub
 
@@ -586,7 +591,7 @@ Partial Public Class ObjektEdit
             frmEn.Dispose()
 
         Catch ex As Exception
-
+            LogHandler.ShowError(GetType(ObjektEdit), "Fehler bei den Unterenergiebereichen " + ex.Message, ex)
         End Try
 
     End Sub
@@ -606,6 +611,7 @@ Partial Public Class ObjektEdit
             frmInventarWnd.Icon = My.Resources.alsavex_24
             frmInventarWnd.StartPosition = FormStartPosition.CenterParent
             frmInventarWnd.ShowDialog()
+            frmInventarWnd.Dispose()
         End If
     End Sub
 
@@ -614,6 +620,7 @@ Partial Public Class ObjektEdit
             Dim formBezugsgroessen As Form = New FBezugsgroessenAnzeige(m_dataSource, m_LiegId, m_secPol, CType(2, TORTERIO.BLL.EnumModulname), m_ObjId, m_PluginManager)
             formBezugsgroessen.StartPosition = FormStartPosition.CenterParent
             formBezugsgroessen.ShowDialog()
+            formBezugsgroessen.Dispose()
 
         Catch ex As Exception
             LogHandler.ShowError(GetType(ObjektEdit), "Fehler bei den Bezugsgrößen " + ex.Message, ex)
