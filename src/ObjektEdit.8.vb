@@ -91,11 +91,11 @@ Partial Public Class ObjektEdit
 
             For Each drtmp As DataRow In dttmp.Rows
 
-                ' The dot is turned into a comma before CDbl, so the value is read with a comma as
-                ' the decimal separator when the current culture uses one. For example, "12.5"
-                ' becomes "12,5" and adds 12,5. IsNumeric skips DBNull and non-numeric text, so
+                ' The comma is turned into a dot and the value is read with the invariant culture,
+                ' so the dot is the decimal separator whatever the current culture. For example,
+                ' "12,5" becomes "12.5" and adds 12,5. IsNumeric skips DBNull and non-numeric text, so
                 ' rows without an area add nothing, and an empty grid shows 0.
-                If IsNumeric(drtmp("m2")) Then summe += CDbl(drtmp("m2").ToString.Replace(".", ","))
+                If IsNumeric(drtmp("m2")) Then summe += Double.Parse(drtmp("m2").ToString.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
 
             Next
 
@@ -273,8 +273,8 @@ Partial Public Class ObjektEdit
             For Each drtmp As DataRow In dttmp.Rows
 
                 ' This is the same conversion as the façade sum. A roof area stored as "30.25" is
-                ' read as 30,25 under a comma-decimal culture.
-                If IsNumeric(drtmp("m2")) Then summe += CDbl(drtmp("m2").ToString.Replace(".", ","))
+                ' read as 30,25 under any culture.
+                If IsNumeric(drtmp("m2")) Then summe += Double.Parse(drtmp("m2").ToString.Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
 
             Next
 
@@ -516,18 +516,27 @@ Partial Public Class ObjektEdit
 
 #Region "btnAdressaendurung"
 
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
     Private Sub btnAdressaenderung_Click(sender As Object, e As EventArgs) Handles btnAdressaenderung.Click
 
         Try
 
             ' The address text boxes and the id box are handed to the dialog. Nothing here reloads
             ' them after it closes.
-            Dim frm As New FAdresslist(m_dataSource, Nothing, Nothing, txtStrasse, txtHausNr, tbAdressId, Nothing, Nothing)
-            frm.Icon = System.Drawing.Icon.FromHandle(My.Resources.Objektmanagement.GetHicon)
-            frm.StartPosition = FormStartPosition.CenterParent
-            ' The dialog is modal and owned by the hosting form, so the edit screen is blocked
-            ' until it closes.
-            frm.ShowDialog(Me.ParentForm)
+            Dim hIcon As IntPtr = My.Resources.Objektmanagement.GetHicon
+            Try
+                Using frm As New FAdresslist(m_dataSource, Nothing, Nothing, txtStrasse, txtHausNr, tbAdressId, Nothing, Nothing)
+                    frm.Icon = System.Drawing.Icon.FromHandle(hIcon)
+                    frm.StartPosition = FormStartPosition.CenterParent
+                    ' The dialog is modal and owned by the hosting form, so the edit screen is blocked
+                    ' until it closes.
+                    frm.ShowDialog(Me.ParentForm)
+                End Using
+            Finally
+                ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+            End Try
 
         Catch ex As Exception
             LogHandler.ShowError(GetType(ObjektEdit), "Fehler beim Öffnen der Adressenliste " & vbNewLine & ex.Message, ex)
