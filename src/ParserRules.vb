@@ -110,6 +110,7 @@ Public Class CustomFormatParser
         Try
             If val Is Nothing OrElse val.ToString = String.Empty Then
                 If Not Me.AllowNull Then Return False
+                If val Is Nothing Then Return True
             End If
 
             ' Empty text gets here only when nulls are allowed, so it passes only if the pattern
