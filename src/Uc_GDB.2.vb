@@ -62,11 +62,15 @@ Partial Public Class Uc_GDB
                     ' Nur bestimmte Controls zulassen:
                     Dim Ctrl As Control = sender
 
-                    ' The first change seen for a control stores its current text as the baseline,
-                    ' so that first call compares equal and takes the validation branch instead of
-                    ' raising the change handler.
+                    ' A first change seen during loading stores the loaded text as the baseline;
+                    ' a first change seen after loading compares against an empty baseline so that
+                    ' it raises the change handler.
                     If m_OldControlValues.ContainsKey(Ctrl.Name) = False Then
-                        m_OldControlValues.Add(Ctrl.Name, Ctrl.Text)
+                        If m_ValidatingDisabled Then
+                            m_OldControlValues.Add(Ctrl.Name, Ctrl.Text)
+                        Else
+                            m_OldControlValues.Add(Ctrl.Name, String.Empty)
+                        End If
                     End If
 
                     Dim OldValue As String = m_OldControlValues.Item(Ctrl.Name)
