@@ -5,6 +5,8 @@ Imports TORTERIO.Classes
 Partial Public Class Uc_GDB
     Inherits uc_GDBBase
 
+    Private m_SaveOk As Boolean
+
 #Region "Function"
 
     ''' <summary>
@@ -13,6 +15,7 @@ Partial Public Class Uc_GDB
     ''' </summary>
     Private Sub SaveENData()
 
+        m_SaveOk = False
         ' Any failure, from opening the connection to running the command, ends up in the
         ' Catch. The user sees the message, and no success notice follows.
         Try
@@ -112,13 +115,17 @@ Partial Public Class Uc_GDB
             m_sqlCmd.Parameters.Add(m_dslrooe.GetNewParameter("enid", m_EnID))
             m_sqlCmd.Parameters.Add(m_dslrooe.GetNewParameter("Uenid", m_EnBerID))
             m_sqlCmd.Parameters.Add(m_dslrooe.GetNewParameter("Blattnr", m_BlattNr))
-            m_sqlCmd.ExecuteNonQuery()
-            m_sqlCmd.Dispose()
-            m_dslrooe.CloseConnection()
+            Try
+                m_sqlCmd.ExecuteNonQuery()
+            Finally
+                m_sqlCmd.Dispose()
+                m_dslrooe.CloseConnection()
+            End Try
         Catch ex As Exception
             MsgBox("Beim Speichern ist ein Fehler aufgetreten" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Fehler beim Speichern")
             Exit Sub
         End Try
+        m_SaveOk = True
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
 
     End Sub
@@ -130,10 +137,10 @@ Partial Public Class Uc_GDB
         ' ValidateChildren raises Validating on the child controls. It returns False if any
         ' handler cancels, and then nothing is saved.
         If ValidateChildren() Then
-            ' SaveENData reports its own errors and returns nothing. The host is therefore
-            ' notified below whether the save worked or not.
+            ' SaveENData reports its own errors and records success in m_SaveOk. The host is
+            ' notified below only when the save worked.
             SaveENData()
-            RaiseFinalizedEvent()
+            If m_SaveOk Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If
