@@ -11,10 +11,11 @@ Public Class Uc_GDL
             If Parent.Controls.Count > 0 Then
                 Call RegisterControlValuesChangedEvents(Control, DestEventHandler)
             End If
-            ' Matches the exact type name only. Subclasses of TextBox or ComboBox, and all
-            ' CheckBoxes, are never tracked, so ticking a box neither sets Dirty nor validates
-            ' anything.
+            ' Matches the exact type name only. Subclasses of TextBox or ComboBox are never
+            ' tracked. Ticking a CheckBox sets Dirty but validates nothing.
             Select Case Control.GetType.Name
+                Case GetType(CheckBox).Name
+                    AddHandler CType(Control, CheckBox).CheckedChanged, AddressOf OnCheckBoxCheckedChanged
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     AddHandler Control.TextChanged, AddressOf OnControlValueChanged
                     AddHandler Control.Validating, AddressOf OnControlValidating
@@ -35,16 +36,16 @@ Public Class Uc_GDL
     End Property
 
     ''' <summary>
-    ''' The first TextChanged seen for a control stores the text it has just received as its
-    ''' baseline and invokes no handler. During load that is the database value, so only later edits
-    ''' count as changes.
+    ''' The first TextChanged seen for a control during load stores the database value as its
+    ''' baseline and invokes no handler. A field not filled during load has an empty baseline, so
+    ''' only later edits count as changes.
     ''' </summary>
     Private Sub OnControlValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         If m_ChangeTrackingDisabled Then Exit Sub
         Select Case sender.GetType.Name
             Case GetType(TextBox).Name, GetType(ComboBox).Name
                 Dim ctrl As Control = CType(sender, Control)
-                If Not m_OldControlValues.ContainsKey(ctrl.Name) Then m_OldControlValues.Add(ctrl.Name, ctrl.Text)
+                If Not m_OldControlValues.ContainsKey(ctrl.Name) Then m_OldControlValues.Add(ctrl.Name, If(m_ValidatingDisabled, ctrl.Text, String.Empty))
 
                 ' The baseline is never updated. Editing a field back to its stored value takes
                 ' the Else branch and validates, but it does not clear Dirty.
@@ -57,6 +58,12 @@ Public Class Uc_GDL
                 End If
                 Call RaiseChangedEvent()
         End Select
+    End Sub
+
+    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        Dirty = True
+        Call RaiseChangedEvent()
     End Sub
 
     Private Sub GDWEditValueChanged(ByVal sender As Control, ByVal e As ControlValueChangedEventArgs)
@@ -350,6 +357,8 @@ Public Class Uc_GDL
             m_dslrooe.CloseConnection()
         Catch ex As Exception
             MsgBox("Beim Speichern ist ein Fehler aufgetreten" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Fehler beim Speichern")
+            If lcmd IsNot Nothing Then lcmd.Dispose()
+            m_dslrooe.CloseConnection()
             Exit Sub
         End Try
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
