@@ -92,6 +92,8 @@ Public Class ZuwGRST
                 sql = "SELECT BEZNR,BEZNAME FROM LDB_TABEZ WHERE BDLNR='" & Replace(cmdBDL.SelectedValue & "", "'", "''") & "' ORDER BY BEZNAME"
                 cmbBEZ.DataSource = m_datasource.RunQuery(sql)
             Catch ex As Exception
+                cmbBEZ.DataSource = Nothing
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Bezirke laden...")
 
             End Try
             m_datasource.CloseConnection()
@@ -107,6 +109,8 @@ Public Class ZuwGRST
                 sql = "SELECT GEMNR,GEMNAME FROM LDB_TAGEM WHERE BDLNR='" & Replace(cmdBDL.SelectedValue & "", "'", "''") & "' AND BEZNR='" & Replace(cmbBEZ.SelectedValue & "", "'", "''") & "' ORDER BY GEMNAME"
                 cmbGEM.DataSource = m_datasource.RunQuery(sql)
             Catch ex As Exception
+                cmbGEM.DataSource = Nothing
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Gemeinden laden...")
 
             End Try
             m_datasource.CloseConnection()
@@ -122,6 +126,8 @@ Public Class ZuwGRST
                 sql = "SELECT KGNR,KGBEZ FROM LDB_TBLKG WHERE BDLNR='" & Replace(cmdBDL.SelectedValue & "", "'", "''") & "' AND BEZNR='" & Replace(cmbBEZ.SelectedValue & "", "'", "''") & "' AND GEMNR='" & Replace(cmbGEM.SelectedValue & "", "'", "''") & "' ORDER BY KGBEZ"
                 cmbKG.DataSource = m_datasource.RunQuery(sql)
             Catch ex As Exception
+                cmbKG.DataSource = Nothing
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Katastralgemeinden laden...")
 
             End Try
             m_datasource.CloseConnection()
@@ -134,6 +140,8 @@ Public Class ZuwGRST
             Try
                 dgGRST.DataSource = m_datasource.RunQuery("SELECT GSTNR,GBNR,GSTADR,KGNR,EZNR FROM LDB_TBLGRUNDSTUECK WHERE KGNR='" & Replace(cmbKG.SelectedValue & "", "'", "''") & "' ORDER BY GBNR,GSTNR")
             Catch ex As Exception
+                dgGRST.DataSource = Nothing
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Grundstücke laden...")
 
             End Try
             m_datasource.CloseConnection()
@@ -172,6 +180,7 @@ Public Class ZuwGRST
                         End If
                     End Using
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Grundstück zuweisen...")
 
                 End Try
                 m_datasource.CloseConnection()
@@ -206,6 +215,7 @@ Public Class ZuwGRST
                     ' reload is needed.
                     dgZugwGRST.Rows.RemoveAt(e.RowIndex)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Grundstück entfernen...")
 
                 End Try
                 m_datasource.CloseConnection()
