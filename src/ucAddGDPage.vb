@@ -45,31 +45,32 @@ Public Class ucAddGDPage
         Try
             If txtBlattNr.Text <> String.Empty Then
                 m_dslrooe.OpenConnection()
-                Dim cmd As System.Data.Common.DbCommand = m_dslrooe.Connection.CreateCommand
-                cmd.CommandText = "SELECT BlattNr FROM  " & GetTableNameFromCombo() &
-                            "  WHERE EnBereichId=@enid AND UEnBereichID=@uenid AND BlattNr=@blatt"
-                cmd.Parameters.Add(m_dslrooe.GetNewParameter("enid", m_EnBereichId))
-                cmd.Parameters.Add(m_dslrooe.GetNewParameter("uenid", m_UEnBereichId))
-                cmd.Parameters.Add(m_dslrooe.GetNewParameter("blatt", txtBlattNr.Text))
-                Dim erg As Object = cmd.ExecuteScalar
-                ' ExecuteScalar returns Nothing when no row matches, so the insert runs only if
-                ' this sheet number is new for this EnBereichId and UEnBereichID.
-                If erg Is Nothing Then
-                    ' The same command is reused for the insert, so the select parameters are
-                    ' removed first to avoid duplicate names.
-                    cmd.Parameters.Clear()
-                    cmd.CommandText = "INSERT INTO " & GetTableNameFromCombo() & " (EnBereichId,UEnBereichId,BlattNr) VALUES (@enid,@uenid,@blatt)"
+                Using cmd As System.Data.Common.DbCommand = m_dslrooe.Connection.CreateCommand
+                    cmd.CommandText = "SELECT BlattNr FROM  " & GetTableNameFromCombo() &
+                                "  WHERE EnBereichId=@enid AND UEnBereichID=@uenid AND BlattNr=@blatt"
                     cmd.Parameters.Add(m_dslrooe.GetNewParameter("enid", m_EnBereichId))
                     cmd.Parameters.Add(m_dslrooe.GetNewParameter("uenid", m_UEnBereichId))
                     cmd.Parameters.Add(m_dslrooe.GetNewParameter("blatt", txtBlattNr.Text))
-                    cmd.ExecuteNonQuery()
-                    cmd.Dispose()
-                    m_dslrooe.CloseConnection()
-                    m_result = Windows.Forms.DialogResult.OK
-                    RaiseEvent AddPageEnd(Me, New System.EventArgs)
-                Else
-                    MsgBox("BlattNr ist bereits vorhanden!", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "BlattNr...")
-                End If
+                    Dim erg As Object = cmd.ExecuteScalar
+                    ' ExecuteScalar returns Nothing when no row matches, so the insert runs only if
+                    ' this sheet number is new for this EnBereichId and UEnBereichID.
+                    If erg Is Nothing Then
+                        ' The same command is reused for the insert, so the select parameters are
+                        ' removed first to avoid duplicate names.
+                        cmd.Parameters.Clear()
+                        cmd.CommandText = "INSERT INTO " & GetTableNameFromCombo() & " (EnBereichId,UEnBereichId,BlattNr) VALUES (@enid,@uenid,@blatt)"
+                        cmd.Parameters.Add(m_dslrooe.GetNewParameter("enid", m_EnBereichId))
+                        cmd.Parameters.Add(m_dslrooe.GetNewParameter("uenid", m_UEnBereichId))
+                        cmd.Parameters.Add(m_dslrooe.GetNewParameter("blatt", txtBlattNr.Text))
+                        cmd.ExecuteNonQuery()
+                        cmd.Dispose()
+                        m_dslrooe.CloseConnection()
+                        m_result = Windows.Forms.DialogResult.OK
+                        RaiseEvent AddPageEnd(Me, New System.EventArgs)
+                    Else
+                        MsgBox("BlattNr ist bereits vorhanden!", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "BlattNr...")
+                    End If
+                End Using
                 m_dslrooe.CloseConnection()
             Else
                 MsgBox("Bitte füllen Sie zuerst die BlattNr aus!", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "BlattNr...")
