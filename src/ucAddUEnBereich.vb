@@ -69,6 +69,7 @@ Public Class ucAddUEnBereich
 
         Catch ex As Exception
             m_dslrooe.CloseConnection()
+            MsgBox("Fehler beim Laden der Energiebereiche!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Fehler...")
         End Try
     End Sub
 
@@ -76,6 +77,10 @@ Public Class ucAddUEnBereich
         If cmbEnber.SelectedValue = -1 Then
             panAddUEnBer.Enabled = False
         Else
+            ' Switching areas reloads the grid, so pending edits are offered for saving first.
+            If m_dtUEnBerChanged AndAlso MsgBox("Die Daten einem oder mehreren Unterenergiebereiche wurden verändert!" & vbNewLine & "Wollen Sie die Daten speichern?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Energiebereich wechseln?") = MsgBoxResult.Yes Then
+                cmdSave_Click(Me, Nothing)
+            End If
             m_EnBerId = cmbEnber.SelectedValue
             FillUEnBereich()
             panAddUEnBer.Enabled = True
@@ -99,6 +104,7 @@ Public Class ucAddUEnBereich
             m_dslrooe.CloseConnection()
         Catch ex As Exception
             m_dslrooe.CloseConnection()
+            MsgBox("Fehler beim Laden der Unterenergiebereiche!" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Fehler...")
         End Try
     End Sub
 
@@ -126,6 +132,7 @@ Public Class ucAddUEnBereich
             For Each dr As DataRow In m_dtUEnBer.Rows
 
                 cmdSave = m_dslrooe.Connection.CreateCommand
+                Try
                 Select Case dr.RowState
                     Case DataRowState.Modified
                         cmdSave.CommandText = sSQLUpdate
@@ -148,7 +155,9 @@ Public Class ucAddUEnBereich
                         cmdSave.Parameters.Add(m_dslrooe.GetNewParameter("uenid", dr.Item("UEnbereichId").ToString))
                         cmdSave.ExecuteNonQuery()
                 End Select
+                Finally
                 cmdSave.Dispose()
+                End Try
             Next
             m_dtUEnBer.AcceptChanges()
 
@@ -219,7 +228,7 @@ Public Class ucAddUEnBereich
     End Sub
 
     Private Sub txtEnBer_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtUEnBer.TextChanged, txtUEnBerId.TextChanged, txtUEnBerKurz.TextChanged
-        cmdAddUEnBer.Enabled = txtUEnBer.Text.Length > 0 And txtUEnBerId.Text.Length > 0 And txtUEnBerKurz.Text.Length > 0
+        cmdAddUEnBer.Enabled = Not m_dtUEnBerChanged And txtUEnBer.Text.Length > 0 And txtUEnBerId.Text.Length > 0 And txtUEnBerKurz.Text.Length > 0
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
