@@ -66,10 +66,14 @@ Public Class ucDocAdd
             ' Remember the earlier state, so only a connection opened here is closed again below.
             If iscon <> ConnectionState.Open Then m_dsixfms.OpenConnection()
 
+            Dim myCmd As Data.Common.DbCommand = Nothing
+            Dim tx As Data.Common.DbTransaction = Nothing
             Try
 
 
-                Dim myCmd As Data.Common.DbCommand = m_dsixfms.Connection.CreateCommand
+                myCmd = m_dsixfms.Connection.CreateCommand
+                tx = m_dsixfms.Connection.BeginTransaction()
+                myCmd.Transaction = tx
 
                 myCmd.CommandText = "SELECT Category FROM T_DOC_CAT WHERE CategoryId=" & CStr(m_CatID)
                 Dim Category As String = CStr(myCmd.ExecuteScalar)
@@ -98,6 +102,7 @@ Public Class ucDocAdd
 
                 'get the new id for the document
                 myCmd = m_dsixfms.Connection.CreateCommand
+                myCmd.Transaction = tx
                 myCmd.CommandText = "SELECT max(id) from ixdoc"
                 ' The highest id in ixdoc is taken as the row just inserted and links the
                 ' extension row to it.
@@ -112,11 +117,16 @@ Public Class ucDocAdd
                 myCmd.Parameters.Add(m_dsixfms.GetNewParameter("az", txtAZ.Text))
 
                 myCmd.ExecuteNonQuery()
+                tx.Commit()
 
                 dmsadd = True
 
             Catch ex As Exception
-
+                If tx IsNot Nothing Then tx.Rollback()
+                MessageBox.Show("Dokument konnte nicht gespeichert werden: " & ex.Message)
+            Finally
+                If tx IsNot Nothing Then tx.Dispose()
+                If myCmd IsNot Nothing Then myCmd.Dispose()
             End Try
 
             ' A connection that was open beforehand stays open for its owner.
@@ -131,11 +141,12 @@ Public Class ucDocAdd
     End Sub
 
     Private Sub cmdDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDoc.Click
-        Dim fd As New OpenFileDialog
-        fd.Filter = "Alle Dateien (*.*)|*.*"
-        fd.Multiselect = False
-        If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            txtDoc.Text = fd.FileName
-        End If
+        Using fd As New OpenFileDialog
+            fd.Filter = "Alle Dateien (*.*)|*.*"
+            fd.Multiselect = False
+            If fd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                txtDoc.Text = fd.FileName
+            End If
+        End Using
     End Sub
 End Class
