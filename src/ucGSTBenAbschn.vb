@@ -112,7 +112,7 @@ Public Class ucGSTBenAbschn
 
     Private Sub ucGSTBenAbschn_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) _
             Handles Me.Validating
-        Dim int As Integer = 0
+        Dim int As UInteger = 0
         ' Clears any earlier message first, so it disappears once the area is valid again.
         errProvider.SetError(txtFlaeche, "")
         ' UInteger parsing rejects empty text, signs, decimals and separators, so an empty area
