@@ -46,6 +46,7 @@ Partial Class ucZusatzdaten
         Me.dgLIGZusatz.AllowUserToAddRows = False
         Me.dgLIGZusatz.AllowUserToDeleteRows = False
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgLIGZusatz.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle4
         Me.dgLIGZusatz.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -58,6 +59,7 @@ Partial Class ucZusatzdaten
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgLIGZusatz.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle5
         Me.dgLIGZusatz.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgLIGZusatz.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colHauptgruppe, Me.colDetail, Me.colMenge, Me.colEinheit, Me.colBemerkung, Me.colSpan})
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -67,6 +69,7 @@ Partial Class ucZusatzdaten
         DataGridViewCellStyle6.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgLIGZusatz.DefaultCellStyle = DataGridViewCellStyle6
         Me.dgLIGZusatz.EnableHeadersVisualStyles = False
         Me.dgLIGZusatz.Location = New System.Drawing.Point(3, 3)
         Me.dgLIGZusatz.MultiSelect = False
