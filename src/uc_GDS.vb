@@ -116,11 +116,11 @@ Public Class uc_GDS
         cmdOK.Enabled = AllowWrite
     End Sub
     ''' <summary>
-    ''' Goes through cmdOK_Click, which saves without ValidateChildren and regardless of
-    ''' cmdOK.Enabled.
+    ''' Goes through cmdOK_Click_1, which validates before saving, and only when cmdOK.Enabled
+    ''' allows writing.
     ''' </summary>
     Public Overrides Sub Save()
-        cmdOK_Click(Me, Nothing)
+        If cmdOK.Enabled Then cmdOK_Click_1(Me, Nothing)
     End Sub
 
     ''' <summary>
@@ -232,11 +232,14 @@ Public Class uc_GDS
             Return System.DBNull.Value
         End Try
     End Function
+    Private m_SaveFailed As Boolean
     Private Sub SaveENData()
+        Dim cmd As Data.Common.DbCommand = Nothing
+        m_SaveFailed = False
         Try
             m_dslrooe.OpenConnection()
 
-            Dim cmd As Data.Common.DbCommand = m_dslrooe.Connection.CreateCommand()
+            cmd = m_dslrooe.Connection.CreateCommand()
             ' Only updates the existing row for this sheet, so the row must already exist.
             ' Anmerkung is shown read-only and is not written here.
             cmd.CommandText = "UPDATE T_GD_S SET BlindstKomp = @BS_K," & _
@@ -295,6 +298,9 @@ Public Class uc_GDS
             m_dslrooe.CloseConnection()
         Catch ex As Exception
             MsgBox("Beim Speichern ist ein Fehler aufgetreten" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Fehler beim Speichern")
+            If cmd IsNot Nothing Then cmd.Dispose()
+            m_dslrooe.CloseConnection()
+            m_SaveFailed = True
             Exit Sub
         End Try
 
@@ -386,15 +392,14 @@ Public Class uc_GDS
 
     ''' <summary>
     ''' ValidateChildren raises Validating on the child controls, and any power field that fails to
-    ''' parse stops the save. Finalized is raised even if SaveENData reported an error, since it
-    ''' returns no result.
+    ''' parse stops the save. Finalized is raised only if SaveENData did not report an error.
     ''' </summary>
     Private Sub cmdOK_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         If Me.ValidateChildren Then
 
             SaveENData()
 
-            RaiseFinalizedEvent()
+            If Not m_SaveFailed Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If
