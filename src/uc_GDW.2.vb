@@ -129,13 +129,12 @@ Partial Public Class uc_GDW
                 chkZBsA_WWzirk_Dauerbetrieb.Checked = DBVal2Bool(Datenleser("Zent_WWBer_WWZirk_Dauerbetrieb"))
                 Dim VonBis() As String
                 ' Both times share one column, separated by ";". For example "06:00;22:00" gives
-                ' Von "06:00" and Bis "22:00". With no ";" only Von is set, and Bis keeps whatever
-                ' text it had before.
+                ' Von "06:00" and Bis "22:00". With no ";" only Von is set, and Bis is cleared.
                 VonBis = Split(Datenleser("Zent_WWBer_WWZirk_Zeitgesch_VonBis").ToString, ";")
                 ' Split never returns an empty array, so Von is always assigned, even when the
                 ' column is NULL.
                 If VonBis.Length > 0 Then txtZBsA_WWzirk_zeitgeschVon.Text = Trim(VonBis(0).ToString)
-                If VonBis.Length > 1 Then txtZBsA_WWzirk_zeitgeschBis.Text = Trim(VonBis(1).ToString)
+                If VonBis.Length > 1 Then txtZBsA_WWzirk_zeitgeschBis.Text = Trim(VonBis(1).ToString) Else txtZBsA_WWzirk_zeitgeschBis.Text = ""
                 ' And binds tighter than Or, so this reads as (Von set and not "0") Or (Bis set
                 ' and not "0"). Either time alone checks the timed-circulation box.
                 If Len(Trim(txtZBsA_WWzirk_zeitgeschVon.Text)) > 0 And (txtZBsA_WWzirk_zeitgeschVon.Text.Trim) <> "0" _
