@@ -178,9 +178,12 @@ Partial Public Class uc_GDW
             ' The statement's own parameters are added in the same order as their placeholders
             ' appear above. Keep the two lists aligned when adding a column, so binding by
             ' position still matches.
-            dbcmd.ExecuteNonQuery()
-            dbcmd.Dispose()
-            m_dslrooe.CloseConnection()
+            Try
+                dbcmd.ExecuteNonQuery()
+            Finally
+                dbcmd.Dispose()
+                m_dslrooe.CloseConnection()
+            End Try
         Catch ex As Exception
             MsgBox("Beim Speichern ist ein Fehler aufgetreten" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Fehler beim Speichern")
             ' Leaving here keeps the success message from showing after an error.
