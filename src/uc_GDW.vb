@@ -30,8 +30,9 @@ Partial Public Class uc_GDW
     End Property
 
     ''' <summary>
-    ''' The first TextChanged seen for a control stores its current text as that control's old
-    ''' value. Later changes are compared against that stored value, not against the previous
+    ''' The first TextChanged seen for a control during loading stores its current text as that
+    ''' control's old value; a control first seen after loading gets an empty old value, since
+    ''' loading left it empty. Later changes are compared against that stored value, not against the previous
     ''' keystroke. While validation is off during loading, the loaded texts become this baseline.
     ''' </summary>
     Private Sub OnControlValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -41,7 +42,7 @@ Partial Public Class uc_GDW
             Case GetType(TextBox).Name, GetType(ComboBox).Name
                 Dim ctrl As Control = DirectCast(sender, Control)
                 If Not m_OldControlValues.ContainsKey(ctrl.Name) Then
-                    m_OldControlValues.Add(ctrl.Name, ctrl.Text)
+                    m_OldControlValues.Add(ctrl.Name, If(m_ValidatingDisabled, ctrl.Text, String.Empty))
                 End If
                 ' The registered handler only runs when the text differs from the stored value.
                 ' When it matches again, the control is still validated here so that a stale error
