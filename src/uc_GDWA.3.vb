@@ -9,13 +9,16 @@ Imports System.Windows.Forms
 Partial Public Class uc_GDWA
     Inherits uc_GDBBase
 
+    Private m_SaveSucceeded As Boolean
+
     ''' <summary>
     ''' Writes every field of the form into the existing T_GD_WA row for the current sheet in
     ''' one UPDATE. Text fields are trimmed before saving and checkboxes are stored as numbers.
-    ''' Errors are shown to the user and not rethrown, so the caller cannot tell whether the
-    ''' save worked.
+    ''' Errors are shown to the user and not rethrown. m_SaveSucceeded tells the caller whether
+    ''' the save worked.
     ''' </summary>
     Private Sub SaveENData()
+        m_SaveSucceeded = False
         Try
             m_dslrooe.OpenConnection()
             Dim dbcommand As DbCommand = m_dslrooe.Connection.CreateCommand
@@ -228,17 +231,19 @@ Partial Public Class uc_GDWA
             ' is written and the success message still appears. This method only updates, so
             ' the sheet's row must already exist.
             dbcommand.ExecuteNonQuery()
-            m_dslrooe.CloseConnection()
 
         Catch ex As Exception
             MsgBox("Beim Speichern ist ein Fehler aufgetreten" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Fehler beim Speichern")
             ' Return skips the success message, so the user sees only the error box with the
             ' exception text.
             Return
+        Finally
+            m_dslrooe.CloseConnection()
         End Try
 
         ' This is reached only when no exception was thrown during the update.
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
+        m_SaveSucceeded = True
     End Sub
 
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
@@ -248,9 +253,8 @@ Partial Public Class uc_GDWA
         If Me.ValidateChildren Then
             SaveENData()
             ' SaveENData shows its own error box and returns normally when it fails. The
-            ' finalized event is therefore raised after a failed save as well as after a
-            ' successful one.
-            RaiseFinalizedEvent()
+            ' finalized event is therefore raised only after a successful save.
+            If m_SaveSucceeded Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If
