@@ -30,19 +30,21 @@ Public Class uc_Uebersicht
             Dim summeFlaeche As Double
 
             ' Rows fill the text boxes by position, suffixes 1 to 5; the designer creates only
-            ' five of each, so a sixth row finds no control and the Catch ends the fill.
+            ' five of each, so rows beyond the fifth count in the summary but are not listed.
             For n = 0 To dtZones.Rows.Count - 1
 
                 Dim dr As System.Data.DataRow = dtZones.Rows(n)
-                Dim Benennung As TextBox = DirectCast(Me.Controls("txtUbs_Benennung" + CStr(n + 1)), TextBox)
-                Dim Abkuerzung As TextBox = DirectCast(Me.Controls("txtUbs_Abkuerzung" + CStr(n + 1)), TextBox)
-                Dim Flaeche As TextBox = DirectCast(Me.Controls("txtUbs_Flaeche" + CStr(n + 1)), TextBox)
-                Dim Raumhoehe As TextBox = DirectCast(Me.Controls("txtUbs_Raumhoehe" + CStr(n + 1)), TextBox)
+                If n < 5 Then
+                    Dim Benennung As TextBox = DirectCast(Me.Controls("txtUbs_Benennung" + CStr(n + 1)), TextBox)
+                    Dim Abkuerzung As TextBox = DirectCast(Me.Controls("txtUbs_Abkuerzung" + CStr(n + 1)), TextBox)
+                    Dim Flaeche As TextBox = DirectCast(Me.Controls("txtUbs_Flaeche" + CStr(n + 1)), TextBox)
+                    Dim Raumhoehe As TextBox = DirectCast(Me.Controls("txtUbs_Raumhoehe" + CStr(n + 1)), TextBox)
 
-                Benennung.Text = dr.Item("UenBereich_Benennung").ToString
-                Abkuerzung.Text = dr.Item("UenBereich_Benennung_kurz").ToString
-                Flaeche.Text = dr.Item("UenBereich_beh_Flaeche").ToString
-                Raumhoehe.Text = dr.Item("UenBereich_durchsch_RH").ToString
+                    Benennung.Text = dr.Item("UenBereich_Benennung").ToString
+                    Abkuerzung.Text = dr.Item("UenBereich_Benennung_kurz").ToString
+                    Flaeche.Text = dr.Item("UenBereich_beh_Flaeche").ToString
+                    Raumhoehe.Text = dr.Item("UenBereich_durchsch_RH").ToString
+                End If
                 summeRaumhoehe = summeRaumhoehe + Val(dr.Item("uenBereich_durchsch_RH"))
                 summeFlaeche = summeFlaeche + Val(dr.Item("uenBereich_beh_Flaeche"))
 
@@ -62,6 +64,7 @@ Public Class uc_Uebersicht
         Catch ex As Exception
 
             If Not dssql Is Nothing Then dssql.CloseConnection()
+            MessageBox.Show(ex.Message)
 
         End Try
 
