@@ -103,6 +103,7 @@ Partial Class EditBezugsgroessen
         Me.dgBezugsgroessen.AllowUserToDeleteRows = False
         Me.dgBezugsgroessen.AllowUserToOrderColumns = True
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgBezugsgroessen.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
         Me.dgBezugsgroessen.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -115,6 +116,7 @@ Partial Class EditBezugsgroessen
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgBezugsgroessen.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgBezugsgroessen.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgBezugsgroessen.DefaultCellBehavior = TORTERIO.ADGV.ADGVColumnHeaderCellBehavior.WindowsExplorer
         Me.dgBezugsgroessen.DefaultDateTimeGrouping = TORTERIO.ADGV.ADGVFilterMenuDateTimeGrouping.[Default]
