@@ -181,6 +181,7 @@ Partial Class ucAddUEnBereich
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgUEnBer.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgUEnBer.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgUEnBer.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colEnID, Me.colUEnK, Me.colEnBerName, Me.colFlaeche, Me.colRH, Me.colAnName, Me.colAnAdresse, Me.colAnPLZ, Me.colAnOrt, Me.colCodeNR, Me.colJahr, Me.colFill})
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
