@@ -349,6 +349,8 @@ Public Class LandRegisterTests
             b.tbEingabewert.Text = "Fernwärme"
             b.dtpGueltigVon.Value = New Date(year, 7, 1)
             b.btnAddBezugEingabe.PerformClick()
+            b.tbEingabewert.Text = ""
+            Assert.Equal("Eingabewert kann bei der Zuweisung nicht leer sein!", Texts(Sub() b.btnAddBezugEingabe.PerformClick()))
             Assert.Equal("**VARIIERT**", b.dgMatrix.CurrentCell.Value)
             Assert.Equal(2, b.dgBezugDaten.Rows.Count)
             Dim rows = TestHost.Query("SELECT Eingabewert, DateTo FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE WHERE LIEGID = '230001' AND OBJID = '000' AND BezugsRefID = @p0 ORDER BY DateFrom", heizung)
@@ -377,10 +379,13 @@ Public Class LandRegisterTests
         Dim dach = AddBezugsgroesse("Ausstattung", "Dachart", "Text")
         AddPropertyWithObject("230002", "Amtshaus West")
         AddPropertyWithObject("230003", "Amtshaus Ost")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom, DateTo) VALUES ('Ziegel', @p0, '230003', '000', '2000-01-01', '2099-12-31')", dach)
         Using window As New Form()
             Dim b = OpenMatrix(window)
             b.cmbBereich.SelectedIndex = b.cmbBereich.FindStringExact("Ausstattung")
             Assert.Equal({"colBEZG_" & dach, "colBEZG_" & solar}, b.dgMatrix.Columns.Cast(Of DataGridViewColumn)().Skip(7).Select(Function(c) c.Name).OrderBy(Function(n) n <> "colBEZG_" & dach).ToArray())
+            ClickMatrix(b, "230003", dach)
+            Assert.Equal("Ziegel", b.dgMatrix.CurrentCell.Value)
 
             ClickMatrix(b, "230002", dach)
             Assert.Equal("Eingabewert kann bei der Zuweisung nicht leer sein!", Texts(Sub() b.btnAddBezugEingabe.PerformClick()))
@@ -443,6 +448,8 @@ Public Class LandRegisterTests
                     f.tbBereich.Text = "Wasser"
                     f.cmdAddBereich.PerformClick()
                     EditCell(f.dgBereiche, RowOf(f.dgBereiche, "colBereich", "Wasser"), "colBereich", "Abwasser")
+                    f.tbBereich.Text = "Lüftung"
+                    f.cmdAddBereich.PerformClick()
                     Assert.Equal("Speichern erfolgreich", Texts(Sub() f.cmdSave.PerformClick()))
                     Assert.Equal("Wollen Sie die Daten der Zeile wirklich löschen? |Der Bereich konnte nicht gelöscht werden da es zu jenem Zuweisungen gibt!",
                                  Texts(Sub() ClickCell(f.dgBereiche, RowOf(f.dgBereiche, "colBereich", "Reinigung"), "colDelete"), DialogResult.Yes))
