@@ -137,6 +137,8 @@ Public Class EnergyTests
                                              uc.cmdAddUEnBer.PerformClick()
                                              Dim rowOf = Function(name As String) uc.dgUEnBer.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells("colEnBerName").Value) = name)
                                              rowOf("Zubau").Cells("colFlaeche").Value = 150
+                                             uc.txtUEnBerId.Text = "D"
+                                             uc.cmdAddUEnBer.PerformClick()
                                              uc.cmdSave.PerformClick()
                                              rowOf("Altbau").Cells("colEnBerName").Value = "Altbau Ost"
                                              uc.cmdCancel.PerformClick()
