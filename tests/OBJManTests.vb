@@ -139,6 +139,9 @@ Public Class OBJManTests
             Dim d = Dialogs.Answer(Sub() f.cmdAnlegen.PerformClick(), DialogResult.OK)
             Assert.StartsWith("Objekt-ID muß numerisch (Länge 3)", d.Texts(0))
             f.tbBezeichnung.Text = "Garage"
+            f.tbObjID.Text = "A01"
+            d = Dialogs.Answer(Sub() f.cmdAnlegen.PerformClick(), DialogResult.OK)
+            Assert.StartsWith("Objekt-ID muß numerisch (Länge 3)", d.Texts(0))
             f.tbObjID.Text = "001"
             d = Dialogs.Answer(Sub() f.cmdAnlegen.PerformClick(), DialogResult.OK)
             Assert.StartsWith("Objekt-ID bereits vorhanden.", d.Texts(0))
