@@ -422,6 +422,42 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub Verantwortliche_DeleteRemovesOnlyTheGroupOfThatObject()
+        AddObject("300052", "001", "Haus A")
+        AddObject("300052", "002", "Haus B")
+        TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT) VALUES ('5201', 'Berger Eva'), ('5202', 'Wolf Paul')")
+        TestHost.Exec("INSERT INTO T_OBJEKT_VERANTWORTLICHE (RKVID, Kategorie, Beschreibung, PNR) VALUES ('300052-001', 'Lift 52', 'Aufzugswart', '5201;'), ('300052-002', 'Lift 52', 'Aufzugswart', '5202;')")
+        TestHost.Exec("INSERT INTO T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE (Kategorie, Unterscheidung, LIEG_ID, OBJ_ID, Aktiv, RefPNR) VALUES ('Lift 52', 'Elemente', '300052', NULL, true, '95200'), ('Lift 52', 'Elemente', '300052', '001', true, '95201'), ('Lift 52', 'Elemente', '300052', '002', true, '95202')")
+        TestHost.Exec("INSERT INTO T_FMS_PERSON_VIRTUELLE (RefPNR, ZuwPNR) VALUES ('95200', '5201'), ('95200', '5202'), ('95201', '5201'), ('95202', '5202')")
+        Using fv As New FVerantwortlicher(TestHost.Db, "300052", "001", New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, True, 100))
+            fv.Show()
+            Dim row = RowOf(fv.dgStammdaten, "colKategorie", "Lift 52")
+            Dialogs.Answer(Sub() Run(fv, "dgStammdaten_CellContentClick", fv.dgStammdaten, New DataGridViewCellEventArgs(fv.dgStammdaten.Columns("colDelete").Index, row)), DialogResult.Yes)
+        End Using
+        Dim groups = TestHost.Query("SELECT RefPNR FROM T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE WHERE Kategorie = 'Lift 52' AND LIEG_ID = '300052' ORDER BY RefPNR")
+        Assert.Equal({"95200", "95202"}, groups.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        Dim members = TestHost.Query("SELECT RefPNR, ZuwPNR FROM T_FMS_PERSON_VIRTUELLE WHERE RefPNR LIKE '952%' ORDER BY RefPNR, ZuwPNR")
+        Assert.Equal({"95200:5202", "95202:5202"}, members.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0)) & ":" & CStr(r(1))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Verantwortliche_WithoutWriteRight_NoPersonIsReassignedAndNoGroupCreated()
+        AddObject("300053", "001", "Haus A")
+        TestHost.Exec("INSERT INTO T_OBJEKT_VERANTWORTLICHE (RKVID, Kategorie, Beschreibung, PNR) VALUES ('300053-001', 'Lift 53', 'Aufzugswart', '5301;')")
+        Using fv As New FVerantwortlicher(TestHost.Db, "300053", "001", New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 560))
+            fv.Show()
+            Assert.False(fv.dgStammdaten.Columns("colZuw").Visible)
+        End Using
+        Using fv As New FVerantwortlicher(TestHost.Db, "300053", "001", New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 100))
+            fv.Show()
+            Dim row = RowOf(fv.dgStammdaten, "colKategorie", "Lift 53")
+            Run(fv, "dgStammdaten_CellContentClick", fv.dgStammdaten, New DataGridViewCellEventArgs(fv.dgStammdaten.Columns("colVirLieg").Index, row))
+            Run(fv, "dgStammdaten_CellContentClick", fv.dgStammdaten, New DataGridViewCellEventArgs(fv.dgStammdaten.Columns("colVirLiegObj").Index, row))
+        End Using
+        Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE WHERE Kategorie = 'Lift 53'"))
+    End Sub
+
+    <Fact>
     Public Sub Verantwortliche_CopiedToOtherObjectsByTheProcedure()
         AddObject("300050", "001", "Haus A")
         AddObject("300050", "002", "Haus B")
