@@ -165,6 +165,7 @@ Public Class FDocixfms
                 End If
             Catch ex As Exception
                 m_dsixfms.CloseConnection()
+                MsgBox("Fehler beim Öffnen des Dokuments!" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "ixFMS Dokumente...")
             End Try
         End If
     End Sub
