@@ -465,7 +465,7 @@ Partial Public Class LIGMan
                                 _deleterows.Add(dr)
                             End If
                         Catch ex As Exception
-
+                            _deleterows.Add(dr)
                         End Try
                     Next
                     For Each dr As DataRow In _deleterows
