@@ -163,7 +163,9 @@ Partial Public Class OBJMan
 						If Not LROOESecurityProvider.GetInheritedSecPolicyProjectDependend(ProvidedName, row("LIEGID")).AllowRead Then
 							toDeleteRows.Add(row)
 						End If
-					Catch : End Try
+					Catch
+						toDeleteRows.Add(row)
+					End Try
 				Next
 				For Each row As DataRow In toDeleteRows
 					dt.Rows.Remove(row)
