@@ -709,6 +709,7 @@ Partial Public Class LiegMgmt
                                         delList2.Add(dr)
                                     End If
                                 Catch ex As Exception
+                                    delList2.Add(dr)
                                 End Try
                             Next
 
