@@ -355,6 +355,20 @@ Public Class LIGManTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Sales_RecordWithEmptyColumnsShowsAllItsFields()
+        AddProperty("900002", "Altverkauf", "Land")
+        Dim lid = CInt(TestHost.Scalar("SELECT ID FROM T_LIEGENSCHAFT WHERE LIEGID = '900002'"))
+        TestHost.Exec("INSERT INTO T_LIEG_AN_VERKAUF (LID, LIEGID, ART, VERTRAGS_NR, VERTRAGS_ART, NAME_1, ANMERKUNG) VALUES (@p0, '900002', 'Ankauf', 'V-9', 'Kaufvertrag', 'Huber', 'alt')", lid)
+        Using window As New Form()
+            Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+            ClickCell(lig, "900002", lig.colAnVerkauf)
+            Raise(lig, "dgLiegAnVerAusw_CellContentClick", lig.dgLiegAnVerAusw, New DataGridViewCellEventArgs(lig.colEditAnVerkauf.Index, 0))
+            Dim edit = Field(Of LiegAnVerkauf)(lig, "m_LiegAnVerkauf")
+            Assert.Equal({"V-9", "Huber", "alt"}, {edit.txtVertragsNr.Text, edit.txtBName1.Text, edit.txtAnmerkungVer.Text})
+        End Using
+    End Sub
+
     Private Shared Function Find(Of T As Control)(parent As Control, name As String) As T
         Return DirectCast(parent.Controls.Find(name, True)(0), T)
     End Function
@@ -559,10 +573,37 @@ Public Class LIGManTests
     End Sub
 
     <Fact>
+    Public Sub LorvatoImport_TwelveBuildingsUpToColumnZGetThreeDigitNumbers()
+        Dim file = "C:\temp\RKV-listeV5.xlsx"
+        ' Twelve buildings fill every column up to Z; the last one has no address column left.
+        WriteWorkbook(file, {"Kunde", "Liegenschaft", "Adresse"},
+                            {"Lorvato Bau", "Großimporthaus", "Großweg 1"}.Concat(Enumerable.Range(1, 23).Select(Function(i) If(i Mod 2 = 1, "Großbau " & (i + 1) \ 2, "Großweg " & i \ 2))).ToArray())
+        If CLng(TestHost.Scalar("SELECT count(*) FROM fmsproject WHERE parentid = 0")) = 0 Then TestHost.Exec("INSERT INTO fmsproject (parentid, classid, name) VALUES (0, 1, 'Wurzel')")
+        Try
+            Using window As New Form()
+                Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
+                Dim d = Dialogs.Answer(Sub() Raise(lig, "cmnLiegLorvatoImport_Click", lig.cmnLiegLorvatoImport, EventArgs.Empty), DialogResult.Yes, DialogResult.OK)
+                Assert.Equal("import erfolgreich", d.Texts.Last())
+            End Using
+            Dim liegId = CStr(TestHost.Scalar("SELECT LIEGID FROM T_LIEGENSCHAFT WHERE Wirtschaftskoerper = 'Großimporthaus'"))
+            Assert.Equal({"001", "010", "012"}, TestHost.Query("SELECT OBJID FROM T_OBJEKT WHERE LIEGID = @p0 AND BEZ IN ('Großbau 1', 'Großbau 10', 'Großbau 12') ORDER BY OBJID", liegId).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+            Assert.Equal("Großbau 10", CStr(TestHost.Scalar("SELECT name FROM fmsproject WHERE rkv_key = @p0", liegId & "-010")))
+        Finally
+            IO.File.Delete(file)
+            ' Both imports may get the same new LiegID, so this one's rows go again for the other test.
+            TestHost.Exec("DELETE FROM T_OBJEKT WHERE BEZ LIKE 'Großbau %'")
+            TestHost.Exec("DELETE FROM fmsproject WHERE name LIKE 'Großbau %' OR name = 'Großimporthaus'")
+            TestHost.Exec("DELETE FROM T_LIEGENSCHAFT WHERE Wirtschaftskoerper = 'Großimporthaus'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ImsImport_ReadsPropertiesWithTheirWholeObjectAndOfficerCodes()
         Dim file = "D:\temp\Objektliste.xlsx"
+        ' The second LiegID is a number cell, as Excel keeps a typed-in ID.
         WriteWorkbook(file, {"LiegID", "WE", "Straße", "Nr", "PLZ", "Ort", "Typ", "Eigentum", "Brandschutz", "Vertretung"},
-                            {"171001", "IMS-Haus", "Ringstraße", "3", 4020.0, "Linz", "Büro", "Land", "Max Mustermann", "Probe Paul;Demo Daniel"})
+                            {"171001", "IMS-Haus", "Ringstraße", "3", 4020.0, "Linz", "Büro", "Land", "Max Mustermann", "Probe Paul;Demo Daniel"},
+                            {171002.0, "IMS-Lager", "Ringstraße", "5", 4020.0, "Linz", "Lager", "Land", "Daniel Demo", ""})
         Try
             Using window As New Form()
                 Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
@@ -575,6 +616,8 @@ Public Class LIGManTests
         Assert.Equal("IMS-Haus", CStr(TestHost.Scalar("SELECT Wirtschaftskoerper FROM T_LIEGENSCHAFT WHERE LIEGID = '171001' AND PLZ = '4020'")))
         Dim obj = TestHost.Query("SELECT BEZ, BRAND_BEAUF, BRAND_VERTRET FROM T_OBJEKT WHERE LIEGID = '171001' AND OBJID = '000'").Rows(0)
         Assert.Equal({"Alle Objekte", "0000001;", "0000003;;0000005;"}, {obj("BEZ"), obj("BRAND_BEAUF"), obj("BRAND_VERTRET")})
+        Assert.Equal("IMS-Lager", CStr(TestHost.Scalar("SELECT Wirtschaftskoerper FROM T_LIEGENSCHAFT WHERE LIEGID = '171002'")))
+        Assert.Equal("0000005;", CStr(TestHost.Scalar("SELECT BRAND_BEAUF FROM T_OBJEKT WHERE LIEGID = '171002' AND OBJID = '000'")))
     End Sub
 
     <Fact>
