@@ -182,6 +182,17 @@ Public Class LiegBearbeitungTests
     End Sub
 
     <Fact>
+    Public Sub Load_ListsAParcelNumberThatEndsAnEarlierOne()
+        AddProperty("270011", "Zwei Parzellen")
+        TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('270011', '45001', '112', '112'), ('270011', '45001', '12', '12')")
+        Using window As New Form()
+            Dim ed = OpenEditor(TestHost.ShowPlugIn(Of LIGMan)(window), "270011")
+            Assert.Equal("112; 12; ", ed.txtGrundStNr.Text)
+            Assert.Equal("112; 12; ", ed.txtEinlagezahl.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub NoWriteRight_HidesSaveAndCancelOnlyCloses()
         AddProperty("270009", "Nur lesen")
         LROOESecurityProvider.Policies("Liegenschaftsmanagement") = New LROOESecurityPolicy(True, False, 200)
