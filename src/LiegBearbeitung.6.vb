@@ -402,7 +402,7 @@ Partial Public Class LiegBearbeitung
                 ' Only existing .dwf files, opened in the plug-in viewer, and .pdf files,
                 ' opened with the program associated in Windows, are accepted; anything else
                 ' shows a message.
-                If SelectedPlan <> String.Empty AndAlso Path.GetExtension(SelectedPlan) = ".dwf" AndAlso File.Exists(SelectedPlan) Then
+                If SelectedPlan <> String.Empty AndAlso String.Equals(Path.GetExtension(SelectedPlan), ".dwf", StringComparison.OrdinalIgnoreCase) AndAlso File.Exists(SelectedPlan) Then
                     Dim tParent As Control = Me
                     ' Walks up to the hosting plug-in control; without one the walk reaches
                     ' Nothing, throws, and the error is shown by the handler below.
@@ -411,7 +411,7 @@ Partial Public Class LiegBearbeitung
                     End While
                     DirectCast(tParent, AbstractPlugInUC).PlugInManager.OpenDrawing(SelectedPlan)
                     SessionService.Set("Liegenschaftsmanagement", "RKVView_ViewerDoc_Foreground", 1)
-                ElseIf SelectedPlan <> String.Empty AndAlso Path.GetExtension(SelectedPlan) = ".pdf" AndAlso File.Exists(SelectedPlan) Then
+                ElseIf SelectedPlan <> String.Empty AndAlso String.Equals(Path.GetExtension(SelectedPlan), ".pdf", StringComparison.OrdinalIgnoreCase) AndAlso File.Exists(SelectedPlan) Then
                     Dim tProcess As New Process
                     tProcess.StartInfo.FileName = SelectedPlan
                     tProcess.Start()
