@@ -346,6 +346,7 @@ Partial Public Class ObjektEdit
                 LoadDatenZusaetzlichePersonen()
 
             End If
+            frmTmp.Dispose()
 
 
         Catch ex As Exception
