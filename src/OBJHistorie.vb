@@ -84,6 +84,7 @@ Public Class OBJHistorie
                                                         m_datasource, _
                                                         CInt(dgvrow.Cells(colID.Name).Value), bShowLiegInfo, True)
                         fed.ShowDialog()
+                        fed.Dispose()
                         ' Reloads after every edit dialog, whatever its result; adding reloads
                         ' only on OK.
                         Call FillHistorie()
@@ -115,6 +116,7 @@ Public Class OBJHistorie
             If fed.ShowDialog() = DialogResult.OK Then
                 Call FillHistorie()
             End If
+            fed.Dispose()
         Catch ex As Exception
             MsgBox(ex.ToString())
         End Try
