@@ -112,6 +112,23 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub Save_FailedUpdateIsReportedAndNotCalledSaved()
+        AddObject("300644", "001", "Alt")
+        TestHost.Exec("INSERT INTO T_OBJEKT_HUELLFLAECHEN (rkvid, unterscheidung, bezeichnung, m2) VALUES ('300644-001', 'Fassaden', 'Nord', '10')")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300644", "001")
+            ed.txtBez.Text = "Neu"
+            DirectCast(C(Of DataGridView)(ed, "dgFassaden").DataSource, DataTable).Rows(0)("m2") = "12"
+            ' A valid number with the thousands point: the UPDATE of T_OBJEKT fails on it.
+            C(Of TextBox)(ed, "txtReinFlaeche").Text = "1.250,5"
+            Dim d = Dialogs.Answer(Sub() ed.cmdSave.PerformClick(), DialogResult.OK)
+            Assert.StartsWith("Fehler beim Speichern der Daten!", d.Texts.Single())
+        End Using
+        Assert.Equal("Alt", TestHost.Scalar("SELECT BEZ FROM T_OBJEKT WHERE LIEGID = '300644'"))
+        Assert.Equal("10", TestHost.Scalar("SELECT m2 FROM T_OBJEKT_HUELLFLAECHEN WHERE rkvid = '300644-001'"))
+    End Sub
+
+    <Fact>
     Public Sub Save_AufgelassenPromptOnlyWhenAllObjectsAreAndNoKeepsProperty()
         AddObject("300244", "001", "Haus")
         AddObject("300244", "002", "Garage")
@@ -287,6 +304,19 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub Nebenadressen_EmptyBezeichnungIsMarkedAndNothingAdded()
+        AddObject("300346", "001", "Schule")
+        Using window As New Form()
+            Dim ed = OpenEditor(window, "300346", "001")
+            C(Of TextBox)(ed, "txtNAdrStrasse").Text = "Seitengasse"
+            C(Of TextBox)(ed, "txtNAdrHausNr").Text = "3"
+            C(Of Button)(ed, "cmdAddAdr").PerformClick()
+            Assert.Equal("Bezeichnung muss ausgefüllt werden", ed.errPro.GetError(C(Of TextBox)(ed, "tbBezeichnung")))
+            Assert.Equal(0L, TestHost.Scalar("SELECT COUNT(*) FROM T_OBJEKT_ADR WHERE LIEGID = '300346'"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Huellflaechen_AddFassadeAndDach_SumAndDelete()
         AddObject("300047", "001", "Halle")
         TestHost.Exec("INSERT INTO T_OBJEKT_HUELLFLAECHEN (rkvid, unterscheidung, bezeichnung, m2) VALUES ('300047-001', 'Fassaden', 'Nord', '10'), ('300047-001', 'Fassaden', 'Süd', '12')")
@@ -343,6 +373,33 @@ Public Class ObjektEditTests
             Assert.Equal("Dokumente - Pläne / Grundriss (300048-001)", d.Texts.Single())
             Assert.Equal(1, rows)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Dokumente_OrderOnlyUserGetsThemReadOnly()
+        AddObject("300248", "001", "Amtsgebäude")
+        TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (49, 'Verträge', 1)")
+        TestHost.Exec("INSERT INTO T_DOC_WORDTOCAT (CategoryId, WID, Word, Sortierung) VALUES (49, 1, 'Miete', 1)")
+        TestHost.Exec("INSERT INTO ixDoc (Name, Path, Ext) VALUES ('mv', 'x', 'pdf')")
+        TestHost.Exec("INSERT INTO T_DOC_EXT (CategoryId, WID, RKV_ID, DocId, Bezeichnung) VALUES (49, 1, '300248-001', @p0, 'Mietvertrag')", TestHost.Scalar("SELECT max(ID) FROM ixDoc"))
+        ' Group level 600 and above: only ordering and booking, whatever the write right.
+        TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies("Objektmanagement") = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, True, 600)
+        Try
+            Using window As New Form()
+                Dim ed = OpenEditor(window, "300248", "001")
+                Dim docs = C(Of ListView)(ed, "lstDocs")
+                docs.Items("49-Miete").Selected = True
+                Dim editable As String() = Nothing
+                Dialogs.Handle(Sub() Run(ed, "lstDocs_DoubleClick", docs, EventArgs.Empty),
+                               Function(f)
+                                   editable = DirectCast(f.Controls.Find("dgDoc", True).Single(), DataGridView).Columns.OfType(Of DataGridViewTextBoxColumn)().Where(Function(col) Not col.ReadOnly).Select(Function(col) col.Name).ToArray()
+                                   Return DialogResult.Cancel
+                               End Function)
+                Assert.Empty(editable)
+            End Using
+        Finally
+            TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies.Remove("Objektmanagement")
+        End Try
     End Sub
 
     <Fact>
