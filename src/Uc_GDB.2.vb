@@ -31,6 +31,8 @@ Partial Public Class Uc_GDB
             Select Case Ctrl.GetType().Name
                 ' The match is on the exact type name, so controls derived from TextBox or
                 ' ComboBox are not monitored.
+                Case GetType(CheckBox).Name
+                    AddHandler CType(Ctrl, CheckBox).CheckedChanged, AddressOf OnCheckBoxCheckedChanged
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     AddHandler Ctrl.TextChanged, AddressOf OnControlValueChanged
                     AddHandler Ctrl.Validating, AddressOf OnControlValidating
@@ -94,6 +96,12 @@ Partial Public Class Uc_GDB
             End Select
 
         End If
+    End Sub
+
+    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        Dirty = True
+        Call RaiseChangedEvent()
     End Sub
 
     Private Sub GDWEditValueChanged(ByVal sender As System.Windows.Forms.Control, ByVal e As ObjektMgmt.ControlValueChangedEventArgs)
