@@ -16,6 +16,8 @@ Public Class uc_GDS
             End If
 
             Select Case ctrl.GetType.Name
+                Case GetType(CheckBox).Name
+                    AddHandler CType(ctrl, CheckBox).CheckedChanged, AddressOf OnCheckBoxCheckedChanged
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     AddHandler ctrl.TextChanged, AddressOf OnControlValueChanged
                     AddHandler ctrl.Validating, AddressOf OnControlValidating
@@ -36,7 +38,8 @@ Public Class uc_GDS
         End Get
     End Property
     ''' <summary>
-    ''' The first text seen for a control becomes its baseline, and it is never refreshed here.
+    ''' The first text seen for a control during loading becomes its baseline; a control first
+    ''' seen after loading gets an empty baseline. It is never refreshed here.
     ''' Later text that differs from it calls the registered handler; text equal to it is only
     ''' validated. LoadEnData runs with tracking on, so the loaded values become the baselines.
     ''' </summary>
@@ -46,7 +49,7 @@ Public Class uc_GDS
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     Dim Ctrl As Control = CType(sender, Control)
                     If Not m_OldControlValues.ContainsKey(Ctrl.Name) Then
-                        m_OldControlValues.Add(Ctrl.Name, Ctrl.Text)
+                        m_OldControlValues.Add(Ctrl.Name, If(m_ValidatingDisabled, Ctrl.Text, String.Empty))
                     End If
 
                     If m_OldControlValues(Ctrl.Name) <> Ctrl.Text Then
@@ -61,6 +64,12 @@ Public Class uc_GDS
     ''' <summary>
     ''' Marks the sheet dirty only outside loading, when validation is enabled.
     ''' </summary>
+    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        Dirty = True
+        Call RaiseChangedEvent()
+    End Sub
+
     Private Sub GDWEditValueChanged(ByVal sender As Control, ByVal e As ObjektMgmt.ControlValueChangedEventArgs)
         If Not m_ValidatingDisabled Then Dirty = True
         Select Case sender.GetType.Name
@@ -126,7 +135,7 @@ Public Class uc_GDS
     ''' <summary>
     ''' Order matters. Parsers must exist before any validation runs. Validation stays off while
     ''' LoadEnData fills the fields, so loaded values are neither flagged nor mark the sheet dirty.
-    ''' Check boxes are not tracked, so loading them only resizes their sections.
+    ''' Check boxes loaded then only resize their sections.
     ''' </summary>
     Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m_ChangeTrackingDisabled = True
