@@ -12,6 +12,8 @@ Partial Public Class uc_GDW
                 RegisterControlValuesChangedEvents(Ctrl, DestEventHandler)
             End If
             Select Case Ctrl.GetType().Name
+                Case GetType(CheckBox).Name
+                    AddHandler CType(Ctrl, CheckBox).CheckedChanged, AddressOf OnCheckBoxCheckedChanged
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     AddHandler Ctrl.TextChanged, AddressOf OnControlValueChanged
                     AddHandler Ctrl.Validating, AddressOf OnControlValidating
@@ -58,6 +60,12 @@ Partial Public Class uc_GDW
                 ' value.
                 RaiseChangedEvent()
         End Select
+    End Sub
+
+    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        Dirty = True
+        Call RaiseChangedEvent()
     End Sub
 
     ''' <summary>
