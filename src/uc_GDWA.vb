@@ -19,6 +19,8 @@ Partial Public Class uc_GDWA
             ' Matching on the exact type name means controls derived from TextBox or ComboBox are
             ' not registered.
             Select Case control.GetType.Name
+                Case GetType(CheckBox).Name
+                    AddHandler CType(control, CheckBox).CheckedChanged, AddressOf OnCheckBoxCheckedChanged
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     AddHandler control.TextChanged, AddressOf OnControlValueChanged
                     AddHandler control.Validating, AddressOf OnControlValidating
@@ -48,9 +50,10 @@ Partial Public Class uc_GDWA
             Case GetType(TextBox).Name, GetType(ComboBox).Name
                 Dim control As Control = sender
                 ' The baseline is stored once per control and never updated, so every later text
-                ' is compared with the first text seen, not with the previous one.
+                ' is compared with the first text seen, not with the previous one. A control first
+                ' seen after loading was left empty by it.
                 If Not m_OldControlValues.ContainsKey(control.Name) Then
-                    m_OldControlValues.Add(control.Name, control.Text)
+                    m_OldControlValues.Add(control.Name, If(m_ValidatingDisabled, control.Text, String.Empty))
                 End If
                 ' Text back at its baseline skips the handler, so Dirty is not set, but the field
                 ' is still validated to clear or show its error.
@@ -62,6 +65,12 @@ Partial Public Class uc_GDWA
                 ' Raised in both branches, whether or not the text differs from its baseline.
                 RaiseChangedEvent()
         End Select
+    End Sub
+
+    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        Dirty = True
+        Call RaiseChangedEvent()
     End Sub
 
     Private Sub GDWEditValueChanged(ByVal sender As Control, ByVal e As ControlValueChangedEventArgs)
