@@ -18,6 +18,8 @@ Public Class Uc_GDH
                 Call RegisterControlValuesChangedEvents(Control, DestEventHandler)
             End If
             Select Case Control.GetType.Name
+                Case GetType(CheckBox).Name
+                    AddHandler CType(Control, CheckBox).CheckedChanged, AddressOf OnCheckBoxCheckedChanged
                 Case GetType(TextBox).Name, GetType(ComboBox).Name
                     AddHandler Control.TextChanged, AddressOf OnControlValueChanged
                     AddHandler Control.Validating, AddressOf OnControlValidating
@@ -36,19 +38,26 @@ Public Class Uc_GDH
     End Property
 
     ''' <summary>
-    ''' The first text seen for a control is its baseline. Later text that differs from it calls the
+    ''' The first text seen for a control during loading is its baseline; a control first seen
+    ''' after loading has an empty one. Later text that differs from it calls the
     ''' registered handler; text equal to it is only validated.
     ''' </summary>
     Private Sub OnControlValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         If m_ChangeTrackingDisabled Then Exit Sub
         Dim ctrl As Control = CType(sender, Control)
-        If Not m_OldControlValues.ContainsKey(ctrl.Name) Then m_OldControlValues.Add(ctrl.Name, ctrl.Text)
+        If Not m_OldControlValues.ContainsKey(ctrl.Name) Then m_OldControlValues.Add(ctrl.Name, If(m_ValidatingDisabled, ctrl.Text, String.Empty))
 
         If m_OldControlValues(ctrl.Name) <> ctrl.Text Then
             m_RegisteredControls.Item(ctrl.Name).Invoke(ctrl, New ControlValueChangedEventArgs(m_OldControlValues(ctrl.Name), ctrl.Text))
         ElseIf Not m_ValidatingDisabled Then
             ValidateControl(ctrl)
         End If
+        Call RaiseChangedEvent()
+    End Sub
+
+    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        Dirty = True
         Call RaiseChangedEvent()
     End Sub
 
@@ -201,8 +210,10 @@ Public Class Uc_GDH
     ''' <summary>
     ''' Writes by UPDATE only: the row is created when the sheet is added (GDBView, ucAddGDPage).
     ''' </summary>
+    Private m_SaveOk As Boolean
     Private Sub SaveENData()
         Dim lcmd As IDbCommand
+        m_SaveOk = False
         Try
             m_dslrooe.OpenConnection()
             lcmd = m_dslrooe.Connection.CreateCommand
@@ -241,6 +252,7 @@ Public Class Uc_GDH
             Exit Sub
         End Try
         Dirty = False
+        m_SaveOk = True
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
     End Sub
 
@@ -248,7 +260,7 @@ Public Class Uc_GDH
         ' One failing parser blocks the whole save.
         If ValidateChildren() Then
             SaveENData()
-            RaiseFinalizedEvent()
+            If m_SaveOk Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If
