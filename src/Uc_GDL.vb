@@ -284,8 +284,10 @@ Public Class Uc_GDL
     ''' Writes by UPDATE only, so the T_GD_L row for this area and sheet must already exist. If it
     ''' does not, no row changes and the success message still appears.
     ''' </summary>
+    Private m_SaveOk As Boolean
     Private Sub SaveENData()
         Dim lcmd As IDbCommand
+        m_SaveOk = False
         Try
             m_dslrooe.OpenConnection()
             lcmd = m_dslrooe.Connection.CreateCommand
@@ -361,6 +363,7 @@ Public Class Uc_GDL
             m_dslrooe.CloseConnection()
             Exit Sub
         End Try
+        m_SaveOk = True
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
     End Sub
 
@@ -369,9 +372,8 @@ Public Class Uc_GDL
         ' Runs every Validating handler on the sheet. One failing parser blocks the whole save.
         If ValidateChildren() Then
             SaveENData()
-            ' Raised after every save attempt that passed validation, including one where
-            ' SaveENData showed an error.
-            RaiseFinalizedEvent()
+            ' Raised only when the save worked, so after an error the sheet still counts as changed.
+            If m_SaveOk Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If
