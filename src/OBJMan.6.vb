@@ -358,7 +358,7 @@ Partial Public Class OBJMan
     Private Sub mnuLiegSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLiegSelectAll.Click
         Try
             If dgLIGObj.Rows.Count > 0 Then
-                dgLIGObj.ResumeLayout()
+                dgLIGObj.SuspendLayout()
                 ' Auto sizing is turned off so the grid is not resized after every single cell
                 ' change.
                 Me.dgLIGObj.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
