@@ -250,7 +250,7 @@ Partial Public Class LIGMan
         Try
 
             If dgLIG.Rows.Count > 0 Then
-                dgLIG.ResumeLayout()
+                dgLIG.SuspendLayout()
                 For Each row In dgLIG.Rows
                     ' The column is addressed by name, so this keeps working if columns are
                     ' reordered or hidden in the grid.
@@ -273,7 +273,7 @@ Partial Public Class LIGMan
 
         Try
             If dgLIG.Rows.Count > 0 Then
-                dgLIG.ResumeLayout()
+                dgLIG.SuspendLayout()
                 For Each row In dgLIG.Rows
                     row.Cells(Me.colAreaSum.Name).Value = False
                 Next
