@@ -62,6 +62,19 @@ Public Class EnergyTests
     End Sub
 
     <Fact>
+    Public Sub Overview_OfSixSubAreas_ListsFiveAndSumsAll()
+        AddArea(525, "525001")
+        TestHost.Exec("INSERT INTO T_UENERGIEBEREICH (ENBEREICHID, UENBEREICHID, UENBEREICH_BENENNUNG, UENBEREICH_BEH_FLAECHE, UENBEREICH_DURCHSCH_RH) VALUES " &
+                      "(525, 'C', 'Cafe', 100, 3), (525, 'D', 'Depot', 100, 3), (525, 'E', 'Eingang', 100, 3), (525, 'F', 'Festsaal', 100, 3)")
+        Dim ue As uc_Uebersicht = Nothing
+        Dim d = Dialogs.Answer(Sub() ue = New uc_Uebersicht(TestHost.Db, 525), DialogResult.OK)
+        Using ue
+            Assert.Empty(d.Texts)
+            Assert.Equal({"Altbau", "Festsaal", "2400", "6"}, {ue.txtUbs_Benennung1.Text, ue.txtUbs_Benennung5.Text, ue.txtUbs_SummeFlaeche.Text, ue.txtUbs_AnzahlEinzelGeb.Text})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EnergyLink_WithoutEnergyArea_SaysSo()
         TestHost.Exec("INSERT INTO T_LIEGENSCHAFT (LIEGID, Wirtschaftskoerper, Eigentuemer) VALUES ('520002', 'Lager', 'Land')")
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ, EIGENTUEMER) VALUES ('520002', '001', 'Halle', 'Land')")
@@ -310,6 +323,19 @@ Public Class EnergyTests
                                          v.cmdClose.PerformClick()
                                      End Sub, Function(f) DialogResult.Cancel, AddressOf Ok)
         Assert.True(stillOpen)
+        Assert.Equal(2, d.Texts.Where(Function(t) t.StartsWith("Es wurden Daten in den Datenblättern geändert")).Count())
+    End Sub
+
+    <Fact>
+    Public Sub Close_WarnsAboutATickedBox()
+        AddArea(535, "535001")
+        TestHost.Exec("INSERT INTO T_GD_L (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (535, 'A', '1')")
+        Dim d = WithSheets("535001", Sub(v)
+                                         ClickLink(v.lnklblLueftung)
+                                         Sheet(Of Uc_GDL)(v, 0).chkLKA_Klima.Checked = True
+                                         v.cmdClose.PerformClick()
+                                         v.cmdClose.PerformClick()
+                                     End Sub, Function(f) DialogResult.Cancel, AddressOf Ok)
         Assert.Equal(2, d.Texts.Where(Function(t) t.StartsWith("Es wurden Daten in den Datenblättern geändert")).Count())
     End Sub
 
