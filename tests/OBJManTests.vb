@@ -233,6 +233,20 @@ Public Class OBJManTests
     End Function
 
     <Fact>
+    Public Sub Reports_WithNothingMarked_AskForAPropertyFirst()
+        AddProperty("410101", "Amtshaus Süd 3")
+        AddObject("410101", "001", "Hauptgebäude")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            Dim d = Dialogs.Answer(Sub() Find(Of Button)(obj.panTop, "cmdReports").PerformClick(), DialogResult.OK)
+            Dim opened = Application.OpenForms.OfType(Of TORTERIO.BLL.LROOE.FReports)().ToList()
+            opened.ForEach(Sub(rp) rp.Close())
+            Assert.Empty(opened)
+            Assert.Equal({"Bitte wählen sie zuerst die Liegenschaften aus, über welche Sie Informationen erhalten wollen!"}, d.Texts)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Reports_ForMarkedProperty_ShowPersonsAndWriteWordAndExcel()
         AddProperty("410001", "Amtshaus Süd 2")
         AddObject("410001", "001", "Hauptgebäude")
