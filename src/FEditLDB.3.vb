@@ -19,8 +19,7 @@ Partial Public Class FEditLDB
                 MsgBox("Textbox Staat muss ausgefüllt sein", MsgBoxStyle.Information)
             End If
         Catch ex As Exception
-            ' Errors are only logged; the user gets no message.
-            LogHandler.LogError(GetType(FEditLDB), "Fehler beim Hinzufügen eines Staates", ex)
+            LogHandler.ShowError(GetType(FEditLDB), "Fehler beim Hinzufügen eines Staates", ex)
         End Try
     End Sub
 
