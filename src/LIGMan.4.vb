@@ -446,6 +446,7 @@ Partial Public Class LIGMan
 
 			Dim LigIDs As String = ""
 			Dim LigIDsOhne As String = ""
+			m_ListSelLiegIDs.Clear()
 			For Each dRow As DataGridViewRow In dgLIG.Rows
 				If dRow.Cells(colAreaSum.Name).Value = True Then
 					LigIDs &= "'" & Convert.ToString(dRow.Cells(Me.colLigID.Name).Value).Replace("'", "''") & "',"
