@@ -48,7 +48,7 @@ Partial Public Class LIGMan
                     If Not ds Is Nothing AndAlso ds.Tables.Count > 0 AndAlso ds.Tables.Contains("Liegenschaften") Then
                         ' The export goes to My Documents, named after the report plus a timestamp
                         ' down to the second.
-                        Dim _filepath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), e.ReportName & "_" & Now.ToString("yyyyMMddhhmmss") & ".docx")
+                        Dim _filepath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), e.ReportName & "_" & Now.ToString("yyyyMMddHHmmss") & ".docx")
 
                         Word.NewWordFromTemplate(m_datasource, e.ReportPath, _filepath, ds.Tables("Liegenschaften"))
                         ' The user is offered the file only if it was actually written.
