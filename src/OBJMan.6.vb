@@ -19,7 +19,7 @@ Partial Public Class OBJMan
                     If objObjUniverse Is Nothing = False AndAlso objObjUniverse.Tables.Count > 0 AndAlso objObjUniverse.Tables.Contains("Objekte") Then
                         ' The file goes to the user's Documents folder, named by report name plus
                         ' a timestamp to the second, so repeated runs normally get distinct names.
-                        Dim strReportPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), e.ReportName & "_" & Now.ToString("yyyyMMddhhmmss") & ".docx")
+                        Dim strReportPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), e.ReportName & "_" & Now.ToString("yyyyMMddHHmmss") & ".docx")
                         TORTERIO.BLL.Report.Word.NewWordFromTemplate(Me.m_dataSource, e.ReportPath, strReportPath, objObjUniverse.Tables("Objekte"))
                         If IO.File.Exists(strReportPath) Then
                             If MsgBox("Möchten Sie den Bericht öffnen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Bericht...") = MsgBoxResult.Yes Then
