@@ -41,10 +41,16 @@ Public NotInheritable Class Dialogs
         Return d
     End Function
 
+    ''' <summary>Whether the form's Load has run: Mono counts a modal form as shown while its Load still runs, and a DoEvents there would hand the form over half set up.</summary>
+    Private Shared Function Loaded(f As Form) As Boolean
+        Dim field = GetType(Form).GetField("is_loaded", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return field Is Nothing OrElse CBool(field.GetValue(f))
+    End Function
+
     Private Sub Tick(sender As Object, e As EventArgs)
         If s_active.LastOrDefault() IsNot Me Then Return
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-            If m_seen.Contains(f) OrElse Not f.Modal OrElse Not f.Visible Then Continue For
+            If m_seen.Contains(f) OrElse Not f.Modal OrElse Not f.Visible OrElse Not Loaded(f) Then Continue For
             m_seen.Add(f)
             Dim msg = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
             Texts.Add(If(msg IsNot Nothing, CStr(msg.GetValue(f)), f.Text))
