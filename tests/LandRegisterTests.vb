@@ -92,6 +92,19 @@ Public Class LandRegisterTests
     End Sub
 
     <Fact>
+    Public Sub BezirkTab_ListsTheLaenderOfTheStateChosenThere()
+        AddPlace("81")
+        AddPlace("82")
+        WithLdbForm(Sub(f)
+                        f.cmbStaatsKz.SelectedValue = "81"
+                        f.tabLDB.SelectedTab = f.tpBezirk
+                        f.cmbStaatBez.SelectedValue = "82"
+                        Assert.Equal({"82"}, f.cmbBundesland.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("bdlnr"))).ToArray())
+                        Assert.Equal({"Bezirk 82"}, f.dgBezirk.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("colBezName").Value)).ToArray())
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Bundesland_SaveWritesEditsAndAbbrechenDiscardsThem()
         AddPlace("72")
         WithLdbForm(Sub(f)
