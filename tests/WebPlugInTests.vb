@@ -98,6 +98,19 @@ Public Class WebPlugInTests
             File.Delete(word)
             File.Delete(excel)
             report.Close()
+
+            ' A later request exports only the properties it asks for.
+            e = New ShowReportEventArgs()
+            e.SelectedIDs.Add("540003")
+            web.Reports_Click(window, e)
+            report = Application.OpenForms.OfType(Of TORTERIO.BLL.LROOE.FReports)().Last()
+            Texts(Sub() DirectCast(report.Controls.Find("cmdExcel", True)(0), Button).PerformClick(), DialogResult.No)
+            excel = NewestExport(report.ReportControl.SelectedReport, ".xlsx")
+            Using wb As New ClosedXML.Excel.XLWorkbook(excel)
+                Assert.Equal({"540003"}, wb.Worksheet("Liegenschaften").Column(wb.Worksheet("Liegenschaften").FirstRow().Cells().First(Function(c) c.GetString().ToUpperInvariant() = "LIEGID").Address.ColumnNumber).CellsUsed().Skip(1).Select(Function(c) c.GetString()).ToArray())
+            End Using
+            File.Delete(excel)
+            report.Close()
         End Using
     End Sub
 
