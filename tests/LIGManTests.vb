@@ -650,7 +650,8 @@ Public Class LIGManTests
         AddLandRegister("45181")
         TestHost.Exec("INSERT INTO LDB_TBLGB (GBNR, GBBEZ, KGNR) VALUES ('45181', 'Feldkirchen', '45181')")
         TestHost.Exec("INSERT INTO T_ITEMS_AREA (RKV_ID, GEWERK_ID, DWG_NAME, ATTRIBUTES) VALUES ('180001', 88, 'plan180.dwg', ''), " &
-                      "('180001-001', 206, 'plan180.dwg', 'KATASTRALGEMEINDENUMMER:45181\nGRUNDSTUECKSNUMMER:181/1\nGRUNDSTUECKSFLAECHE:640.5\nEINLAGEZAHL:18\nGRUNDSTUECKSADRESSE:Feldweg 2')")
+                      "('180001-001', 206, 'plan180.dwg', 'KATASTRALGEMEINDENUMMER:45181\nGRUNDSTUECKSNUMMER:181/1\nGRUNDSTUECKSFLAECHE:640.5\nEINLAGEZAHL:18\nGRUNDSTUECKSADRESSE:Feldweg 2'), " &
+                      "('189001-001', 206, 'plan189.dwg', 'KATASTRALGEMEINDENUMMER:45181\nGRUNDSTUECKSNUMMER:181/2\nGRUNDSTUECKSFLAECHE:120\nEINLAGEZAHL:18\nGRUNDSTUECKSADRESSE:Feldweg 4')")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
             Raise(lig, "GKOOEAnlegenGrundstückeToolStripMenuItem_Click", lig.GKOOEAnlegenGrundstückeToolStripMenuItem, EventArgs.Empty)
@@ -659,6 +660,8 @@ Public Class LIGManTests
                 Dim row = frm.dgStammdaten.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("colGRSNummer").Value) = "181/1")
                 Assert.Equal("180001", CStr(row.Cells("colrkvid").Value))
                 row.Cells("colCHK").Value = True
+                ' A parcel on a drawing without a property area is imported but assigned to no property.
+                frm.dgStammdaten.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("colGRSNummer").Value) = "181/2").Cells("colCHK").Value = True
                 Dim d = Dialogs.Answer(Sub() frm.cmdImport.PerformClick(), DialogResult.Yes, DialogResult.OK)
                 Assert.Equal({"Wollen Sie den Import starten", "Import erfolgreich"}, d.Texts)
                 frm.cmdClose.PerformClick()
@@ -667,6 +670,8 @@ Public Class LIGManTests
         Assert.Equal("Feldweg 2", CStr(TestHost.Scalar("SELECT GSTADR FROM LDB_TBLGRUNDSTUECK WHERE KGNR = '45181' AND GSTNR = '181/1' AND EZNR = '18'")))
         Assert.Equal(640.0, CDbl(TestHost.Scalar("SELECT FLAECHE FROM LDB_TBLBENUETZABSCHN WHERE KGNR = '45181' AND GSTNR = '181/1' AND ABSCHNNR = '00001'")))
         Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE LIEGID = '180001' AND KGNR = '45181' AND GSTNR = '181/1'")))
+        Assert.Equal("Feldweg 4", CStr(TestHost.Scalar("SELECT GSTADR FROM LDB_TBLGRUNDSTUECK WHERE KGNR = '45181' AND GSTNR = '181/2' AND EZNR = '18'")))
+        Assert.Equal(0L, CLng(TestHost.Scalar("SELECT count(*) FROM T_LIEG_ZUW_GRST WHERE KGNR = '45181' AND GSTNR = '181/2'")))
     End Sub
 
     <Fact>
