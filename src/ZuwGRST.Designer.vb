@@ -176,6 +176,7 @@ Partial Class ZuwGRST
         Me.dgGRST.AllowUserToAddRows = False
         Me.dgGRST.AllowUserToDeleteRows = False
         DataGridViewCellStyle21.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgGRST.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle21
         Me.dgGRST.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
@@ -188,6 +189,7 @@ Partial Class ZuwGRST
         DataGridViewCellStyle22.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle22.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGRST.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle22
         Me.dgGRST.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGRST.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colAddGRST, Me.colGSTNR, Me.colKGNR, Me.colEZNR, Me.colGSTADR, Me.colSpan})
         Me.TableLayoutPanel1.SetColumnSpan(Me.dgGRST, 2)
@@ -198,6 +200,7 @@ Partial Class ZuwGRST
         DataGridViewCellStyle23.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle23.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle23.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgGRST.DefaultCellStyle = DataGridViewCellStyle23
         Me.dgGRST.EnableHeadersVisualStyles = False
         Me.dgGRST.Location = New System.Drawing.Point(3, 274)
         Me.dgGRST.MultiSelect = False
@@ -210,6 +213,7 @@ Partial Class ZuwGRST
         DataGridViewCellStyle24.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle24.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle24.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGRST.RowHeadersDefaultCellStyle = DataGridViewCellStyle24
         Me.dgGRST.RowHeadersVisible = False
         Me.dgGRST.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgGRST.Size = New System.Drawing.Size(642, 95)
@@ -285,6 +289,7 @@ Partial Class ZuwGRST
         Me.dgZugwGRST.AllowUserToAddRows = False
         Me.dgZugwGRST.AllowUserToDeleteRows = False
         DataGridViewCellStyle25.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgZugwGRST.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle25
         Me.dgZugwGRST.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
@@ -297,6 +302,7 @@ Partial Class ZuwGRST
         DataGridViewCellStyle26.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle26.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle26.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgZugwGRST.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle26
         Me.dgZugwGRST.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgZugwGRST.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colRem, Me.colBEZGEM, Me.colKGKG, Me.colEZ, Me.colGRST, Me.colAbschnitte, Me.colFLAECHE, Me.colSysDate, Me.colInVerkauf, Me.colInVerkaufData, Me.colKG})
         Me.TableLayoutPanel1.SetColumnSpan(Me.dgZugwGRST, 2)
@@ -307,6 +313,7 @@ Partial Class ZuwGRST
         DataGridViewCellStyle27.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle27.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle27.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgZugwGRST.DefaultCellStyle = DataGridViewCellStyle27
         Me.dgZugwGRST.EnableHeadersVisualStyles = False
         Me.dgZugwGRST.Location = New System.Drawing.Point(3, 28)
         Me.dgZugwGRST.MultiSelect = False
@@ -319,6 +326,7 @@ Partial Class ZuwGRST
         DataGridViewCellStyle28.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle28.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle28.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgZugwGRST.RowHeadersDefaultCellStyle = DataGridViewCellStyle28
         Me.dgZugwGRST.RowHeadersVisible = False
         Me.dgZugwGRST.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgZugwGRST.Size = New System.Drawing.Size(642, 95)
