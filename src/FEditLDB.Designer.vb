@@ -376,6 +376,7 @@ Partial Class FEditLDB
         Me.dgBundesland.AllowUserToDeleteRows = False
         Me.dgBundesland.AllowUserToResizeRows = False
         DataGridViewCellStyle9.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgBundesland.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle9
         Me.dgBundesland.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -387,6 +388,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle10.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle10.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgBundesland.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle10
         Me.dgBundesland.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgBundesland.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colBundesDelete2, Me.colBundNr, Me.colBundesland})
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -396,6 +398,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle11.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle11.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle11.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgBundesland.DefaultCellStyle = DataGridViewCellStyle11
         Me.dgBundesland.EnableHeadersVisualStyles = False
         Me.dgBundesland.Location = New System.Drawing.Point(6, 88)
         Me.dgBundesland.MultiSelect = False
@@ -407,6 +410,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle12.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle12.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle12.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgBundesland.RowHeadersDefaultCellStyle = DataGridViewCellStyle12
         Me.dgBundesland.RowHeadersWidth = 22
         Me.dgBundesland.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgBundesland.Size = New System.Drawing.Size(722, 349)
@@ -551,6 +555,7 @@ Partial Class FEditLDB
         Me.dgBezirk.AllowUserToDeleteRows = False
         Me.dgBezirk.AllowUserToResizeRows = False
         DataGridViewCellStyle17.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgBezirk.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle17
         Me.dgBezirk.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -562,6 +567,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle18.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle18.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle18.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgBezirk.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle18
         Me.dgBezirk.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgBezirk.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colBezDelete, Me.colBezNr, Me.colBezName})
         DataGridViewCellStyle21.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -571,6 +577,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle21.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle21.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle21.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgBezirk.DefaultCellStyle = DataGridViewCellStyle21
         Me.dgBezirk.EnableHeadersVisualStyles = False
         Me.dgBezirk.Location = New System.Drawing.Point(6, 61)
         Me.dgBezirk.MultiSelect = False
@@ -582,6 +589,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle22.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle22.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgBezirk.RowHeadersDefaultCellStyle = DataGridViewCellStyle22
         Me.dgBezirk.RowHeadersWidth = 22
         Me.dgBezirk.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgBezirk.Size = New System.Drawing.Size(722, 375)
@@ -787,6 +795,7 @@ Partial Class FEditLDB
         Me.dgGem.AllowUserToDeleteRows = False
         Me.dgGem.AllowUserToResizeRows = False
         DataGridViewCellStyle25.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgGem.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle25
         Me.dgGem.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -798,6 +807,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle26.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle26.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle26.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGem.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle26
         Me.dgGem.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGem.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colGemDelete, Me.colgemnr, Me.colGEM_Name, Me.colAnmerkungGem})
         DataGridViewCellStyle29.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -807,6 +817,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle29.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle29.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle29.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgGem.DefaultCellStyle = DataGridViewCellStyle29
         Me.dgGem.EnableHeadersVisualStyles = False
         Me.dgGem.Location = New System.Drawing.Point(6, 109)
         Me.dgGem.MultiSelect = False
@@ -818,6 +829,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle30.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle30.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle30.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGem.RowHeadersDefaultCellStyle = DataGridViewCellStyle30
         Me.dgGem.RowHeadersWidth = 22
         Me.dgGem.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgGem.Size = New System.Drawing.Size(722, 327)
@@ -1005,6 +1017,7 @@ Partial Class FEditLDB
         Me.dgKG.AllowUserToDeleteRows = False
         Me.dgKG.AllowUserToResizeRows = False
         DataGridViewCellStyle13.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgKG.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle13
         Me.dgKG.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -1016,6 +1029,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle14.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle14.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle14.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgKG.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle14
         Me.dgKG.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgKG.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colKGDelete, Me.colKG_BLD, Me.colKG_BEZ, Me.colKG_GEM, Me.colKG_KGNR, Me.colKG_KGBEZ, Me.colKG_KGANM, Me.colKG_GB, Me.colKG_FILL})
         Me.dgKG.ContextMenuStrip = Me.cmsEditKG
@@ -1026,6 +1040,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle15.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle15.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle15.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgKG.DefaultCellStyle = DataGridViewCellStyle15
         Me.dgKG.EnableHeadersVisualStyles = False
         Me.dgKG.Location = New System.Drawing.Point(6, 146)
         Me.dgKG.MultiSelect = False
@@ -1037,6 +1052,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle16.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle16.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle16.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgKG.RowHeadersDefaultCellStyle = DataGridViewCellStyle16
         Me.dgKG.RowHeadersWidth = 22
         Me.dgKG.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgKG.Size = New System.Drawing.Size(722, 295)
@@ -1200,6 +1216,7 @@ Partial Class FEditLDB
         Me.dgGB.AllowUserToDeleteRows = False
         Me.dgGB.AllowUserToResizeRows = False
         DataGridViewCellStyle27.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgGB.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle27
         Me.dgGB.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
@@ -1211,6 +1228,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle28.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle28.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle28.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGB.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle28
         Me.dgGB.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGB.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colGBDelete, Me.colGB_GBNR, Me.colGB_BEZ, Me.colAnmerkung})
         Me.dgGB.ContextMenuStrip = Me.cmsEditGB
@@ -1221,6 +1239,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle23.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle23.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle23.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgGB.DefaultCellStyle = DataGridViewCellStyle23
         Me.dgGB.EnableHeadersVisualStyles = False
         Me.dgGB.Location = New System.Drawing.Point(6, 35)
         Me.dgGB.MultiSelect = False
@@ -1232,6 +1251,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle24.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle24.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle24.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGB.RowHeadersDefaultCellStyle = DataGridViewCellStyle24
         Me.dgGB.RowHeadersWidth = 22
         Me.dgGB.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgGB.Size = New System.Drawing.Size(722, 408)
@@ -1305,6 +1325,7 @@ Partial Class FEditLDB
         Me.dgGRST.AllowUserToDeleteRows = False
         Me.dgGRST.AllowUserToResizeRows = False
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgGRST.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
         Me.dgGRST.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(185, Byte), Integer), CType(CType(151, Byte), Integer))
@@ -1313,6 +1334,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGRST.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.dgGRST.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGRST.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colGS_Delete, Me.colGS_BDL, Me.colGS_KGNR, Me.colGS_KGBEZ, Me.colGS_GSTNR, Me.colGS_EZNR, Me.colGS_ADR, Me.colGS_Anmerkung, Me.DataGridViewTextBoxColumn11})
         Me.dgGRST.ContextMenuStrip = Me.cmsEditGST
@@ -1323,6 +1345,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgGRST.DefaultCellStyle = DataGridViewCellStyle3
         Me.dgGRST.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgGRST.EnableHeadersVisualStyles = False
         Me.dgGRST.Location = New System.Drawing.Point(0, 0)
@@ -1335,6 +1358,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGRST.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.dgGRST.RowHeadersWidth = 22
         Me.dgGRST.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgGRST.Size = New System.Drawing.Size(725, 193)
@@ -1420,6 +1444,7 @@ Partial Class FEditLDB
         Me.dgGRSTBen.AllowUserToDeleteRows = False
         Me.dgGRSTBen.AllowUserToResizeRows = False
         DataGridViewCellStyle5.BackColor = System.Drawing.Color.FromArgb(CType(CType(253, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(223, Byte), Integer))
+        Me.dgGRSTBen.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle5
         Me.dgGRSTBen.BackgroundColor = System.Drawing.Color.White
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle6.BackColor = System.Drawing.Color.FromArgb(CType(CType(252, Byte), Integer), CType(CType(185, Byte), Integer), CType(CType(151, Byte), Integer))
@@ -1428,6 +1453,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle6.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle6.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle6.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGRSTBen.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.dgGRSTBen.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgGRSTBen.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colGSAB_ABSCHNR, Me.colGSAB_BENART, Me.colGSAB_NUTZUNG, Me.colGSAB_FLAECHE, Me.colGSAB_G, Me.colGSAB_VERMESSUNG, Me.DataGridViewTextBoxColumn14})
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
@@ -1437,6 +1463,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle7.SelectionBackColor = System.Drawing.Color.Khaki
         DataGridViewCellStyle7.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle7.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.dgGRSTBen.DefaultCellStyle = DataGridViewCellStyle7
         Me.dgGRSTBen.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgGRSTBen.EnableHeadersVisualStyles = False
         Me.dgGRSTBen.Location = New System.Drawing.Point(0, 0)
@@ -1448,6 +1475,7 @@ Partial Class FEditLDB
         DataGridViewCellStyle8.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle8.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle8.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
+        Me.dgGRSTBen.RowHeadersDefaultCellStyle = DataGridViewCellStyle8
         Me.dgGRSTBen.RowHeadersWidth = 22
         Me.dgGRSTBen.Size = New System.Drawing.Size(725, 136)
         Me.dgGRSTBen.TabIndex = 4
