@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports GarlaRen
 
-''' <summary>Jobs 52–53: energy areas, their sub-areas and the building data sheets.</summary>
+''' <summary>Energy areas, their sub-areas and the building data sheets.</summary>
 Public Class EnergyTests
 
     ''' <summary>Property liegId with object 001 in energy area enId, sub-areas A "Altbau" and B "Neubau".</summary>

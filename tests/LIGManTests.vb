@@ -3,7 +3,7 @@ Imports GarlaRen
 Imports TORTERIO
 Imports TORTERIO.BLL.LROOE
 
-''' <summary>Jobs 1–19: the property list of LIGMan.</summary>
+''' <summary>The property list of LIGMan.</summary>
 Public Class LIGManTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 Imports GarlaRen
 
-''' <summary>Jobs 20–26: Grundstücksdaten (FEditLDB) and Bezugsgrößen.</summary>
+''' <summary>Grundstücksdaten (FEditLDB) and Bezugsgrößen.</summary>
 Public Class LandRegisterTests
 
     ''' <summary>Opens FEditLDB with LIGMan's header button "Grundstücksdaten", works it and closes it.</summary>
@@ -59,7 +59,7 @@ Public Class LandRegisterTests
     End Sub
 
     <Fact>
-    Public Sub Job20_AddsStateBundeslandBezirkGemeinde()
+    Public Sub Hierarchy_AddsStateBundeslandBezirkGemeinde()
         ViaHeader(Sub(f)
                       f.tbStaatsbez.Text = "Testonien"
                       Assert.Equal("Speichern erfolgreich", Texts(Sub() f.cmdStaatAdd.PerformClick(), DialogResult.OK))
@@ -149,7 +149,7 @@ Public Class LandRegisterTests
     End Sub
 
     <Fact>
-    Public Sub Job21_AddsAndEditsKatastralgemeindeAndGrundbuch()
+    Public Sub KgAndGrundbuch_AddAndEdit()
         AddPlace("74")
         WithLdbForm(Sub(f)
                         f.tabLDB.SelectedTab = f.tpKG
@@ -209,7 +209,7 @@ Public Class LandRegisterTests
     End Function
 
     <Fact>
-    Public Sub Job22_AddsEditsAndDeletesParcelWithSections()
+    Public Sub Parcel_AddEditDeleteWithSections()
         AddKG("75")
         WithLdbForm(Sub(f)
                         f.tabLDB.SelectedTab = f.tbGRST
@@ -348,7 +348,7 @@ Public Class LandRegisterTests
     End Sub
 
     <Fact>
-    Public Sub Job23_AddsEditsAndDeletesValuesInTheMatrix()
+    Public Sub Matrix_AddsEditsAndDeletesValues()
         Dim heizung = AddBezugsgroesse("Energie", "Heizart", "Text")
         AddPropertyWithObject("230001", "Amtshaus Süd")
         Using window As New Form()
@@ -448,7 +448,7 @@ Public Class LandRegisterTests
     End Function
 
     <Fact>
-    Public Sub Job24_DefinesAreasQuantitiesAndKeywords()
+    Public Sub Bezugsgroessen_DefinesAreasQuantitiesAndKeywords()
         Dim used = AddBezugsgroesse("Reinigung", "Putzfläche", "Text")
         TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_EINGABE (Eingabewert, BezugsRefID, LIEGID, OBJID, DateFrom) VALUES ('120', @p0, '240001', '000', '2020-01-01')", used)
         AddBezugsgroesse("Reinigung", "Fenster", "Text")
@@ -506,7 +506,7 @@ Public Class LandRegisterTests
     End Sub
 
     <Fact>
-    Public Sub Job25_ReportsTheMarkedRows()
+    Public Sub Matrix_ReportsTheMarkedRows()
         Dim flaeche = AddBezugsgroesse("Bericht", "Nutzfläche", "Text")
         AddPropertyWithObject("250001", "Amtshaus Nord")
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('250002', '001', 'Halle')")
@@ -558,7 +558,7 @@ Public Class LandRegisterTests
     End Function
 
     <Fact>
-    Public Sub Job26_ShowsTheQuantitiesOfThePropertyAndOfOneObject()
+    Public Sub Quantities_ShownForThePropertyAndForOneObject()
         Dim flaeche = AddBezugsgroesse("Anzeige", "Grünfläche", "Text")
         AddPropertyWithObject("260001", "Amtshaus Mitte")
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('260001', '001', 'Nebengebäude')")

@@ -4,7 +4,7 @@ Imports GarlaRen
 Imports TORTERIO
 Imports TORTERIO.BLL.LROOE
 
-''' <summary>Jobs 27–34: the property editor LiegBearbeitung, opened from LIGMan's list.</summary>
+''' <summary>The property editor LiegBearbeitung, opened from LIGMan's list.</summary>
 Public Class LiegBearbeitungTests
 
     Private Shared Sub AddProperty(liegId As String, name As String)
@@ -25,13 +25,13 @@ Public Class LiegBearbeitungTests
         Return DirectCast(target.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
     End Function
 
-    ''' <summary>Clicks the property's Lieg-ID link in LIGMan's list (job 3) and returns the editor it shows.</summary>
+    ''' <summary>Clicks the property's Lieg-ID link in LIGMan's list and returns the editor it shows.</summary>
     Private Shared Function OpenEditor(lig As LIGMan, liegId As String) As LiegBearbeitung
         Dim row = lig.dgLIG.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("colLigID").Value) = liegId)
         Return ShownEditor(lig, Sub() Invoke(lig, "dgLIG_CellContentClick", lig.dgLIG, New DataGridViewCellEventArgs(lig.colLigID.Index, row.Index)))
     End Function
 
-    ''' <summary>LIGMan's context menu "Neu..." (job 4) and the editor it shows.</summary>
+    ''' <summary>LIGMan's context menu "Neu..." and the editor it shows.</summary>
     Private Shared Function OpenNewEditor(lig As LIGMan) As LiegBearbeitung
         Invoke(lig, "dgLIG_CellContextMenuStripNeeded", lig.dgLIG, New DataGridViewCellContextMenuStripNeededEventArgs(0, 0))
         Return ShownEditor(lig, Sub() Invoke(lig, "cmnuLieg_ItemClicked", lig.cmnuLieg, New ToolStripItemClickedEventArgs(lig.mnuAddLieg)))
@@ -50,10 +50,10 @@ Public Class LiegBearbeitungTests
         Return lv.Items(key).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
     End Function
 
-#Region "Job 27: view and save the master data"
+#Region "View and save the master data"
 
     <Fact>
-    Public Sub Job27_Save_UpdatesPropertyAndFollowUpDate()
+    Public Sub Save_UpdatesPropertyAndFollowUpDate()
         AddProperty("270001", "Amtshaus Süd")
         Using window As New Form()
             Dim ed = OpenEditor(TestHost.ShowPlugIn(Of LIGMan)(window), "270001")
@@ -68,7 +68,7 @@ Public Class LiegBearbeitungTests
     End Sub
 
     <Fact>
-    Public Sub Job27_Create_InsertsUnderProposedId()
+    Public Sub Create_InsertsUnderProposedId()
         AddProperty("Y99999", "Bisher höchste")
         Try
             Using window As New Form()
@@ -230,10 +230,10 @@ Public Class LiegBearbeitungTests
 
 #End Region
 
-#Region "Job 28: Grundbuchauszug"
+#Region "Grundbuchauszug"
 
     <Fact>
-    Public Sub Job28_Grundbuchauszug_ShowsReportOfChosenEZ()
+    Public Sub Grundbuchauszug_ShowsReportOfChosenEZ()
         AddProperty("280001", "Gericht")
         TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('280001', '45001', '88', '1/1'), ('280001', '45001', '88', '1/2'), ('280001', '45001', '89', '2')")
         Dim ezList As String() = Nothing
@@ -276,7 +276,7 @@ Public Class LiegBearbeitungTests
 #End Region
 
     <Fact>
-    Public Sub Job29_Documents_ShowsCategoryAndRecountsAfterDialog()
+    Public Sub Documents_ShowsCategoryAndRecountsAfterDialog()
         AddProperty("290001", "Bad")
         TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (29, 'Verträge', 1)")
         TestHost.Exec("INSERT INTO T_DOC_WORDTOCAT (CategoryId, WID, Word, Sortierung) VALUES (29, 1, 'Mietvertrag', 1), (29, 2, 'Kaufvertrag', 2)")
@@ -305,10 +305,10 @@ Public Class LiegBearbeitungTests
         Assert.Equal(0, CInt(TestHost.Scalar("SELECT count(*) FROM T_DOC_EXT WHERE RKV_ID = '290001'")))
     End Sub
 
-#Region "Job 30: open a plan"
+#Region "Open a plan"
 
     <Fact>
-    Public Sub Job30_Plan_ListsArchiveAndOpensDwf()
+    Public Sub Plan_ListsArchiveAndOpensDwf()
         AddProperty("300001", "Museum")
         Dim root = Path.Combine(Path.GetTempPath(), "liegb-fms-" & Guid.NewGuid().ToString("N"))
         Dim archive = Path.Combine(root, "300001_Museum", "PLANARCHIV")
@@ -352,7 +352,7 @@ Public Class LiegBearbeitungTests
 #End Region
 
     <Fact>
-    Public Sub Job31_FMAreas_ListsWindowsAndAreas()
+    Public Sub FMAreas_ListsWindowsAndAreas()
         AddProperty("310001", "Amt")
         TestHost.Exec("INSERT INTO T_ITEMS_AREA (RKV_ID, GEWERK_ID, ATTRIBUTES) VALUES ('310001-01', 20, 'BREITE:100\nHOEHE:150\n'), ('310001-01', 20, 'BREITE:100\nHOEHE:150\n'), ('310001-01', 61, 'FLAECHE:120,5\n')")
         Using window As New Form()
@@ -367,7 +367,7 @@ Public Class LiegBearbeitungTests
     End Sub
 
     <Fact>
-    Public Sub Job32_ContactPerson_IsPickedAndStored()
+    Public Sub ContactPerson_IsPickedAndStored()
         AddProperty("320001", "Halle")
         TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT, VNAM, FNAM) VALUES ('P3201', 'Berger Eva', 'Eva', 'Berger')")
         Using window As New Form()
@@ -385,7 +385,7 @@ Public Class LiegBearbeitungTests
         Assert.Equal("P3201;", Column("SELECT kontaktLiegenschaft FROM T_LIEGENSCHAFT WHERE LIEGID = @p0", "320001"))
     End Sub
 
-#Region "Job 33: address register"
+#Region "Address register"
 
     ''' <summary>Runs the action with the customer and address-register settings of the address list.</summary>
     Private Shared Sub WithAddressSettings(table As String, action As Action)
@@ -401,7 +401,7 @@ Public Class LiegBearbeitungTests
     End Sub
 
     <Fact>
-    Public Sub Job33_AddressList_AssignFillsTheAddress()
+    Public Sub AddressList_AssignFillsTheAddress()
         AddProperty("330001", "Rathaus")
         TestHost.Exec("INSERT INTO t_adressliste (OKZ, ORTNAM, PLZ, SKZ, STRASSE, HAUSNUMMER, RW_ADRESSE, HW_ADRESSE) VALUES ('1', 'Steyr', '4400', '815', 'Stadtplatz', '27', 1500.5, 2500.25)")
         WithAddressSettings("t_adressliste",
@@ -446,7 +446,7 @@ Public Class LiegBearbeitungTests
 #End Region
 
     <Fact>
-    Public Sub Job34_JumpToObjektmanagement_SelectsTheProperty()
+    Public Sub JumpToObjektmanagement_SelectsTheProperty()
         AddProperty("340001", "Kaserne")
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ, EIGENTUEMER) VALUES ('340001', '01', 'Block A', 'Land')")
         Dim requested As New List(Of String)

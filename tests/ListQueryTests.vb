@@ -1,7 +1,7 @@
 Imports GarlaRen.LiegtMgmt
 
 ''' <summary>
-''' Jobs 1, 2 and 8 rest on the three list queries of LiegtMgmt.DBLayer (T-SQL with #temp tables,
+''' LIGMan's property list, its filter and the assigned parcels rest on the three list queries of LiegtMgmt.DBLayer (T-SQL with #temp tables,
 ''' FOR XML PATH lists and IsNumeric sums): run as the plug-ins run them, on rows made here.
 ''' </summary>
 Public Class ListQueryTests

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports GarlaRen
 
-''' <summary>Jobs 35–43: OBJMan, properties with their objects.</summary>
+''' <summary>OBJMan, properties with their objects.</summary>
 Public Class OBJManTests
 
     Private Shared Sub AddProperty(liegId As String, name As String, Optional eigentuemer As String = "Land")

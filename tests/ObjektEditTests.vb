@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports GarlaRen
 
-''' <summary>Jobs 44–51: the object editor ObjektEdit, opened from OBJMan.</summary>
+''' <summary>The object editor ObjektEdit, opened from OBJMan.</summary>
 Public Class ObjektEditTests
 
     Private Shared Sub AddObject(liegId As String, objId As String, bez As String)

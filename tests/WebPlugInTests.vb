@@ -5,7 +5,7 @@ Imports GarlaRen
 Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
 Imports WebPlugInLib.RkvDesktopBridge
 
-''' <summary>Jobs 54–57: LiegMgmt for the web client, the host entry points, LIGManService and the input parsers on their fields.</summary>
+''' <summary>LiegMgmt for the web client, the host entry points, LIGManService and the input parsers on their fields.</summary>
 Public Class WebPlugInTests
 
     Private Shared Function Texts(action As Action, ParamArray results() As DialogResult) As String
@@ -44,7 +44,7 @@ Public Class WebPlugInTests
     End Function
 
     <Fact>
-    Public Sub Job54_OpensTheFourModuleDialogs()
+    Public Sub ModuleDialogs_AllFourOpen()
         AddProperty("540001", "Schule Nord")
         TestHost.Exec("INSERT INTO T_LIEG_ZUW_GRST (LIEGID, KGNR, EZNR, GSTNR) VALUES ('540001', '54001', '7', '12')")
         TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH (Bereich) VALUES ('Web')")
@@ -71,7 +71,7 @@ Public Class WebPlugInTests
     End Function
 
     <Fact>
-    Public Sub Job54_ReportRequestShowsReportsAndExportsWordAndExcel()
+    Public Sub ReportRequest_ShowsReportsAndExportsWordAndExcel()
         AddProperty("540002", "Schule Süd")
         AddProperty("540003", "Schule West")
         Using window As New Form()
@@ -138,7 +138,7 @@ Public Class WebPlugInTests
     End Sub
 
     <Fact>
-    Public Sub Job55_XMLDocChangedRepublishesTheListedProperties()
+    Public Sub XMLDocChanged_RepublishesTheListedProperties()
         AddProperty("550001", "Bauhof Nord")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
@@ -164,7 +164,7 @@ Public Class WebPlugInTests
     End Function
 
     <Fact>
-    Public Sub Job56_PublishesPropertyObjectFloorAndParcelDataOfTheDrawing()
+    Public Sub Service_PublishesPropertyObjectFloorAndParcelDataOfTheDrawing()
         AddProperty("560001", "Rathaus")
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ) VALUES ('560001', '001', 'Trakt A')")
         TestHost.Exec("INSERT INTO fmsProject (RKV_KEY, NAME) VALUES ('560001-001-E0', 'Erdgeschoss')")
@@ -211,7 +211,7 @@ Public Class WebPlugInTests
     End Function
 
     <Fact>
-    Public Sub Job57_ParsersCheckTheFieldsOfNewPropertiesAndSales()
+    Public Sub Parsers_CheckTheFieldsOfNewPropertiesAndSales()
         AddProperty("570001", "Lager Süd")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
