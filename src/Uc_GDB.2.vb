@@ -106,7 +106,7 @@ Partial Public Class Uc_GDB
 
     Private Sub GDWEditValueChanged(ByVal sender As System.Windows.Forms.Control, ByVal e As ObjektMgmt.ControlValueChangedEventArgs)
         ' Only marks the sheet dirty while validation is enabled, so values written by LoadEnData
-        ' in test_Load do not count as user changes.
+        ' in Uc_GDB_Load do not count as user changes.
         If m_ValidatingDisabled = False Then Me.Dirty = True
 
         ' Parsers auslösen:
@@ -220,7 +220,7 @@ Partial Public Class Uc_GDB
     End Sub
 
 
-    Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Uc_GDB_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Sorgt für Übernahme der Control-Werte in den recordset:
         Me.m_ChangeTrackingDisabled = True

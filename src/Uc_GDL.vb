@@ -140,7 +140,7 @@ Public Class Uc_GDL
         cmdOK_Click(Me, Nothing)
     End Sub
 
-    Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Uc_GDL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m_ChangeTrackingDisabled = True
         ' Must run once only. A second registration would reuse control names already present as
         ' keys.

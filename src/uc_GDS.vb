@@ -137,7 +137,7 @@ Public Class uc_GDS
     ''' LoadEnData fills the fields, so loaded values are neither flagged nor mark the sheet dirty.
     ''' Check boxes loaded then only resize their sections.
     ''' </summary>
-    Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub uc_GDS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m_ChangeTrackingDisabled = True
         RegisterControlValuesChangedEvents(Me, New ControlValueChanged(AddressOf GDWEditValueChanged))
         m_ChangeTrackingDisabled = False

@@ -174,7 +174,7 @@ Partial Public Class uc_GDW
     ''' data is loaded. Loading runs with validation off, so loaded values set no error icons and do
     ''' not mark the panel Dirty.
     ''' </summary>
-    Private Sub test_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub uc_GDW_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         m_ChangeTrackingDisabled = True
         RegisterControlValuesChangedEvents(Me, New uc_GDBBase.ControlValueChanged(AddressOf GDWEditValueChanged))
         m_ChangeTrackingDisabled = False

@@ -134,7 +134,7 @@ Partial Public Class uc_GDWA
         cmdOK_Click(Me, Nothing)
     End Sub
 
-    Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub uc_GDWA_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         m_ChangeTrackingDisabled = True
         RegisterControlValuesChangedEvents(Me, New ControlValueChanged(AddressOf Me.GDWEditValueChanged))
         m_ChangeTrackingDisabled = False
