@@ -211,8 +211,8 @@ Partial Public Class Uc_GDB
 
 #Region "Objektspezifischer Code (übernommen nach L4160, d.h. bis hier auch nach GDB)"
 
-    Public Sub New(ByVal dsDraralio As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
-        MyBase.New(dsDraralio, EnID, EnBerID, BlattNr, AllowWrite)
+    Public Sub New(ByVal dsLrooe As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
+        MyBase.New(dsLrooe, EnID, EnBerID, BlattNr, AllowWrite)
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.

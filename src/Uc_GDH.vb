@@ -100,8 +100,8 @@ Public Class Uc_GDH
         m_ControlParsers.Add(txtHeizkreise_Anz.Name, New TORTERIO.Parsers.IntParser("Keine gültige Anzahl! (Bitte nur ganze Zahlen eingeben)", True))
     End Sub
 
-    Public Sub New(ByVal dsDraralio As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
-        MyBase.New(dsDraralio, EnID, EnBerID, BlattNr, AllowWrite)
+    Public Sub New(ByVal dsLrooe As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
+        MyBase.New(dsLrooe, EnID, EnBerID, BlattNr, AllowWrite)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()

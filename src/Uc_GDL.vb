@@ -123,9 +123,9 @@ Public Class Uc_GDL
     End Sub
     'ValuesChanged-Handling ends here...
 
-    Public Sub New(ByVal dsDraralio As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
+    Public Sub New(ByVal dsLrooe As TORTERIO.XMLStructure.TORTERIODataSource, ByVal EnID As Integer, ByVal EnBerID As String, ByVal BlattNr As String, ByVal AllowWrite As Boolean)
         ' The base class must set the connection, IDs and sheet number before anything loads.
-        MyBase.New(dsDraralio, EnID, EnBerID, BlattNr, AllowWrite)
+        MyBase.New(dsLrooe, EnID, EnBerID, BlattNr, AllowWrite)
 
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()

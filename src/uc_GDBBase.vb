@@ -51,7 +51,7 @@ Public Class uc_GDBBase
     ''' <summary>
     ''' Sets the sheet key used by later loads and saves, and the write flag.
     ''' </summary>
-    Public Sub New(ByVal dsDraralio As TORTERIODataSource,
+    Public Sub New(ByVal dsLrooe As TORTERIODataSource,
                    ByVal EnID As Integer,
                    ByVal EnBerID As String,
                    ByVal BlattNr As String,
@@ -62,7 +62,7 @@ Public Class uc_GDBBase
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        m_dslrooe = dsDraralio
+        m_dslrooe = dsLrooe
         m_EnID = EnID
         m_EnBerID = EnBerID
         m_BlattNr = BlattNr

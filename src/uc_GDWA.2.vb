@@ -14,13 +14,13 @@ Partial Public Class uc_GDWA
 
             ' One command object is reused for both queries. Only its CommandText changes between
             ' them.
-            Dim draralioCmd As DbCommand = m_dslrooe.Connection.CreateCommand
+            Dim lrooeCmd As DbCommand = m_dslrooe.Connection.CreateCommand
 
             '**********************************************
             'Anschriftdaten aus T_UEnergieBer holen (Kopfdaten)
             '**********************************************
 
-            With draralioCmd
+            With lrooeCmd
                 ' Single quotes are doubled so an apostrophe in m_EnBerID stays inside the string
                 ' literal. m_EnID is concatenated without quotes.
                 .CommandText = "SELECT * FROM T_UEnergiebereich WHERE EnBereichID = " & m_EnID & " AND UEnBereichID = '" & Replace(m_EnBerID, "'", "''") & "'"
@@ -45,7 +45,7 @@ Partial Public Class uc_GDWA
                 lr.Dispose()
             End With
 
-            With draralioCmd
+            With lrooeCmd
 
                 '**********************************************
                 'Formulardaten aus T_GD_WA holen
@@ -220,7 +220,7 @@ Partial Public Class uc_GDWA
 
             End With
 
-            draralioCmd.Dispose()
+            lrooeCmd.Dispose()
 
             m_dslrooe.CloseConnection()
         Catch ex As Exception
