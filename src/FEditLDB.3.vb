@@ -84,9 +84,9 @@ Partial Public Class FEditLDB
                 If BLL.FMLDB.IsInUse(m_ds, BLL.EnumArt.bundesLand, CStr(dvr("bdlnr")), "", "") Then
                     MsgBox("Daten werden noch verwendet ", MsgBoxStyle.Information)
                 Else
-                    ' 6 is the value of MsgBoxResult.Yes. Any other answer, including closing the
+                    ' Any answer but Yes, including closing the
                     ' box, leaves the row untouched.
-                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = 6 Then
+                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         BLL.FMLDB.DeleteBundesland(m_ds, CStr(dvr("bdlnr")))
                         ' The district tab's province combo is reloaded as well, so it no longer
                         ' offers the deleted province.
@@ -257,7 +257,7 @@ Partial Public Class FEditLDB
                 If BLL.FMLDB.IsInUse(m_ds, BLL.EnumArt.bezirk, CStr(dvr("beznr")), CStr(cmbBundesland.SelectedValue), "") Then
                     MsgBox("Daten werden noch verwendet --> können nicht gelöscht werden.", MsgBoxStyle.Information)
                 Else
-                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = 6 Then
+                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
 
                         BLL.FMLDB.DeleteBezirk(m_ds, CStr(cmbBundesland.SelectedValue), CStr(dvr("beznr")))
                         LoadDGBezirk()
@@ -393,7 +393,7 @@ Partial Public Class FEditLDB
                 If BLL.FMLDB.IsInUse(m_ds, BLL.EnumArt.gemeinde, CStr(dvr("gemnr")), CStr(cmbBundeslandGem.SelectedValue), CStr(cmbBezirkGem.SelectedValue)) Then
                     MsgBox("Daten werden noch verwendet", MsgBoxStyle.Information)
                 Else
-                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = 6 Then
+                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
 
                         BLL.FMLDB.DeleteGemeinde(m_ds, CStr(cmbBundeslandGem.SelectedValue), CStr(cmbBezirkGem.SelectedValue), CStr(dvr("gemnr")))
                         LoadDGGem()
@@ -505,7 +505,7 @@ Partial Public Class FEditLDB
                 If BLL.FMLDB.IsInUse(m_ds, BLL.EnumArt.kg, CStr(dvr("kgnr")), CStr(cmbBundesland.SelectedValue), CStr(cmbBezirkGem.SelectedValue)) Then
                     MsgBox("Daten werden noch verwendet ", MsgBoxStyle.Question)
                 Else
-                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = 6 Then
+                    If MsgBox("Wollen Sie die Daten wirklich löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         ' The grid is refreshed only when the delete reports success.
                         If BLL.FMLDB.DeleteKatastralgemeinde(m_ds, CStr(dvr("kgnr"))) Then
 
