@@ -1,4 +1,0 @@
-Partial Class FEditLDB
-    Inherits System.Windows.Forms.Form
-
-End Class

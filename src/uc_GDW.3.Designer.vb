@@ -1,4 +1,0 @@
-Partial Class uc_GDW
-    Inherits uc_GDBBase
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class uc_GDWA
-    Inherits uc_GDBBase
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class uc_GDWA
-    Inherits GarlaRen.uc_GDBBase
-
-End Class
