@@ -60,6 +60,8 @@ Public Class LandRegisterTests
 
     <Fact>
     Public Sub Hierarchy_AddsStateBundeslandBezirkGemeinde()
+        ' The dialog numbers a new state max + 1: above the fixed keys the other tests insert, whatever their order.
+        AddPlace("89")
         ViaHeader(Sub(f)
                       f.tbStaatsbez.Text = "Testonien"
                       Assert.Equal("Speichern erfolgreich", Texts(Sub() f.cmdStaatAdd.PerformClick(), DialogResult.OK))
