@@ -184,8 +184,6 @@ Partial Public Class LIGMan
         cmsVerwaltung.Show(sender, 10, 10)
     End Sub
 
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
-
     Private Sub cmnuObjektSortieren_Click(sender As Object, e As System.EventArgs) Handles cmnuDokumenteSortieren.Click
         Try
             Dim DlgShow As Form = New FObjektsortierung(Me.m_datasource)
@@ -195,8 +193,7 @@ Partial Public Class LIGMan
             ' Modal, so the list is blocked until sorting is closed.
             DlgShow.ShowDialog()
             DlgShow.Dispose()
-            ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
-            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+            M_Shared.ReleaseIconHandle(hIcon)
         Catch ex As Exception
             LogHandler.ShowError(GetType(OBJMan), "Fehler beim Öffnen der Fensters " & ex.Message, ex)
         End Try

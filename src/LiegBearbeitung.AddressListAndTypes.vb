@@ -1,6 +1,5 @@
 Imports System.Drawing
 Imports System.Windows.Forms
-Imports System.Runtime.InteropServices
 Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphObjects
 Imports TORTERIO.TORTERIO2DEngine.TORTERIODocuments
 Imports TORTERIO.TORTERIO2DEngine.TORTERIOGraphFacilities
@@ -19,10 +18,6 @@ Imports TORTERIO.XMLStructure.GraphElements
 Partial Public Class LiegBearbeitung
     Inherits System.Windows.Forms.UserControl
 
-    <DllImport("user32.dll")>
-    Private Shared Function DestroyIcon(ByVal hIcon As IntPtr) As Boolean
-    End Function
-
     Private Sub AdressenlisteBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdressenlisteBtn.Click
         Try
             Using iconBitmap As Bitmap = My.Resources.Liegenschaftsmanagement
@@ -38,8 +33,7 @@ Partial Public Class LiegBearbeitung
                         adresslist.ShowDialog(Me.ParentForm)
                     End Using
                 Finally
-                    ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
-                    If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+                    M_Shared.ReleaseIconHandle(hIcon)
                 End Try
             End Using
         Catch ex As Exception

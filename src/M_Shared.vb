@@ -7,6 +7,16 @@ Imports System.Xml
 
 Module M_Shared
 
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
+    ''' <summary>
+    ''' Releases an icon handle made by Bitmap.GetHicon. user32's DestroyIcon exists on Windows
+    ''' only; elsewhere (Mono) the call would throw, so there the handle is left alone.
+    ''' </summary>
+    Public Sub ReleaseIconHandle(ByVal hIcon As IntPtr)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+    End Sub
+
     ''' <summary>
     ''' Datenbank-String zu String formatiert
     ''' </summary>

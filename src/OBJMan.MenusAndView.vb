@@ -62,8 +62,6 @@ Partial Public Class OBJMan
         End Try
     End Sub
 
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
-
     Private Sub cmnuObjektSortieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuObjektSortieren.Click
         Try
             Dim m_ObjektSortierung As Form
@@ -75,8 +73,7 @@ Partial Public Class OBJMan
             m_ObjektSortierung.Icon = System.Drawing.Icon.FromHandle(hIcon)
             m_ObjektSortierung.ShowDialog()
             m_ObjektSortierung.Dispose()
-            ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
-            If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+            M_Shared.ReleaseIconHandle(hIcon)
 
         Catch ex As Exception
 

@@ -517,8 +517,6 @@ Partial Public Class ObjektEdit
 
 #Region "btnAdressaendurung"
 
-    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
-
     Private Sub btnAdressaenderung_Click(sender As Object, e As EventArgs) Handles btnAdressaenderung.Click
 
         Try
@@ -535,8 +533,7 @@ Partial Public Class ObjektEdit
                     frm.ShowDialog(Me.ParentForm)
                 End Using
             Finally
-                ' user32's DestroyIcon exists on Windows only; elsewhere (Mono) the call would throw.
-                If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+                M_Shared.ReleaseIconHandle(hIcon)
             End Try
 
         Catch ex As Exception
