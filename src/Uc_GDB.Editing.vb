@@ -98,12 +98,6 @@ Partial Public Class Uc_GDB
         End If
     End Sub
 
-    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
-        Dirty = True
-        Call RaiseChangedEvent()
-    End Sub
-
     Private Sub GDWEditValueChanged(ByVal sender As System.Windows.Forms.Control, ByVal e As ObjektMgmt.ControlValueChangedEventArgs)
         ' Only marks the sheet dirty while validation is enabled, so values written by LoadEnData
         ' in Uc_GDB_Load do not count as user changes.

@@ -5,8 +5,6 @@ Imports TORTERIO.Classes
 Partial Public Class Uc_GDB
     Inherits uc_GDBBase
 
-    Private m_SaveOk As Boolean
-
 #Region "Function"
 
     ''' <summary>

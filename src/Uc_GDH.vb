@@ -55,12 +55,6 @@ Public Class Uc_GDH
         Call RaiseChangedEvent()
     End Sub
 
-    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
-        Dirty = True
-        Call RaiseChangedEvent()
-    End Sub
-
     Private Sub GDHEditValueChanged(ByVal sender As Control, ByVal e As ControlValueChangedEventArgs)
         If Not m_ValidatingDisabled Then
             Dirty = True
@@ -210,7 +204,6 @@ Public Class Uc_GDH
     ''' <summary>
     ''' Writes by UPDATE only: the row is created when the sheet is added (GDBView, ucAddGDPage).
     ''' </summary>
-    Private m_SaveOk As Boolean
     Private Sub SaveENData()
         Dim lcmd As IDbCommand
         m_SaveOk = False

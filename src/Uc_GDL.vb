@@ -60,12 +60,6 @@ Public Class Uc_GDL
         End Select
     End Sub
 
-    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
-        Dirty = True
-        Call RaiseChangedEvent()
-    End Sub
-
     Private Sub GDWEditValueChanged(ByVal sender As Control, ByVal e As ControlValueChangedEventArgs)
         ' Dirty only ever becomes True here. Nothing in this class resets it, not even a
         ' successful save.
@@ -284,7 +278,6 @@ Public Class Uc_GDL
     ''' Writes by UPDATE only, so the T_GD_L row for this area and sheet must already exist. If it
     ''' does not, no row changes and the success message still appears.
     ''' </summary>
-    Private m_SaveOk As Boolean
     Private Sub SaveENData()
         Dim lcmd As IDbCommand
         m_SaveOk = False

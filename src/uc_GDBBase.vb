@@ -40,6 +40,8 @@ Public Class uc_GDBBase
     Protected m_ChangeTrackingDisabled As Boolean = False
     Protected m_ValidatingDisabled As Boolean = False
     Protected m_OldControlValues As New Dictionary(Of String, String)
+    ' Set by SaveENData; the sheets raise Finalized only after a save that worked.
+    Protected m_SaveOk As Boolean
     Protected m_ControlParsers As New Dictionary(Of String, IParser)
     Protected m_RegisteredControls As New Dictionary(Of String, ControlValueChanged)
     Protected m_AllowWrite As Boolean
@@ -128,6 +130,15 @@ Public Class uc_GDBBase
 
     Protected Sub RaiseChangedEvent()
         RaiseEvent ControlValueChangedEvent(Me, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Ticking a check box of a sheet is a change like typing in a field, except while loading.
+    ''' </summary>
+    Protected Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
+        m_Dirty = True
+        Call RaiseChangedEvent()
     End Sub
 
     Protected Sub RaiseFinalizedEvent()

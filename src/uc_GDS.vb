@@ -64,12 +64,6 @@ Public Class uc_GDS
     ''' <summary>
     ''' Marks the sheet dirty only outside loading, when validation is enabled.
     ''' </summary>
-    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
-        Dirty = True
-        Call RaiseChangedEvent()
-    End Sub
-
     Private Sub GDWEditValueChanged(ByVal sender As Control, ByVal e As ObjektMgmt.ControlValueChangedEventArgs)
         If Not m_ValidatingDisabled Then Dirty = True
         Select Case sender.GetType.Name
@@ -241,10 +235,9 @@ Public Class uc_GDS
             Return System.DBNull.Value
         End Try
     End Function
-    Private m_SaveFailed As Boolean
     Private Sub SaveENData()
         Dim cmd As Data.Common.DbCommand = Nothing
-        m_SaveFailed = False
+        m_SaveOk = False
         Try
             m_dslrooe.OpenConnection()
 
@@ -309,9 +302,9 @@ Public Class uc_GDS
             MsgBox("Beim Speichern ist ein Fehler aufgetreten" & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Fehler beim Speichern")
             If cmd IsNot Nothing Then cmd.Dispose()
             m_dslrooe.CloseConnection()
-            m_SaveFailed = True
             Exit Sub
         End Try
+        m_SaveOk = True
 
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
     End Sub
@@ -408,7 +401,7 @@ Public Class uc_GDS
 
             SaveENData()
 
-            If Not m_SaveFailed Then RaiseFinalizedEvent()
+            If m_SaveOk Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If

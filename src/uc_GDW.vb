@@ -62,12 +62,6 @@ Partial Public Class uc_GDW
         End Select
     End Sub
 
-    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
-        Dirty = True
-        Call RaiseChangedEvent()
-    End Sub
-
     ''' <summary>
     ''' Dirty is set only outside loading, so values filled in by LoadEnData do not count as user
     ''' edits.

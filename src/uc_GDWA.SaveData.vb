@@ -9,16 +9,14 @@ Imports System.Windows.Forms
 Partial Public Class uc_GDWA
     Inherits uc_GDBBase
 
-    Private m_SaveSucceeded As Boolean
-
     ''' <summary>
     ''' Writes every field of the form into the existing T_GD_WA row for the current sheet in
     ''' one UPDATE. Text fields are trimmed before saving and checkboxes are stored as numbers.
-    ''' Errors are shown to the user and not rethrown. m_SaveSucceeded tells the caller whether
+    ''' Errors are shown to the user and not rethrown. m_SaveOk tells the caller whether
     ''' the save worked.
     ''' </summary>
     Private Sub SaveENData()
-        m_SaveSucceeded = False
+        m_SaveOk = False
         Try
             m_dslrooe.OpenConnection()
             Dim dbcommand As DbCommand = m_dslrooe.Connection.CreateCommand
@@ -243,7 +241,7 @@ Partial Public Class uc_GDWA
 
         ' This is reached only when no exception was thrown during the update.
         MsgBox("Formular erfolgreich gespeichert", MsgBoxStyle.Information, "Speichern")
-        m_SaveSucceeded = True
+        m_SaveOk = True
     End Sub
 
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
@@ -254,7 +252,7 @@ Partial Public Class uc_GDWA
             SaveENData()
             ' SaveENData shows its own error box and returns normally when it fails. The
             ' finalized event is therefore raised only after a successful save.
-            If m_SaveSucceeded Then RaiseFinalizedEvent()
+            If m_SaveOk Then RaiseFinalizedEvent()
         Else
             MsgBox("Fehler beim Prüfen der Formulardaten! Bitte stellen sie alle Eingaben richtig!", MsgBoxStyle.Exclamation, "Prüfung...")
         End If

@@ -67,12 +67,6 @@ Partial Public Class uc_GDWA
         End Select
     End Sub
 
-    Private Sub OnCheckBoxCheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
-        If m_ChangeTrackingDisabled OrElse m_ValidatingDisabled Then Exit Sub
-        Dirty = True
-        Call RaiseChangedEvent()
-    End Sub
-
     Private Sub GDWEditValueChanged(ByVal sender As Control, ByVal e As ControlValueChangedEventArgs)
         ' Dirty is only set while validation is enabled, so values written during loading do not
         ' count as edits.
