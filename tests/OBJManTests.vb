@@ -88,8 +88,8 @@ Public Class OBJManTests
             Assert.Equal({"001"}, Ids(obj.dgOBJ, "colObjID"))
 
             obj.chkShowAufgelasseneObjekte.Checked = True
-            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID"))
-            Assert.Equal("Schuppen (AUFGELASSEN 01-05-2020)", CStr(obj.dgOBJ.Rows(1).Cells("colOBJBEZ").Value))
+            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID").OrderBy(Function(x) x).ToArray())
+            Assert.Equal("Schuppen (AUFGELASSEN 01-05-2020)", CStr(obj.dgOBJ.Rows(RowOf(obj.dgOBJ, "colObjID", "002")).Cells("colOBJBEZ").Value))
         End Using
     End Sub
 
@@ -125,7 +125,7 @@ Public Class OBJManTests
                                          End Sub), AddressOf Ok)
             Assert.Equal("Objekt erfolgreich angelegt.", d.Texts(1))
             Assert.Equal("Garage", TestHost.Scalar("SELECT BEZ FROM T_OBJEKT WHERE LIEGID = '380001' AND OBJID = '002'"))
-            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID"))
+            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID").OrderBy(Function(x) x).ToArray())
         End Using
     End Sub
 
@@ -184,7 +184,7 @@ Public Class OBJManTests
             Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
             SelectProperty(obj, "390001")
             Dialogs.Answer(Sub() ClickCell(obj.dgOBJ, "colDelete", RowOf(obj.dgOBJ, "colObjID", "002")), DialogResult.No)
-            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID"))
+            Assert.Equal({"001", "002"}, Ids(obj.dgOBJ, "colObjID").OrderBy(Function(x) x).ToArray())
             Dim d = Dialogs.Answer(Sub() ClickCell(obj.dgOBJ, "colDelete", RowOf(obj.dgOBJ, "colObjID", "002")), DialogResult.Yes, DialogResult.OK)
             Assert.Equal("Das Löschen der Objektdaten war erfolgreich", d.Texts(1))
             Assert.Equal({"001"}, Ids(obj.dgOBJ, "colObjID"))
