@@ -675,7 +675,7 @@ Public Class Bezugsgroessen
                     If MsgBox("Wollen Sie die Zuweisung wirklich löschen? ", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         ' The delete removes the assignment by Autoid. Both grids are then
                         ' reloaded and the matrix cell is selected again.
-                        BezugDBLayer.DelteBezugsgroesseZuweisung(m_ds, m_dtBezugEingabe(e.RowIndex)("Autoid"))
+                        BezugDBLayer.DelteBezugsgroesseZuweisung(m_ds, DirectCast(dgBezugDaten.Rows(e.RowIndex).DataBoundItem, DataRowView)("Autoid"))
                         LoadBezugsgroessenByBereich()
                         LoadBezugEingabeDaten()
                         dgMatrix.CurrentCell = dgMatrix.Rows(m_selectedRowID).Cells(m_SelectedColumnID)

@@ -186,23 +186,22 @@ Public Class EditBezugsgroessen
                 If dgBezugsgroessen.Columns(e.ColumnIndex).Name.ToLower = "coldelete" Then
                     Dim _del = MsgBox("Wollen Sie die Daten der Zeile wirklich löschen? ", vbQuestion + vbYesNo)
                     If _del = vbYes Then
-                        ' The grid row index is used directly as the index into m_dt, so this only
-                        ' holds while the grid shows m_dt's rows in table order.
-                        Dim blnWirdVerwendet As Boolean = BezugDBLayer.CheckIfBezugsgroesseHasZuweisungen(m_ds, m_dt(e.RowIndex)("AutoID"))
+                        ' The clicked grid row's own data row, whatever order the grid shows.
+                        Dim blnWirdVerwendet As Boolean = BezugDBLayer.CheckIfBezugsgroesseHasZuweisungen(m_ds, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("AutoID"))
                         If blnWirdVerwendet = True Then
                             MsgBox("Die Bezugsgröße konnte nicht gelöscht werden da es zu jener Zuweisungen gibt!", MsgBoxStyle.Information)
                         Else
-                            BezugDBLayer.DeleteBezugsgroesse(m_ds, m_dt(e.RowIndex)("AutoID"))
+                            BezugDBLayer.DeleteBezugsgroesse(m_ds, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("AutoID"))
                             LoadDaten()
                         End If
                     End If
                 ElseIf dgBezugsgroessen.Columns(e.ColumnIndex).Name.ToLower = "coleditfunktion" Then
                     ' The picker opens with the row's current function text.
-                    Dim frmAddFunktion As New FDocAddSchlagwort(m_ds, TORTERIO.BLL.LROOE.enumSchlagwort.Funktion, m_dt(e.RowIndex)("Funktion").ToString, "")
+                    Dim frmAddFunktion As New FDocAddSchlagwort(m_ds, TORTERIO.BLL.LROOE.enumSchlagwort.Funktion, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("Funktion").ToString, "")
 
-                    If frmAddFunktion.ShowDialog <> DialogResult.None Then
+                    If frmAddFunktion.ShowDialog = DialogResult.OK Then
                         Dim EinheitSchlagwort As String = frmAddFunktion.Schlagwort
-                        BezugDBLayer.UpdateFunktionZuBezugsgroesse(m_ds, m_dt(e.RowIndex)("AutoID"), EinheitSchlagwort)
+                        BezugDBLayer.UpdateFunktionZuBezugsgroesse(m_ds, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("AutoID"), EinheitSchlagwort)
 
                         LoadDaten()
                     End If

@@ -132,9 +132,6 @@ Public Class FPrintGDB
                     ' The filter embeds the id unquoted, so it must be numeric for the DataView
                     ' expression to parse.
                     Dim dv As DataView = New DataView(m_dtGDB, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
-                    ' On a single-line If both statements after Then belong to it: when this area
-                    ' has sheets, the previous printer prints once more and is then dropped.
-                    If dv.Count > 0 Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdb As New Uc_GDB(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
                         ' Each sheet control is parented to panGDB while printed, then removed and
@@ -151,7 +148,6 @@ Public Class FPrintGDB
 
                 If chkGDH.Checked = True Then
                     Dim dv As DataView = New DataView(m_dtGDH, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
-                    If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdh As New Uc_GDH(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
                         Me.panGDB.Controls.Add(gdh)
@@ -166,7 +162,6 @@ Public Class FPrintGDB
 
                 If chkGDL.Checked = True Then
                     Dim dv As DataView = New DataView(m_dtGDL, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
-                    If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdl As New Uc_GDL(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
                         Me.panGDB.Controls.Add(gdl)
@@ -181,7 +176,6 @@ Public Class FPrintGDB
 
                 If chkGDS.Checked = True Then
                     Dim dv As DataView = New DataView(m_dtGDS, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
-                    If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gds As New uc_GDS(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
                         Me.panGDB.Controls.Add(gds)
@@ -196,7 +190,6 @@ Public Class FPrintGDB
 
                 If chkGDW.Checked = True Then
                     Dim dv As DataView = New DataView(m_dtGDWA, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
-                    If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdh As New uc_GDWA(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
                         Me.panGDB.Controls.Add(gdh)
@@ -212,7 +205,6 @@ Public Class FPrintGDB
 
                 If chkGDWA.Checked = True Then
                     Dim dv As DataView = New DataView(m_dtGDW, "EnBereichId=" & dr("EnBereichId"), "", DataViewRowState.CurrentRows)
-                    If dv.Count > 0 AndAlso fp IsNot Nothing Then fp.Print(prnDoc) : fp = Nothing
                     For Each drv As DataRowView In dv
                         Dim gdw As New uc_GDW(Me.m_dssql, CInt(drv("EnBereichId")), CStr(drv("UEnBereichID")), CStr(drv("BlattNR")), False)
                         Me.panGDB.Controls.Add(gdw)

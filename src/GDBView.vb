@@ -30,7 +30,7 @@ Public Class GDBView
     Private m_EnBers As New TreeNode
 
     Private m_CancelClose As Boolean
-    Private m_GDBChanged As Boolean
+    Private m_GDBChanged As New List(Of Object)
 
     ''' <summary>
     ''' Assigned in Load; cmdClose, Paint and AddPage read it.
@@ -66,7 +66,7 @@ Public Class GDBView
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
         ' Only users with write permission are warned. Choosing Cancel does nothing, so the view
         ' stays open.
-        If m_GDBChanged AndAlso m_SecPol.AllowWrite Then
+        If m_GDBChanged.Count > 0 AndAlso m_SecPol.AllowWrite Then
             Select Case MsgBox("Es wurden Daten in den Datenblättern geändert und noch nicht gespeichert!" & vbNewLine & _
                                "Wenn Sie jetzt Schliessen dann gehen die Daten verloren!", vbOKCancel, "Schliessen...")
                 Case MsgBoxResult.Cancel
@@ -82,15 +82,16 @@ Public Class GDBView
 
 
     ''' <summary>
-    ''' Property Setter for the gdb changed flag
+    ''' Property Setter for the gdb changed flag of one sheet
     ''' </summary>
     ''' <value></value>
     ''' <remarks></remarks>
-    Private WriteOnly Property GDBChangedProp() As Boolean
+    Private WriteOnly Property GDBChangedProp(ByVal sheet As Object) As Boolean
         Set(ByVal value As Boolean)
-            ' One flag is shared by all open sheets. Any sheet's value change sets it, and any
-            ' sheet's GDFinalized clears it.
-            m_GDBChanged = value
+            ' Each open sheet has its own flag. A sheet's value change sets it, and that sheet's
+            ' GDFinalized clears it.
+            m_GDBChanged.Remove(sheet)
+            If value Then m_GDBChanged.Add(sheet)
         End Set
     End Property
     ''' <summary>
@@ -100,7 +101,7 @@ Public Class GDBView
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub GDBView_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ' CheckGDBs does not use m_SecPol, so it can run before the policy is loaded.
+        ' CheckGDBs can run before the policy is loaded; the permission is then applied below.
         Call Me.CheckGDBs()
         ' FillEnBerNodes must fill m_EnBers before it calls CheckNavigation.
         Call Me.FillEnBerNodes()
@@ -201,8 +202,9 @@ Public Class GDBView
 
             dCom.Dispose()
             CreateDropDowns(Me.mnuUEnChange)
-            ' The move menu is offered only when another sub-area exists to move to.
-            mnuUEnChange.Enabled = (Me.mnuUEnChange.DropDownItems.Count > 0)
+            ' The move menu is offered only when another sub-area exists to move to, and, once Load
+            ' has read the policy, only with the permission Load requires for it.
+            mnuUEnChange.Enabled = (Me.mnuUEnChange.DropDownItems.Count > 0) AndAlso (m_SecPol Is Nothing OrElse (m_SecPol.GroupLevel <= 200 And m_SecPol.AllowWrite))
 
             m_dslrooe.CloseConnection()
         Catch ex As Exception
@@ -471,11 +473,11 @@ Public Class GDBView
     End Sub
 
     Private Sub GDBChanged(ByVal sender As Object, ByVal e As EventArgs)
-        GDBChangedProp = True
+        GDBChangedProp(sender) = True
     End Sub
 
     Private Sub GDBSaved(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
-        GDBChangedProp = False
+        GDBChangedProp(sender) = False
     End Sub
 
     ''' <summary>
@@ -708,10 +710,10 @@ Public Class GDBView
             ' This list is refilled only by CheckGDBs.
             mnuUEnChange.DropDownItems.Clear()
         Else
-            ' Unlike Load, these lines test only the group level, not AllowWrite.
-            mnuAddPage.Enabled = m_SecPol.GroupLevel <= 200
-            mnuDeletePage.Enabled = m_SecPol.GroupLevel <= 200
-            mnuRenamePage.Enabled = m_SecPol.GroupLevel <= 200
+            ' As in Load, each item needs both a group level of 200 or lower and write permission.
+            mnuAddPage.Enabled = m_SecPol.GroupLevel <= 200 And m_SecPol.AllowWrite
+            mnuDeletePage.Enabled = m_SecPol.GroupLevel <= 200 And m_SecPol.AllowWrite
+            mnuRenamePage.Enabled = m_SecPol.GroupLevel <= 200 And m_SecPol.AllowWrite
         End If
     End Sub
 

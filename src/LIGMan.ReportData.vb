@@ -159,6 +159,7 @@ Partial Public Class LIGMan
                 ' Department, then room, then the room's total row count. At this point every
                 ' department of a shared room still gets the full count.
                 For Each dr As DataRow In e.UpdatedData.Rows
+                    If dr("rkv_id").ToString = String.Empty Then Continue For
                     Dim _id As String = dr("rkv_id")
                     Dim _abtname As String = dr("name").ToString
                     If _abtname = String.Empty Then
@@ -183,11 +184,10 @@ Partial Public Class LIGMan
                         ' single department keep the full row count from the previous loop.
                         If dicrkvid_abtarray(_rkvid).Count > 1 Then
                             'Mehrfachzuordnung vorhanden
-                            'Anzahl auf 1 reduzieren
-                            Dim _halfanzahl As Integer = CInt(dicrkvid_anzahlabt(_rkvid) / dicrkvid_abtarray(_rkvid).Count)
+                            Dim _halfanzahl As Integer = CInt(dicrkvid_anzahlabt(_rkvid))
                             ' All shares except the last alternate between ceiling and floor of
                             ' this value. The last share takes the remainder, so the shares always
-                            ' add up to _halfanzahl.
+                            ' add up to the room's count.
                             Dim _halfanzahldouble As Double = _halfanzahl / dicrkvid_abtarray(_rkvid).Count
                             Dim _arrhalfanzahl As New List(Of Integer)
                             Dim _togetheranzahl As Integer = 0
@@ -206,12 +206,12 @@ Partial Public Class LIGMan
                             _arrhalfanzahl.Add(_newanzahllast)
                             Dim _c As Integer = 0
                             For Each _key As String In dicrkvid_abtarray(_rkvid)
-                                If Not dicnewabtnameanzahl_keyrkvid.ContainsKey(_abkey) Then
-                                    dicnewabtnameanzahl_keyrkvid.Add(_abkey, New Dictionary(Of String, Integer))
+                                If Not dicnewabtnameanzahl_keyrkvid.ContainsKey(_key) Then
+                                    dicnewabtnameanzahl_keyrkvid.Add(_key, New Dictionary(Of String, Integer))
                                 End If
-                                If Not dicnewabtnameanzahl_keyrkvid(_abkey).ContainsKey(_rkvid) Then
+                                If Not dicnewabtnameanzahl_keyrkvid(_key).ContainsKey(_rkvid) Then
 
-                                    dicnewabtnameanzahl_keyrkvid(_abkey).Add(_rkvid, _arrhalfanzahl(_c))
+                                    dicnewabtnameanzahl_keyrkvid(_key).Add(_rkvid, _arrhalfanzahl(_c))
                                 End If
                                 _c += 1
                             Next
@@ -410,7 +410,7 @@ Partial Public Class LIGMan
                             dr("MieteProM2") = 0
                         Else
                             dr("aktuelleMiete") = CDbl(TORTERIO.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")))
-                            dr("MieteProM2") = CDbl(TORTERIO.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")) / dr("MietflaecheMV"))
+                            dr("MieteProM2") = If(CDbl(dr("MietflaecheMV")) = 0, 0, CDbl(TORTERIO.BLL.FMProzessDokumente.GetLetztePreishistorieVertragsID(m_datasource, dr("VertragsID")) / dr("MietflaecheMV")))
                         End If
 
                     Next

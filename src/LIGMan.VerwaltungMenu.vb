@@ -37,9 +37,9 @@ Partial Public Class LIGMan
                     ' come after PerformInsert and before the next group is inserted.
                     Dim NewGroupID As Integer = FMCommon.GetMaxAutoIDFromTable(m_datasource, "ixgroup", "ID")
 
-                    ' Prefix match: every project whose rkv_key starts with the liegid is linked,
-                    ' so liegid 12 matches rkv_key 12, 120 and 12-A alike.
-                    Dim sql1 As String = "select * from fmsproject where rkv_key like '" & Replace(rowLIEG("liegid").ToString(), "'", "''") & "%'"
+                    ' The property's own project and its objects' projects are linked: liegid 12
+                    ' matches rkv_key 12 and 12-001, not 120.
+                    Dim sql1 As String = "select * from fmsproject where rkv_key = '" & Replace(rowLIEG("liegid").ToString(), "'", "''") & "' or rkv_key like '" & Replace(rowLIEG("liegid").ToString(), "'", "''") & "-%'"
                     Dim dtp As DataTable = m_datasource.RunQuery(sql1)
 
                     If dtp.Rows.Count > 0 Then
@@ -105,8 +105,8 @@ Partial Public Class LIGMan
 
                     Dim userID As String
                     userID = ""
-                    ' Both name orders are accepted. A name not listed here leaves userID empty
-                    ' for the insert below.
+                    ' Both name orders are accepted. A name not listed here leaves userID empty,
+                    ' and no link is inserted for it.
                     If akuser = "Muster Anna" OrElse akuser = "Anna Muster" Then
                         userID = "5"
                     ElseIf akuser = "Bernd Beispiel" Then
@@ -118,12 +118,11 @@ Partial Public Class LIGMan
                     End If
 
                     Dim sql As String
-                    ' Substring match on remark; when several groups match, only the first
-                    ' returned row receives the assignment.
-                    sql = "select * from ixgroup where remark like '%" & Replace(usrName, "'", "''") & "%'"
+                    ' The group the property's group import created for this key.
+                    sql = "select * from ixgroup where remark = 'Liegenschaftsgruppe-" & Replace(usrName, "'", "''") & "'"
                     Dim dt As DataTable = m_datasource.RunQuery(sql)
 
-                    If dt.Rows.Count > 0 Then
+                    If dt.Rows.Count > 0 AndAlso userID <> "" Then
                         Dim insupmgr As New InsertUpateManager(m_datasource, "ixxtab")
                         insupmgr.AddDataParameter("xid", 1)
                         insupmgr.AddDataParameter("id1", userID)
@@ -131,6 +130,7 @@ Partial Public Class LIGMan
                         insupmgr.PerformInsert()
                     End If
 
+                    userID = ""
                     If zetuser = "Muster Anna" OrElse zetuser = "Anna Muster" Then
                         userID = "5"
                     ElseIf zetuser = "Bernd Beispiel" Then
@@ -146,7 +146,7 @@ Partial Public Class LIGMan
 
                     ' The same group gets a second ixxtab row, this one for the user read from
                     ' column 10.
-                    If dt.Rows.Count > 0 Then
+                    If dt.Rows.Count > 0 AndAlso userID <> "" Then
                         Dim insupmgr As New InsertUpateManager(m_datasource, "ixxtab")
                         insupmgr.AddDataParameter("xid", 1)
                         insupmgr.AddDataParameter("id1", userID)

@@ -19,7 +19,8 @@ Partial Public Class LiegBearbeitung
             My.Resources.sqlLiegZugwGrst.Replace("@liegid", "'" & m_LiegId & "'")
 
         Catch ex As Exception
-
+            ' The caller reports the error; without the row there is nothing to show.
+            Throw
         End Try
        
 
@@ -308,7 +309,8 @@ Partial Public Class LiegBearbeitung
 
                             Catch ex As Exception
                                 TORTERIO.LogHandler.ShowError(GetType(LiegBearbeitung), "Ein Fehler ist beim Speichern der Daten aufgetreten! Transaktion wird rückgängig gemacht.", ex)
-                                tr.Rollback()
+                                ' A committed transaction has no connection any more and is not rolled back.
+                                If tr.Connection IsNot Nothing Then tr.Rollback()
                                 tr.Dispose()
                                 ds.CloseConnection()
                             End Try

@@ -402,7 +402,7 @@ Partial Public Class LiegMgmt
                     For Each s As String In dict_AbtName_RkvIdAnzahl_temp.Keys
                         For Each ss As String In dict_AbtName_RkvIdAnzahl_temp(s).Keys
                             If dictRkvNames(ss).Count > 1 Then
-                                Dim anz As Integer = CInt(dictRkvAnzahl(ss) / dictRkvNames(ss).Count)
+                                Dim anz As Integer = CInt(dictRkvAnzahl(ss))
                                 Dim doubleanz As Double = anz / dictRkvNames(ss).Count
                                 Dim ls As New List(Of Integer)
                                 Dim iSum As Integer = 0

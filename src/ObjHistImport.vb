@@ -51,10 +51,8 @@ Public Class ObjHistImport
                     Do While rowStart.Value IsNot Nothing
                         Dim liegId As String = rowStart.Value.ToString
                         rowStart = oSheet.Cells(intRowStart, colProjektnummer)
-                        ' An empty cell here makes ToString fail. The Catch then reports it,
-                        ' and nothing is written, because the bulk load only runs after the
-                        ' loop.
-                        Dim prnr As String = rowStart.Value.ToString
+                        ' An empty cell gives an empty project number.
+                        Dim prnr As String = If(rowStart.Value, String.Empty).ToString
 
                         Dim von As String = String.Empty
                         Dim bis As String = String.Empty

@@ -239,11 +239,11 @@ Partial Public Class ObjektEdit
                 ' neue Felder laden
 
                 Me.cbEigentuemer.SelectedValue = CStr(DR_Daten("eigentuemer").ToString())
-                ' Only the owner value "AUFGELASSEN" checks the box and loads AufgelassenDatum.
-                ' CDate raises on a null date, which ends loading through the catch below.
+                ' Only the owner value "AUFGELASSEN" checks the box and loads AufgelassenDatum,
+                ' when one is stored.
                 If CStr(DR_Daten("eigentuemer").ToString()) = "AUFGELASSEN" Then
                     chkAufgelassen.Checked = True
-                    dtpAufgelassen.Value = CDate(DR_Daten("AufgelassenDatum"))
+                    If Not IsDBNull(DR_Daten("AufgelassenDatum")) Then dtpAufgelassen.Value = CDate(DR_Daten("AufgelassenDatum"))
                     dtpAufgelassen.Checked = True
                 Else
                     chkAufgelassen.Checked = False

@@ -83,7 +83,7 @@ Public Class ucDocAdd
 
                 Dim fInfo As New System.IO.FileInfo(txtDoc.Text)
 
-                myCmd.CommandText = "INSERT INTO ixDoc (ObjId,RKV,RKVID,Name,Label,ToolTip,Path,Ext,Type,Words,Categories,UId,ContextId) VALUES (126,'RKV',@rkvid,@name,@label,@tooltip,@path,@ext,'A',@words,@categories,0,0)"
+                myCmd.CommandText = "INSERT INTO ixDoc (ObjId,RKV,RKVID,Name,Label,ToolTip,Path,Ext,Type,Words,Categories,UId,ContextId) VALUES (126,'RKV',@rkvid,@name,@label,@tooltip,@path,@ext,'A',@words,@categories,0,0); SELECT SCOPE_IDENTITY()"
                 myCmd.Parameters.Add(m_dsixfms.GetNewParameter("rkvid", m_RKV_ID))
                 ' For "C:\Akten\plan.pdf", name and label are "plan", tooltip the full path and
                 ' path "C:\Akten".
@@ -96,17 +96,13 @@ Public Class ucDocAdd
                 myCmd.Parameters.Add(m_dsixfms.GetNewParameter("words", Word))
                 myCmd.Parameters.Add(m_dsixfms.GetNewParameter("categories", Category))
 
-                myCmd.ExecuteNonQuery()
+                'get the new id for the document
+                ' The id the insert itself generated links the extension row to it.
+                Dim newId As Integer = CType(myCmd.ExecuteScalar(), Integer)
                 myCmd.Dispose()
 
-
-                'get the new id for the document
                 myCmd = m_dsixfms.Connection.CreateCommand
                 myCmd.Transaction = tx
-                myCmd.CommandText = "SELECT max(id) from ixdoc"
-                ' The highest id in ixdoc is taken as the row just inserted and links the
-                ' extension row to it.
-                Dim newId As Integer = CType(myCmd.ExecuteScalar(), Integer)
 
                 myCmd.CommandText = "INSERT INTO T_DOC_EXT (CategoryId,WID,RKV_ID,DocId,Bezeichnung,AZ) VALUES (@catid,@wid,@rkvid,@docid,@bez,@az)"
                 myCmd.Parameters.Add(m_dsixfms.GetNewParameter("catid", m_CatID))

@@ -327,6 +327,45 @@ Public Class EnergyTests
     End Sub
 
     <Fact>
+    Public Sub Close_WarnsWhileAnotherSheetIsUnsaved()
+        AddArea(537, "537001")
+        TestHost.Exec("INSERT INTO T_GD_S (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (537, 'A', '1'), (537, 'A', '2')")
+        Dim d = WithSheets("537001", Sub(v)
+                                         ClickLink(v.lnklblStrom)
+                                         Sheet(Of uc_GDS)(v, 0).Controls.Find("txtSonstiges", True).Single().Text = "Notstrom geplant"
+                                         v.tabMain.SelectedIndex = 1
+                                         Dim second = Sheet(Of uc_GDS)(v, 1)
+                                         second.Controls.Find("txtSonstiges", True).Single().Text = "Zähler getauscht"
+                                         DirectCast(second.Controls.Find("cmdOK", True).Single(), Button).PerformClick()
+                                         v.cmdClose.PerformClick()
+                                         v.cmdClose.PerformClick()
+                                     End Sub, AddressOf Ok, Function(f) DialogResult.Cancel, AddressOf Ok)
+        Assert.Equal(2, d.Texts.Where(Function(t) t.StartsWith("Es wurden Daten in den Datenblättern geändert")).Count())
+    End Sub
+
+    <Fact>
+    Public Sub ReadOnlyUser_GetsNoPageCommands_AfterMovingOnOrOpeningTheTabMenu()
+        AddArea(538, "538001")
+        TestHost.Exec("INSERT INTO T_GD_L (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (538, 'A', '1'), (538, 'B', '1')")
+        TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies("Objektmanagement|538001-001") = New TORTERIO.BLL.LROOE.LROOESecurityPolicy(True, False, 100)
+        Dim enabled As New List(Of Boolean)
+        Try
+            WithSheets("538001", Sub(v)
+                                     ClickLink(v.lnklblLueftung)
+                                     v.cmdNextEn.PerformClick()
+                                     enabled.Add(v.mnuUEnChange.Enabled)
+                                     Using bmp As New Drawing.Bitmap(1, 1), g = Drawing.Graphics.FromImage(bmp)
+                                         GetType(GDBView).GetMethod("cmnuTabGDB_Paint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(v, {v.cmnuTabGDB, New PaintEventArgs(g, Drawing.Rectangle.Empty)})
+                                     End Using
+                                     enabled.AddRange({v.mnuAddPage.Enabled, v.mnuDeletePage.Enabled, v.mnuRenamePage.Enabled})
+                                 End Sub)
+        Finally
+            TORTERIO.BLL.LROOE.LROOESecurityProvider.Policies.Clear()
+        End Try
+        Assert.Equal({False, False, False, False}, enabled)
+    End Sub
+
+    <Fact>
     Public Sub Close_WarnsAboutATickedBox()
         AddArea(535, "535001")
         TestHost.Exec("INSERT INTO T_GD_L (ENBEREICHID, UENBEREICHID, BLATTNR) VALUES (535, 'A', '1')")

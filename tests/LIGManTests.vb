@@ -374,11 +374,12 @@ Public Class LIGManTests
     End Function
 
     <Fact>
-    Public Sub Reports_DatenblattShowsAreasAndWordExportIsWritten()
+    Public Sub Reports_DatenblattAreasWordExportAndInventoryShares()
         AddProperty("120001", "Datenblatthaus", "Land")
         TestHost.Exec("INSERT INTO T_OBJEKT (LIEGID, OBJID, BEZ, CAFM_BETR) VALUES ('120001', '001', 'Haupthaus', '7;')")
         TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT) VALUES ('7', 'Berger Eva')")
         TestHost.Exec("INSERT INTO T_ITEMS_AREA (RKV_ID, GEWERK_ID, ATTRIBUTES) VALUES ('120001-001-001', 49, 'FLAECHE: 80'), ('120001-001-002', 49, 'FLAECHE: 20'), ('120001-001', 61, 'FLAECHE: 130')")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_INVENTARISIERUNG (LIEGID, INVENTARNR, ABTEILUNG) VALUES ('120001-001-001', 'PC1', 'Bau'), ('120001-001-001', 'PC2', 'Bau'), ('120001-001-001', 'PC3', 'Bau'), ('120001-001-001', 'PC4', 'Recht'), ('120001-001-001', 'PC5', 'Kasse'), ('120001-001-002', 'PC6', 'Bau')")
         Using window As New Form()
             Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
             Dim unmarked = Dialogs.Answer(Sub() lig.cmdReports.PerformClick(), DialogResult.OK)
@@ -401,6 +402,13 @@ Public Class LIGManTests
                 Dim written = IO.Directory.GetFiles(docs, "Liegenschaftsdatenblatt_*.docx").Except(before).Single()
                 IO.File.Delete(written)
                 Assert.Equal({"Möchten Sie den Bericht öffnen?"}, d.Texts)
+
+                ' The five items of a room three departments share are split 2, 1 and the remaining 2.
+                Find(Of ComboBox)(rep, "cmbReports").Text = "PCInventar"
+                Find(Of Button)(rep, "cmdShow").PerformClick()
+                Dim inventory = DirectCast(Find(Of Microsoft.Reporting.WinForms.ReportViewer)(rep, "ReportViewer").LocalReport.DataSources.First(Function(x) x.Name = "PCInventar").Value, DataTable)
+                Assert.Equal({"Bau|120001-001-001|2", "Bau|120001-001-002|1", "Kasse|120001-001-001|2", "Recht|120001-001-001|1"},
+                             inventory.Rows.Cast(Of DataRow)().Select(Function(r) r("Abtname") & "|" & r("RKV_ID") & "|" & r("Anzahl")).OrderBy(Function(x) x).ToArray())
             Finally
                 rep.Close()
             End Try
@@ -623,11 +631,13 @@ Public Class LIGManTests
     <Fact>
     Public Sub GroupsAndUserAssignment_LinkProjectsAndUsersToPropertyGroups()
         AddProperty("172001", "Gruppenhaus", "Land")
-        TestHost.Exec("INSERT INTO fmsproject (parentid, classid, name, rkv_key) VALUES (1, 2, 'Gruppenhaus', '172001')")
-        Dim projectId = CInt(TestHost.Scalar("SELECT id FROM fmsproject WHERE rkv_key = '172001'"))
+        AddProperty("1720010", "Gruppenhaus Nord", "Land")
+        TestHost.Exec("INSERT INTO fmsproject (parentid, classid, name, rkv_key) VALUES (1, 2, 'Gruppenhaus', '172001'), (1, 2, 'Haupthaus', '172001-001'), (1, 2, 'Gruppenhaus Nord', '1720010')")
         Dim file = "C:\Users\jdoe\Desktop\Firma\IMS\Objektimport\Objektliste.xlsx"
         WriteWorkbook(file, {"LiegID", "", "", "", "", "", "", "", "AK", "ZET"},
-                            {"172001", "Gruppenhaus", "", "", "", "", "", "", "Anna Muster", "Fiktiv Emil"})
+                            {"172001", "Gruppenhaus", "", "", "", "", "", "", "Anna Muster", "Fiktiv Emil"},
+                            {"1720010", "Gruppenhaus Nord", "", "", "", "", "", "", "Carl Probe", ""},
+                            {"172001", "Gruppenhaus", "", "", "", "", "", "", "Niemand", ""})
         Try
             Using window As New Form()
                 Dim lig = TestHost.ShowPlugIn(Of LIGMan)(window)
@@ -639,9 +649,12 @@ Public Class LIGManTests
         Finally
             IO.File.Delete(file)
         End Try
-        Dim groupId = CInt(TestHost.Scalar("SELECT id FROM ixgroup WHERE name = 'LG Gruppenhaus' AND remark = 'Liegenschaftsgruppe-172001'"))
-        Assert.Equal(1L, CLng(TestHost.Scalar("SELECT count(*) FROM ixxtab WHERE xid = 4 AND id1 = @p0 AND id2 = @p1", projectId, groupId)))
-        Assert.Equal({5, 7}, TestHost.Query("SELECT id1 FROM ixxtab WHERE xid = 1 AND id2 = @p0 ORDER BY id1", groupId).Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))))
+        ' Each group gets its property's and objects' projects and the known users of its rows, once each.
+        For Each g In {({"172001", "Gruppenhaus,Haupthaus", "5,7"}), ({"1720010", "Gruppenhaus Nord", "3"})}
+            Dim groupId = CInt(TestHost.Scalar("SELECT id FROM ixgroup WHERE remark = @p0", "Liegenschaftsgruppe-" & g(0)))
+            Assert.Equal(g(1), String.Join(",", TestHost.Query("SELECT p.name FROM ixxtab x JOIN fmsproject p ON p.id = x.id1 WHERE x.xid = 4 AND x.id2 = @p0 ORDER BY p.name", groupId).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))))
+            Assert.Equal(g(2), String.Join(",", TestHost.Query("SELECT id1 FROM ixxtab WHERE xid = 1 AND id2 = @p0 ORDER BY id1", groupId).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0)))))
+        Next
     End Sub
 
     <Fact>

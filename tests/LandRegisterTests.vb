@@ -484,11 +484,16 @@ Public Class LandRegisterTests
                     f.dgBezugsgroessen.Rows(RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Putzfläche")).Cells("colTyp").Value = boolId
                     f.dgBezugsgroessen.BindingContext(f.dgBezugsgroessen.DataSource).EndCurrentEdit()
                     Assert.Equal("Putzfläche - der Typ konnte nicht verändert werden, da schon Zuweisungen existieren", Texts(Sub() f.cmdSave.PerformClick()))
-                    WithDialog(Of TORTERIO.BLL.LROOE.FDocAddSchlagwort)(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Bodenbelag"), "colEditFunktion"),
-                        Sub(k)
+                    Dialogs.Handle(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Bodenbelag"), "colEditFunktion"),
+                        Function(k)
                             k.Controls.Find("txtWord", True)(0).Text = "m²"
                             DirectCast(k.Controls.Find("cmdOK", True)(0), Button).PerformClick()
-                        End Sub)
+                            Return DialogResult.None
+                        End Function)
+                    ' Deleting from the grid sorted by a header click removes the row clicked.
+                    f.tbBezugsgroessen.Text = "Türen"
+                    f.cmdAddBezugsgroesseToBereich.PerformClick()
+                    f.dgBezugsgroessen.Sort(f.dgBezugsgroessen.Columns("colBezugsgroesse"), System.ComponentModel.ListSortDirection.Descending)
                     Texts(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Fenster"), "colDelete"), DialogResult.Yes, DialogResult.OK)
                 End Sub)
 

@@ -68,6 +68,20 @@ Public Class LiegBearbeitungTests
     End Sub
 
     <Fact>
+    Public Sub Save_FollowUpDateOfANonNumericId_ReportsTheErrorAfterTheSavedRow()
+        AddProperty("27000A", "Amtshaus Mitte")
+        Using window As New Form()
+            Dim ed = OpenEditor(TestHost.ShowPlugIn(Of LIGMan)(window), "27000A")
+            ed.txtWirEinheit.Text = "Amtshaus Mitte neu"
+            ed.txtDatWiedervorlage.Text = "01.02.2027"
+            Dim logged = LogHandler.Entries.Count
+            Dialogs.Answer(Sub() ed.cmdSaveLieg.PerformClick())
+            Assert.Contains(LogHandler.Entries.Skip(logged), Function(e) e.Contains("Ein Fehler ist beim Speichern der Daten aufgetreten!"))
+        End Using
+        Assert.Equal("Amtshaus Mitte neu", Column("SELECT Wirtschaftskoerper FROM T_LIEGENSCHAFT WHERE LIEGID = @p0", "27000A"))
+    End Sub
+
+    <Fact>
     Public Sub Create_InsertsUnderProposedId()
         AddProperty("Y99999", "Bisher höchste")
         Try

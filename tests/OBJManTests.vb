@@ -305,8 +305,8 @@ Public Class OBJManTests
                                              f.Close()
                                          End Sub), AddressOf Ok)
         End Using
-        ' Title and overview, then per sheet type the page before once more (as the code does) and the sheet.
-        Assert.Equal(14, IO.Directory.GetFiles(folder, "*.png").Length)
+        ' Title and overview once, then the sheet of each type.
+        Assert.Equal(8, IO.Directory.GetFiles(folder, "*.png").Length)
     End Sub
 
     <Fact>
@@ -386,7 +386,7 @@ Public Class OBJManTests
 
     <Fact>
     Public Sub HistoryImport_WritesARowForEachObjectOfTheSurvey()
-        Dim file = SurveyFile({"430101", "P-7", "001;002"}, {"430101", "P-8", ""})
+        Dim file = SurveyFile({"430101", "P-7", "001;002"}, {"430101", "P-8", ""}, {"430101", "", "003"})
         Using window As New Form()
             Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
             Dim d = Dialogs.Handle(Sub() obj.ObjekthistorieImportierenToolStripMenuItem.PerformClick(),
@@ -397,16 +397,13 @@ Public Class OBJManTests
             Assert.Single(d.Texts)
         End Using
         Dim rows = TestHost.Query("SELECT LIEGID, OBJID, PROJEKTNUMMER FROM T_OBJEKT_HISTORIE WHERE LIEGID = '430101' ORDER BY PROJEKTNUMMER, OBJID")
-        Assert.Equal({"430101|001|P-7", "430101|002|P-7", "430101||P-8"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
+        Assert.Equal({"430101|003|", "430101|001|P-7", "430101|002|P-7", "430101||P-8"}, rows.Rows.Cast(Of DataRow)().Select(Function(r) String.Join("|", r.ItemArray)))
     End Sub
 
     <Fact>
-    Public Sub HistoryImport_ReportsAMissingFileAndAnEmptyProjectCell()
+    Public Sub HistoryImport_ReportsAMissingFile()
         Dim d = Dialogs.Answer(Sub() Call New ObjHistImport(TestHost.Db).Import(IO.Path.Combine(IO.Path.GetTempPath(), "keine-erhebung.xlsx")), DialogResult.OK)
         Assert.Contains("existiert nicht!", d.Texts(0))
-        Dim file = SurveyFile({"430102", "", "001"})
-        d = Dialogs.Answer(Sub() Call New ObjHistImport(TestHost.Db).Import(file), DialogResult.OK)
-        Assert.StartsWith("Fehler beim Import!", d.Texts(0))
     End Sub
 
     <Fact>

@@ -129,6 +129,25 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub Open_AufgelassenWithoutADateLoadsTheOtherFields()
+        AddObject("300060", "001", "Altes Amtshaus")
+        TestHost.Exec("UPDATE T_OBJEKT SET Eigentuemer = 'AUFGELASSEN', VerwaltungText = 'Hausverwaltung Nord' WHERE LIEGID = '300060'")
+        Using window As New Form()
+            Dim obj = TestHost.ShowPlugIn(Of OBJMan)(window)
+            ' Without the owner filter the list shows the object, though it has no closure date.
+            obj.chkFilter.Checked = False
+            obj.dgLIGObj.ClearSelection()
+            obj.dgLIGObj.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(obj.colLigID.Name).Value) = "300060").Selected = True
+            Application.DoEvents()
+            Dim d = Dialogs.Answer(Sub() Run(obj, "dgOBJ_CellContentClick", obj.dgOBJ, New DataGridViewCellEventArgs(obj.colEdit.Index, 0)), DialogResult.OK)
+            Assert.Empty(d.Texts)
+            Dim ed = obj.panMain.Controls.OfType(Of ObjektEdit)().Single()
+            Assert.True(C(Of CheckBox)(ed, "chkAufgelassen").Checked)
+            Assert.Equal("Hausverwaltung Nord", C(Of TextBox)(ed, "tbVerwaltungText").Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Save_AufgelassenPromptOnlyWhenAllObjectsAreAndNoKeepsProperty()
         AddObject("300244", "001", "Haus")
         AddObject("300244", "002", "Garage")
@@ -376,6 +395,22 @@ Public Class ObjektEditTests
     End Sub
 
     <Fact>
+    Public Sub DocumentPanel_LinksTheExtensionRowToTheDocumentItAdds()
+        TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (47, 'Verträge', 1)")
+        TestHost.Exec("INSERT INTO T_DOC_WORDTOCAT (CategoryId, WID, Word, Sortierung) VALUES (47, 1, 'Miete', 1)")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "garlaren-mietvertrag.pdf")
+        IO.File.WriteAllText(file, "%PDF")
+        Using window As New Form(), add As New ucDocAdd(TestHost.Db, 47, 1, "300062-001")
+            window.Controls.Add(add)
+            window.Show()
+            add.txtDoc.Text = file
+            add.txtBez.Text = "Mietvertrag 2026"
+            add.cmdAdd.PerformClick()
+        End Using
+        Assert.Equal("garlaren-mietvertrag|Verträge|Miete", String.Join("|", TestHost.Query("SELECT d.Name, d.Categories, d.Words FROM T_DOC_EXT e JOIN ixDoc d ON d.ID = e.DocId WHERE e.RKV_ID = '300062-001'").Rows(0).ItemArray))
+    End Sub
+
+    <Fact>
     Public Sub Dokumente_OrderOnlyUserGetsThemReadOnly()
         AddObject("300248", "001", "Amtsgebäude")
         TestHost.Exec("INSERT INTO T_DOC_CAT (CategoryId, Category, Sortierung) VALUES (49, 'Verträge', 1)")
@@ -540,6 +575,14 @@ Public Class ObjektEditTests
         Dim copied = TestHost.Query("SELECT Kategorie, Beschreibung, PNR FROM T_OBJEKT_VERANTWORTLICHE WHERE RKVID = '300050-002'")
         Assert.Equal(1, copied.Rows.Count)
         Assert.Equal({"Lift", "Aufzugswart", "5001;"}, copied.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Verantwortliche_OfAnObjectNameEveryPersonOfARow()
+        TestHost.Exec("INSERT INTO T_FMS_PERSON (PNR, IDENT) VALUES ('5301', 'Huber Karl'), ('5302', 'Maier Lisa')")
+        TestHost.Exec("INSERT INTO T_OBJEKT_VERANTWORTLICHE (RKVID, Kategorie, Beschreibung, PNR) VALUES ('300061-001', 'Lift', 'Aufzugswart', '5301;5302;')")
+        Dim rows = ObjektMgmt.DBLayer.GetVerantwortlicheByRKVID(TestHost.Db, "300061-001")
+        Assert.Equal("Huber Karl,Maier Lisa", CStr(rows.Rows.Cast(Of DataRow)().Single()("ident")))
     End Sub
 
     <Fact>

@@ -115,8 +115,9 @@ Public Class WebPlugInTests
     End Sub
 
     <Fact>
-    Public Sub ReportWindow_DateRangeForPlanChangesAndTheDatenblatt()
+    Public Sub ReportWindow_DateRangeForPlanChanges_DatenblattAndInventoryShares()
         AddProperty("540004", "Schule Ost")
+        TestHost.Exec("INSERT INTO T_LIEGENSCHAFT_INVENTARISIERUNG (LIEGID, INVENTARNR, ABTEILUNG) VALUES ('540004-001-001', 'PC1', 'Bau'), ('540004-001-001', 'PC2', 'Bau'), ('540004-001-001', 'PC3', 'Bau'), ('540004-001-001', 'PC4', 'Recht'), ('540004-001-001', 'PC5', 'Kasse')")
         Using window As New Form()
             Dim web = DirectCast(TestHost.Session.CreatePlugIn(GetType(LiegMgmt), window, New MenuStrip()), LiegMgmt)
             Dim e As New ShowReportEventArgs()
@@ -133,6 +134,13 @@ Public Class WebPlugInTests
             Dim grundinfo = DirectCast(viewer.LocalReport.DataSources.Single(Function(d) d.Name = "FM_LIEG_T_LIEG_Liegblatt1_Grundinfo").Value, DataTable)
             Assert.Equal("540004", CStr(grundinfo.Rows(0)("liegid")))
             Assert.True(grundinfo.Columns.Contains("logo0"))
+
+            ' The five items of a room three departments share are split 2, 1 and the remaining 2.
+            reports.SelectedItem = "PCInventar"
+            DirectCast(report.Controls.Find("cmdShow", True)(0), Button).PerformClick()
+            Dim inventory = DirectCast(viewer.LocalReport.DataSources.Single(Function(d) d.Name = "PCInventar").Value, DataTable)
+            Assert.Equal({"Bau|540004-001-001|2", "Kasse|540004-001-001|2", "Recht|540004-001-001|1"},
+                         inventory.Rows.Cast(Of DataRow)().Select(Function(r) r("Abtname") & "|" & r("RKV_ID") & "|" & r("Anzahl")).OrderBy(Function(x) x).ToArray())
             report.Close()
         End Using
     End Sub

@@ -32,6 +32,8 @@ CREATE FUNCTION replace(n double precision, a text, b text) RETURNS text LANGUAG
 -- FORMAT(date, '.NET pattern') for the patterns dd MM yyyy HH mm ss.
 CREATE FUNCTION format(d timestamp, f text) RETURNS text LANGUAGE sql IMMUTABLE
 AS $$ SELECT to_char(d, replace(replace(replace(replace(replace(f, 'yyyy', 'YYYY'), 'dd', 'DD'), 'HH', 'HH24'), 'mm', 'MI'), 'ss', 'SS')) $$;
+-- scope_identity(): the identity value the session's last insert generated.
+CREATE FUNCTION scope_identity() RETURNS numeric LANGUAGE sql VOLATILE AS $$ SELECT lastval()::numeric $$;
 CREATE FUNCTION object_id(name text) RETURNS integer LANGUAGE sql STABLE
 AS $$ SELECT coalesce(to_regclass(name)::oid, to_regclass(regexp_replace(name, '^dbo\.', '', 'i'))::oid, to_regproc(name)::oid)::integer $$;
 

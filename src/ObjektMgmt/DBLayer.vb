@@ -53,10 +53,9 @@ Public Class DBLayer
     Public Shared Function GetVerantwortlicheByRKVID(ds As TORTERIODataSource, RKVID As String) As DataTable
         Try
             Dim sql As String = ""
-            sql += "select verant.*,rtrim(T_FMS_Person.IDENT) as ident,anl.Aktiv" & vbNewLine
+            ' Every person in pnr ("1234;5678;") is resolved to a name, as in GetVerantwortlicheByRKVIDNew.
+            sql += "select verant.*,dbo.PnrsToNames(verant.pnr,';',',','') as ident,anl.Aktiv" & vbNewLine
             sql += " from t_objekt_verantwortliche verant" & vbNewLine
-            ' Semicolons are stripped from pnr before matching, so a stored "1234;" still joins to
-            ' person "1234".
             sql += "left join T_FMS_Person on replace(verant.pnr,';','') =  T_FMS_Person.PNR " & vbNewLine
             sql += "left join T_FMS_PERSON_VIRTUELLE_AUTOMATISCHE_ANLAGE  anl on anl.Kategorie = verant.Kategorie and Unterscheidung ='Kategorie'" & vbNewLine
             ' For "123456-007" this also matches "123456-000". An RKVID that is Nothing or shorter

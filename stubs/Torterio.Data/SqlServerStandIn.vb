@@ -88,6 +88,8 @@ Namespace SqlServerStandIn
 
         Private ReadOnly m_conn As StandInConnection
         Friend ReadOnly Inner As NpgsqlTransaction
+        ''' <summary>Committed or rolled back: the transaction then has no connection, as ADO.NET's do.</summary>
+        Private m_completed As Boolean
 
         Friend Sub New(conn As StandInConnection, inner As NpgsqlTransaction)
             m_conn = conn : Me.Inner = inner
@@ -101,18 +103,20 @@ Namespace SqlServerStandIn
 
         Protected Overrides ReadOnly Property DbConnection As DbConnection
             Get
-                Return m_conn
+                Return If(m_completed, Nothing, m_conn)
             End Get
         End Property
 
         Public Overrides Sub Commit()
             If m_conn.CurrentTransaction Is Me Then m_conn.CurrentTransaction = Nothing
             Inner.Commit()
+            m_completed = True
         End Sub
 
         Public Overrides Sub Rollback()
             If m_conn.CurrentTransaction Is Me Then m_conn.CurrentTransaction = Nothing
             Inner.Rollback()
+            m_completed = True
         End Sub
 
         Protected Overrides Sub Dispose(disposing As Boolean)
