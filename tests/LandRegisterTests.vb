@@ -493,6 +493,7 @@ Public Class LandRegisterTests
                     ' Deleting from the grid sorted by a header click removes the row clicked.
                     f.tbBezugsgroessen.Text = "Türen"
                     f.cmdAddBezugsgroesseToBereich.PerformClick()
+                    Dialogs.Answer(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Türen"), "colEditFunktion"), DialogResult.Cancel)
                     f.dgBezugsgroessen.Sort(f.dgBezugsgroessen.Columns("colBezugsgroesse"), System.ComponentModel.ListSortDirection.Descending)
                     Texts(Sub() ClickCell(f.dgBezugsgroessen, RowOf(f.dgBezugsgroessen, "colBezugsgroesse", "Fenster"), "colDelete"), DialogResult.Yes, DialogResult.OK)
                 End Sub)
@@ -507,6 +508,7 @@ Public Class LandRegisterTests
         End Using
         Assert.Equal(1L, TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT_BEZUGSGROESSEN_BEREICH WHERE Bereich = 'Abwasser'"))
         Assert.Equal("m²", TestHost.Scalar("SELECT Funktion FROM T_LIEGENSCHAFT_BEZUGSGROESSEN WHERE Bezugsgroesse = 'Bodenbelag'"))
+        Assert.Equal(DBNull.Value, TestHost.Scalar("SELECT Funktion FROM T_LIEGENSCHAFT_BEZUGSGROESSEN WHERE Bezugsgroesse = 'Türen'"))
         Assert.Equal("Text", TestHost.Scalar("SELECT t.Typ FROM T_LIEGENSCHAFT_BEZUGSGROESSEN g JOIN T_LIEGENSCHAFT_BEZUGSGROESSEN_TYP t ON t.ID = g.TypID WHERE g.Autoid = @p0", used))
         Assert.Equal(0L, TestHost.Scalar("SELECT count(*) FROM T_LIEGENSCHAFT_BEZUGSGROESSEN WHERE Bezugsgroesse = 'Fenster'"))
         Assert.Equal("Bezugsgroesse", TestHost.Scalar("SELECT Unterscheidung FROM t_doc_schlagwort WHERE Schlagwort = 'Kehrfläche'"))
