@@ -106,11 +106,13 @@ Public Class EditBereich
 
             ElseIf dgBereiche.Columns(e.ColumnIndex).Name.ToLower = "coldelete" Then 'Löschen
                 If MsgBox("Wollen Sie die Daten der Zeile wirklich löschen? ", MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                    If BezugDBLayer.CheckIfBereichHasBezugsgroessen(m_ds, CInt(DirectCast(dgBereiche.Rows(e.RowIndex).DataBoundItem, DataRowView)("ID"))) Then
+                    ' The clicked grid row's own data row, whatever order the grid shows.
+                    Dim bereichId As Integer = CInt(DirectCast(dgBereiche.Rows(e.RowIndex).DataBoundItem, DataRowView)("ID"))
+                    If BezugDBLayer.CheckIfBereichHasBezugsgroessen(m_ds, bereichId) Then
                         MsgBox("Der Bereich konnte nicht gelöscht werden da es zu jenem Zuweisungen gibt!", MsgBoxStyle.Information)
                         Return
                     Else
-                        BezugDBLayer.DeleteBereich(m_ds, CInt(DirectCast(dgBereiche.Rows(e.RowIndex).DataBoundItem, DataRowView)("ID")))
+                        BezugDBLayer.DeleteBereich(m_ds, bereichId)
                         LoadDaten()
                     End If
 

@@ -6,7 +6,6 @@ Imports TORTERIO.Localization
 Public Class EditBezugsgroessen
     Private m_ds As TORTERIODataSource
 
-    Private m_dt As DataTable
     Private m_SelectedBereichID As Integer
     Private m_dtTyp As DataTable
 
@@ -79,7 +78,6 @@ Public Class EditBezugsgroessen
         Dim dt As DataTable = BezugDBLayer.GetAllBezugsgroessenByBereich(m_ds, m_SelectedBereichID)
 
         If Not dt Is Nothing Then
-            m_dt = dt
             Me.dgBezugsgroessen.DataSource = dt
         End If
     End Sub
@@ -183,25 +181,26 @@ Public Class EditBezugsgroessen
         Try
             ' Clicks on header cells report -1 and are ignored.
             If e.RowIndex > -1 AndAlso e.ColumnIndex > -1 Then
+                ' The clicked grid row's own data row, whatever order the grid shows.
+                Dim row As DataRowView = DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)
                 If dgBezugsgroessen.Columns(e.ColumnIndex).Name.ToLower = "coldelete" Then
                     Dim _del = MsgBox("Wollen Sie die Daten der Zeile wirklich löschen? ", vbQuestion + vbYesNo)
                     If _del = vbYes Then
-                        ' The clicked grid row's own data row, whatever order the grid shows.
-                        Dim blnWirdVerwendet As Boolean = BezugDBLayer.CheckIfBezugsgroesseHasZuweisungen(m_ds, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("AutoID"))
+                        Dim blnWirdVerwendet As Boolean = BezugDBLayer.CheckIfBezugsgroesseHasZuweisungen(m_ds, row("AutoID"))
                         If blnWirdVerwendet = True Then
                             MsgBox("Die Bezugsgröße konnte nicht gelöscht werden da es zu jener Zuweisungen gibt!", MsgBoxStyle.Information)
                         Else
-                            BezugDBLayer.DeleteBezugsgroesse(m_ds, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("AutoID"))
+                            BezugDBLayer.DeleteBezugsgroesse(m_ds, row("AutoID"))
                             LoadDaten()
                         End If
                     End If
                 ElseIf dgBezugsgroessen.Columns(e.ColumnIndex).Name.ToLower = "coleditfunktion" Then
                     ' The picker opens with the row's current function text.
-                    Dim frmAddFunktion As New FDocAddSchlagwort(m_ds, TORTERIO.BLL.LROOE.enumSchlagwort.Funktion, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("Funktion").ToString, "")
+                    Dim frmAddFunktion As New FDocAddSchlagwort(m_ds, TORTERIO.BLL.LROOE.enumSchlagwort.Funktion, row("Funktion").ToString, "")
 
                     If frmAddFunktion.ShowDialog = DialogResult.OK Then
                         Dim EinheitSchlagwort As String = frmAddFunktion.Schlagwort
-                        BezugDBLayer.UpdateFunktionZuBezugsgroesse(m_ds, DirectCast(dgBezugsgroessen.Rows(e.RowIndex).DataBoundItem, DataRowView)("AutoID"), EinheitSchlagwort)
+                        BezugDBLayer.UpdateFunktionZuBezugsgroesse(m_ds, row("AutoID"), EinheitSchlagwort)
 
                         LoadDaten()
                     End If

@@ -30,7 +30,7 @@ Public Class GDBView
     Private m_EnBers As New TreeNode
 
     Private m_CancelClose As Boolean
-    Private m_GDBChanged As New List(Of Object)
+    Private m_GDBChanged As New HashSet(Of Object)
 
     ''' <summary>
     ''' Assigned in Load; cmdClose, Paint and AddPage read it.
@@ -90,8 +90,7 @@ Public Class GDBView
         Set(ByVal value As Boolean)
             ' Each open sheet has its own flag. A sheet's value change sets it, and that sheet's
             ' GDFinalized clears it.
-            m_GDBChanged.Remove(sheet)
-            If value Then m_GDBChanged.Add(sheet)
+            If value Then m_GDBChanged.Add(sheet) Else m_GDBChanged.Remove(sheet)
         End Set
     End Property
     ''' <summary>
